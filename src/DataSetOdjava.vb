@@ -1,0 +1,2 @@
+Partial Class DataSetOdjava
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmGkNalog
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents ZbirDug As System.Windows.Forms.TextBox
+    Public WithEvents ZbirPot As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_13 As System.Windows.Forms.Label
+    Public WithEvents T11 As System.Windows.Forms.TextBox
+    Public WithEvents txtKomitent As System.Windows.Forms.TextBox
+    Public WithEvents T15 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_9 As System.Windows.Forms.Label
+    Public WithEvents _lbl_10 As System.Windows.Forms.Label
+    Public WithEvents _lbl_11 As System.Windows.Forms.Label
+    Public WithEvents _lbl_12 As System.Windows.Forms.Label
+    Public WithEvents T7 As System.Windows.Forms.TextBox
+    Public WithEvents T6 As System.Windows.Forms.TextBox
+    Public WithEvents txtKonto As System.Windows.Forms.TextBox
+    Public WithEvents T8 As System.Windows.Forms.TextBox
+    Public WithEvents T9 As System.Windows.Forms.TextBox
+    Public WithEvents T10 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_8 As System.Windows.Forms.Label
+    Public WithEvents _lbl_5 As System.Windows.Forms.Label
+    Public WithEvents _lbl_6 As System.Windows.Forms.Label
+    Public WithEvents _lbl_7 As System.Windows.Forms.Label
+    Public WithEvents _lbl_4 As System.Windows.Forms.Label
+    Public WithEvents T1 As System.Windows.Forms.TextBox
+    Public WithEvents T2 As System.Windows.Forms.TextBox
+    Public WithEvents txtVd As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_1 As System.Windows.Forms.Label
+    Public WithEvents _lbl_2 As System.Windows.Forms.Label
+    Public WithEvents _lbl_3 As System.Windows.Forms.Label
+    Public WithEvents txtFirma As System.Windows.Forms.TextBox
+    Public WithEvents T0 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_0 As System.Windows.Forms.Label
+    Public WithEvents Line1 As System.Windows.Forms.Label
+    Public WithEvents T5 As System.Windows.Forms.TextBox
+    Public WithEvents T4 As System.Windows.Forms.TextBox
+    Public WithEvents T3 As System.Windows.Forms.TextBox
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Zaglavlje As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents T14 As System.Windows.Forms.TextBox
+    Public WithEvents T13 As System.Windows.Forms.TextBox
+    Public WithEvents T12 As System.Windows.Forms.TextBox
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents T18 As System.Windows.Forms.TextBox
+    Public WithEvents T17 As System.Windows.Forms.TextBox
+End Class

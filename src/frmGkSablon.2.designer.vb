@@ -1,0 +1,56 @@
+Partial Class frmGkSablon
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents T61 As System.Windows.Forms.TextBox
+    Friend WithEvents T62 As System.Windows.Forms.TextBox
+    Public WithEvents cmdStampa As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents T0 As System.Windows.Forms.TextBox
+    Friend WithEvents T98 As System.Windows.Forms.TextBox
+    Friend WithEvents T97 As System.Windows.Forms.TextBox
+    Friend WithEvents T96 As System.Windows.Forms.TextBox
+    Friend WithEvents T95 As System.Windows.Forms.TextBox
+    Friend WithEvents T94 As System.Windows.Forms.TextBox
+    Friend WithEvents T93 As System.Windows.Forms.TextBox
+    Friend WithEvents T92 As System.Windows.Forms.TextBox
+    Friend WithEvents T91 As System.Windows.Forms.TextBox
+    Friend WithEvents T90 As System.Windows.Forms.TextBox
+    Friend WithEvents T89 As System.Windows.Forms.TextBox
+    Friend WithEvents T88 As System.Windows.Forms.TextBox
+    Friend WithEvents T87 As System.Windows.Forms.TextBox
+    Friend WithEvents T86 As System.Windows.Forms.TextBox
+    Friend WithEvents T85 As System.Windows.Forms.TextBox
+    Friend WithEvents T84 As System.Windows.Forms.TextBox
+    Friend WithEvents T83 As System.Windows.Forms.TextBox
+    Friend WithEvents T82 As System.Windows.Forms.TextBox
+    Friend WithEvents T81 As System.Windows.Forms.TextBox
+    Friend WithEvents T80 As System.Windows.Forms.TextBox
+    Friend WithEvents T79 As System.Windows.Forms.TextBox
+    Friend WithEvents T78 As System.Windows.Forms.TextBox
+    Friend WithEvents T77 As System.Windows.Forms.TextBox
+    Friend WithEvents T76 As System.Windows.Forms.TextBox
+    Friend WithEvents T75 As System.Windows.Forms.TextBox
+    Friend WithEvents T74 As System.Windows.Forms.TextBox
+    Friend WithEvents T73 As System.Windows.Forms.TextBox
+    Friend WithEvents T72 As System.Windows.Forms.TextBox
+    Friend WithEvents T71 As System.Windows.Forms.TextBox
+    Friend WithEvents T70 As System.Windows.Forms.TextBox
+    Friend WithEvents T69 As System.Windows.Forms.TextBox
+    Friend WithEvents T68 As System.Windows.Forms.TextBox
+    Friend WithEvents T67 As System.Windows.Forms.TextBox
+    Friend WithEvents T66 As System.Windows.Forms.TextBox
+    Friend WithEvents T65 As System.Windows.Forms.TextBox
+    Friend WithEvents T64 As System.Windows.Forms.TextBox
+    Friend WithEvents T63 As System.Windows.Forms.TextBox
+    Public WithEvents cmdUpisi As System.Windows.Forms.Button
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As Windows.Forms.Label
+    Friend WithEvents Label15 As Windows.Forms.Label
+    Friend WithEvents Label16 As Windows.Forms.Label
+    Friend WithEvents Label17 As Windows.Forms.Label
+    Friend WithEvents Label18 As Windows.Forms.Label
+    Friend WithEvents Label19 As Windows.Forms.Label
+    Friend WithEvents Label20 As Windows.Forms.Label
+    Friend WithEvents Label21 As Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmRob
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Frame1 As System.Windows.Forms.Panel
+    Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
+    Public WithEvents mnuVeleprodaja As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuMaloprodaja As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFaktura As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _mnuKepu_1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuUnosenje As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuListanje As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuObradaKEPU As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuKnjiga As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuKalv As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents lb1 As System.Windows.Forms.Label
+    Public WithEvents lb2 As System.Windows.Forms.Label
+    Friend WithEvents INTERNETToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNIVALACIJE As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOstalo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents OtvoriToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuPopisUnosenje As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnosenjeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPopisObrada As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPopisStampaKonacnog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPopisStampaPraznih As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KALENDARToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuIzvestaji As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuObrada1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuStanje As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuKartica As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RealizacijaPoKupciIArtikluToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NabavkaPoDobavljacuIArtikluToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrenosGodineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPDV As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuKIR As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuUIR As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuLIR As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOIR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKnjigaIR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KnjigaUlaznihRacunaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUUR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLUR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOUR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKnjigaUR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PregledPDVaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuMag As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOtpr As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuMagOstalo As System.Windows.Forms.ToolStripMenuItem
+End Class

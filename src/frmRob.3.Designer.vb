@@ -1,0 +1,49 @@
+Partial Class frmRob
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents mnuObradaMag As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuKarticaMag As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuStanjeMag As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuLagerMag As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPromObj As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFakturaVeleprodaja As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInterniRacun As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuRobMedj As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFakturaUsluga As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAvansniRacun As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAvansnaUsluga As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents munPredRac As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuKalm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNIVELACIJENAMALO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPazarProd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPazarKomision As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMaterijal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrijemnice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTrebovanje As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOstaloMaterijal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuIzpMaterijal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNORMATIV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLansiranje As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRadniNStampanje As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPreuzimanjeUMaterijal As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuLagerLista2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSlaganjeSaSintetikom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RekonstrukcijaLagerListeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKomision As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUlazniTroskovi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents AutomatskaNivelacijaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents KaloToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents KreditiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmRobAvansUsluga
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents T15 As System.Windows.Forms.TextBox
+    Public WithEvents T19 As System.Windows.Forms.TextBox
+    Public WithEvents Label19 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents lb6 As System.Windows.Forms.Label
+    Public WithEvents _lbl_12 As System.Windows.Forms.Label
+    Public WithEvents lb5 As System.Windows.Forms.Label
+    Public WithEvents lb14 As System.Windows.Forms.Label
+    Public WithEvents _lbl_15 As System.Windows.Forms.Label
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents _lbl_16 As System.Windows.Forms.Label
+    Public WithEvents _lbl_17 As System.Windows.Forms.Label
+    Public WithEvents _lbl_18 As System.Windows.Forms.Label
+    Public WithEvents _lbl_21 As System.Windows.Forms.Label
+    Public WithEvents _lbl_22 As System.Windows.Forms.Label
+    Public WithEvents T8 As System.Windows.Forms.TextBox
+    Public WithEvents T7 As System.Windows.Forms.TextBox
+    Public WithEvents T9 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_4 As System.Windows.Forms.Label
+    Public WithEvents _lbl_10 As System.Windows.Forms.Label
+    Public WithEvents _lbl_11 As System.Windows.Forms.Label
+    Public WithEvents lb1 As System.Windows.Forms.Label
+    Public WithEvents Line1 As System.Windows.Forms.Label
+    Public WithEvents T3 As System.Windows.Forms.TextBox
+    Public WithEvents T4 As System.Windows.Forms.TextBox
+    Public WithEvents T5 As System.Windows.Forms.TextBox
+    Public WithEvents T6 As System.Windows.Forms.TextBox
+    Public WithEvents T2 As System.Windows.Forms.TextBox
+    Public WithEvents T1 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_2 As System.Windows.Forms.Label
+    Public WithEvents _lbl_3 As System.Windows.Forms.Label
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents lb4 As System.Windows.Forms.Label
+    Public WithEvents lb2 As System.Windows.Forms.Label
+    Public WithEvents _lbl_5 As System.Windows.Forms.Label
+    Public WithEvents T0 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_0 As System.Windows.Forms.Label
+    Public WithEvents lb0 As System.Windows.Forms.Label
+    Public WithEvents cmdIspravkaZaglavlja As System.Windows.Forms.Button
+    Public WithEvents cmdNov As System.Windows.Forms.Button
+    Public WithEvents cmdIspravka As System.Windows.Forms.Button
+    Public WithEvents cmdUnos As System.Windows.Forms.Button
+    Public WithEvents cmdKraj As System.Windows.Forms.Button
+    Public WithEvents cmdStampa As System.Windows.Forms.Button
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+End Class

@@ -1,0 +1,62 @@
+Partial Class frmRobFak
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents _lbl_16 As System.Windows.Forms.Label
+    Public WithEvents _lbl_17 As System.Windows.Forms.Label
+    Public WithEvents _lbl_18 As System.Windows.Forms.Label
+    Public WithEvents _lbl_21 As System.Windows.Forms.Label
+    Public WithEvents _lbl_22 As System.Windows.Forms.Label
+    Public WithEvents T21 As System.Windows.Forms.TextBox
+    Public WithEvents T22 As System.Windows.Forms.TextBox
+    Public WithEvents T23 As System.Windows.Forms.TextBox
+    Public WithEvents T24 As System.Windows.Forms.TextBox
+    Public WithEvents T25 As System.Windows.Forms.TextBox
+    Public WithEvents T26 As System.Windows.Forms.TextBox
+    Public WithEvents T20 As System.Windows.Forms.TextBox
+    Public WithEvents lb11 As System.Windows.Forms.Label
+    Public WithEvents LabelRK As System.Windows.Forms.Label
+    Public WithEvents lb12 As System.Windows.Forms.Label
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents Label14 As System.Windows.Forms.Label
+    Public WithEvents Label15 As System.Windows.Forms.Label
+    Public WithEvents Label16 As System.Windows.Forms.Label
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Public WithEvents Label18 As System.Windows.Forms.Label
+    Public WithEvents lb9 As System.Windows.Forms.Label
+    Public WithEvents lb10 As System.Windows.Forms.Label
+    Public WithEvents lb7 As System.Windows.Forms.Label
+    Public WithEvents lb8 As System.Windows.Forms.Label
+    Public WithEvents lb15 As System.Windows.Forms.Label
+    Public WithEvents lb3 As System.Windows.Forms.Label
+    Public WithEvents _lbl_6 As System.Windows.Forms.Label
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents Zaglavlje As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Public WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Public WithEvents cmdIspravkaZaglavlja As System.Windows.Forms.Button
+    Public WithEvents cmdNov As System.Windows.Forms.Button
+    Public WithEvents cmdKraj As System.Windows.Forms.Button
+    Public WithEvents cmdIspravka As System.Windows.Forms.Button
+    Public WithEvents cmdUnos As System.Windows.Forms.Button
+    Public WithEvents cmdStampa As System.Windows.Forms.Button
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents KarticaKupcaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KarticaRobeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LagerListaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NovToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DopuniDokumentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IspraviDokumentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+End Class

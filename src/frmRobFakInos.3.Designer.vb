@@ -1,0 +1,57 @@
+Partial Class frmRobFakInos
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents T16 As System.Windows.Forms.TextBox
+    Public WithEvents T8 As System.Windows.Forms.TextBox
+    Public WithEvents T9 As System.Windows.Forms.TextBox
+    Public WithEvents lb6 As System.Windows.Forms.Label
+    Public WithEvents T10 As System.Windows.Forms.TextBox
+    Public WithEvents T11 As System.Windows.Forms.TextBox
+    Public WithEvents T12 As System.Windows.Forms.TextBox
+    Public WithEvents Label19 As System.Windows.Forms.Label
+    Public WithEvents _lbl_12 As System.Windows.Forms.Label
+    Public WithEvents lb14 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents T5 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_15 As System.Windows.Forms.Label
+    Public WithEvents _lbl_21 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Public WithEvents _lbl_18 As System.Windows.Forms.Label
+    Public WithEvents _lbl_16 As System.Windows.Forms.Label
+    Public WithEvents _lbl_17 As System.Windows.Forms.Label
+    Public WithEvents T4 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_22 As System.Windows.Forms.Label
+    Public WithEvents T6 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_11 As System.Windows.Forms.Label
+    Public WithEvents _lbl_10 As System.Windows.Forms.Label
+    Public WithEvents lb1 As System.Windows.Forms.Label
+    Public WithEvents _lbl_4 As System.Windows.Forms.Label
+    Public WithEvents T1 As System.Windows.Forms.TextBox
+    Public WithEvents T2 As System.Windows.Forms.TextBox
+    Public WithEvents T3 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_3 As System.Windows.Forms.Label
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents cmdUpisiZ As System.Windows.Forms.Button
+    Public WithEvents lb4 As System.Windows.Forms.Label
+    Public WithEvents lbSifraOtpreme1 As System.Windows.Forms.Label
+    Public WithEvents lbSifraOtpreme2 As System.Windows.Forms.Label
+    Friend WithEvents cmdUnos As System.Windows.Forms.Button
+    Public WithEvents lblHELP As System.Windows.Forms.Label
+    Friend WithEvents cmdBrisiDokumenat As System.Windows.Forms.Button
+    Friend WithEvents cmdBrisiK As System.Windows.Forms.Button
+    Friend WithEvents cmdIzrKolicine As System.Windows.Forms.Button
+    Public WithEvents cmdStampa As System.Windows.Forms.Button
+    Friend WithEvents T51 As System.Windows.Forms.TextBox
+    Friend WithEvents T50 As System.Windows.Forms.TextBox
+    Public WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Sifra As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Kolicina As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cena As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Rab As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Avans As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Neto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Bruto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Koleta As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

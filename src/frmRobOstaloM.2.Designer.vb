@@ -1,0 +1,48 @@
+Partial Public Class frmRobOstaloM
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label16 As System.Windows.Forms.Label
+    Public WithEvents Label15 As System.Windows.Forms.Label
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Zaglavlje As System.Windows.Forms.Label
+    Public WithEvents Line1 As System.Windows.Forms.Label
+    Public WithEvents T16 As System.Windows.Forms.TextBox
+    Public WithEvents T15 As System.Windows.Forms.TextBox
+    Public WithEvents T14 As System.Windows.Forms.TextBox
+    Public WithEvents T10 As System.Windows.Forms.TextBox
+    Public WithEvents T13 As System.Windows.Forms.TextBox
+    Public WithEvents T11 As System.Windows.Forms.TextBox
+    Public WithEvents T12 As System.Windows.Forms.TextBox
+    Public WithEvents L3 As System.Windows.Forms.Label
+    Public WithEvents L4 As System.Windows.Forms.Label
+    Public WithEvents T9 As System.Windows.Forms.TextBox
+    Public WithEvents lbl3 As System.Windows.Forms.Label
+    Public WithEvents _lbl_12 As System.Windows.Forms.Label
+    Public WithEvents LabelRK As System.Windows.Forms.Label
+    Public WithEvents T8 As System.Windows.Forms.TextBox
+    Public WithEvents lbl10 As System.Windows.Forms.Label
+    Public WithEvents lbl5 As System.Windows.Forms.Label
+    Public WithEvents lbl9 As System.Windows.Forms.Label
+    Public WithEvents T7 As System.Windows.Forms.TextBox
+    Public WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents _lbl_11 As System.Windows.Forms.Label
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents L2 As System.Windows.Forms.Label
+    Public WithEvents L5 As System.Windows.Forms.Label
+    Public WithEvents lbl1 As System.Windows.Forms.Label
+    Public WithEvents L1 As System.Windows.Forms.Label
+    Public WithEvents T2 As System.Windows.Forms.TextBox
+    Public WithEvents T1 As System.Windows.Forms.TextBox
+    Public WithEvents T0 As System.Windows.Forms.TextBox
+    Public WithEvents T6 As System.Windows.Forms.TextBox
+    Public WithEvents lbl0 As System.Windows.Forms.Label
+    Public WithEvents T5 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_0 As System.Windows.Forms.Label
+    Public WithEvents T4 As System.Windows.Forms.TextBox
+    Public WithEvents _lbl_3 As System.Windows.Forms.Label
+    Public WithEvents T3 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,42 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class frmRobStanjeKom
+
+    Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
+        Dim report As New rptRobStanjeKom
+        report.DataSourceConnections(0).SetConnection(putD, putD, False)
+        ' Quotes are doubled so the account stays one formula string. Val reads "12a" as 12 and
+        ' blank text as 0.
+        strUslov = "{RobStanjeKom.Firma}=" & vlngSIFRA_FIRME & " and {RobStanjeKom.Magacin}= " & Val(T1.Text) & "  and {RobStanjeKom.Konto}= '" & Replace(T2.Text, "'", "''") & "'"
+
+        ' Bez nule drops rows where debit equals credit and input equals output. The base
+        ' conditions are repeated here.
+        If RadioButton2.Checked = True Then strUslov = "{RobStanjeKom.Firma}=" & vlngSIFRA_FIRME & " and {RobStanjeKom.Magacin}= " & Val(T1.Text) & "  and {RobStanjeKom.Konto}= '" & Replace(T2.Text, "'", "''") & "' and ({RobStanjeKom.Dug} <> {RobStanjeKom.Pot} or {RobStanjeKom.Ulaz} <> {RobStanjeKom.Izlaz})"
+
+        report.RecordSelectionFormula = strUslov
+        CrystalReportViewer1.ReportSource = report
+        CrystalReportViewer1.DisplayGroupTree = False
+    End Sub
+
+    Private Sub cmdKraj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdKraj.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Runs on every activation, so both fields are reset from the shared values each time.
+    ''' </summary>
+    Private Sub frmRobStanjeKom_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        T1.Text = vlngSIFRA_RAC
+        T2.Text = Konto
+        cmdPrikazi.Focus()
+    End Sub
+
+    Private Sub frmRobStanjeKom_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        CloseMinForma(Me)
+        Me.Dispose()
+    End Sub
+
+    Private Sub ResizeMinMax(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        MinMaxForma(Me)
+    End Sub
+End Class
