@@ -3,7 +3,6 @@ Option Explicit On
 Imports System
 Imports CrystalDecisions.CrystalReports.Engine
 Imports System.IO.Ports
-Imports System.IO.File
 Imports System.IO
 Module Mobule1
     ''' <summary>

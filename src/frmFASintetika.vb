@@ -32,7 +32,7 @@ Public Class frmFASintetika
             ' sort. Otherwise the chosen sort option has no effect.
             sortField = report.DataDefinition.SortFields(3)
             ' Set the field and sort direction
-            If sortField.SortType = CrystalDecisions.Shared.SortFieldType.FieldSortType Then
+            If sortField.SortType = CrystalDecisions.Shared.SortFieldType.RecordSortField Then
                 sortField.Field = field
                 sortField.SortDirection = CrystalDecisions.Shared.SortDirection.AscendingOrder
                 ' Turnover sorts largest first. Name and code sort ascending.

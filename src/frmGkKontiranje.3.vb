@@ -99,10 +99,10 @@ Partial Public Class frmGkKontiranje
             DataGridView1.RowHeadersVisible = False
             DataGridView1.DataSource = myTable10
 
-            DataGridView1.Sort(DataGridView1.Columns(1), ComponentModel.ListSortDirection.Descending)
+            DataGridView1.Sort(DataGridView1.Columns(1), System.ComponentModel.ListSortDirection.Descending)
             ' The grid sorts by one column at a time, so the list ends up ordered by
             ' BrojDokumenta, newest number first.
-            DataGridView1.Sort(DataGridView1.Columns(0), ComponentModel.ListSortDirection.Descending)
+            DataGridView1.Sort(DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Descending)
             DataGridView1.AllowUserToAddRows = False
             Dim i As Integer = DataGridView1.RowCount
             If TipK = 0 Or TipK = 1 Or TipK = 6 Then

@@ -21,7 +21,7 @@ Partial Public Class frmGkSablon
         PosTxt = Me.T62  'Sablon tu dodaje 15 linija,ovde je odredjeno koje je poslednje polje..
         ' Returns focus to the remembered field: T0 at first, later the field where F2 or F8 was
         ' last pressed.
-        Me.vintIndexTB.Focus()
+        vintIndexTB.Focus()
     End Sub
 
     Private Sub T1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles T0.KeyDown, T1.KeyDown, T2.KeyDown, T3.KeyDown, _

@@ -2,7 +2,7 @@ Public Class frmGridF1
 
     Dim myTable1 As New DataTable
 
-    Dim BrojRedova As Integer
+    Protected BrojRedova As Integer
 
     Private Sub frmGridF1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -116,7 +116,7 @@ Public Class frmGridF1
 
     End Sub
 
-    Private Sub NaGrid()
+    Protected Overridable Sub NaGrid()
 
         Dim strPom As String
         Dim strNewString As String

@@ -174,7 +174,7 @@ Public Class frmKurs
     End Sub
     Private Sub T1_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles T1.KeyPress
         ' Backspace passes through. In T1 every other non-digit, including "[", is swallowed.
-        If CStr(e.KeyChar) = Chr(vbKeyBack) Then
+        If CStr(e.KeyChar) = Chr(Keys.Back) Then
         ElseIf CStr(e.KeyChar) = Chr(&H8) Then
             Exit Sub
         Else

@@ -208,7 +208,7 @@ Public Class frmMatPorez
 
         ' Backspace exits early so the digit filter on T1 does not block it. "[" is refused in
         ' every field.
-        If e.KeyChar = Chr(vbKeyBack) Then
+        If e.KeyChar = Chr(Keys.Back) Then
             Exit Sub
         ElseIf e.KeyChar = "[" Then
             e.KeyChar = Chr(0)

@@ -429,9 +429,9 @@ Partial Public Class frmROBKalM
        T23.MouseDoubleClick, T24.MouseDoubleClick, T1.MouseDoubleClick, T8.MouseDoubleClick
         ' The current field is saved before StojiNaTB changes. ImePolja is set here so TRAZI opens
         ' the right lookup list.
-        vintIndexTB = Me.StojiNaTB
+        vintIndexTB = StojiNaTB
         StojiNaTB = sender
-        ImePolja = Me.StojiNaTB.Name
+        ImePolja = StojiNaTB.Name
         TRAZI(e)
     End Sub
 

@@ -285,7 +285,7 @@ Partial Public Class frmRobFakUsluga
     Private Sub Parametri()
         Dim Tabela As New DataTable
         ' Single quotes in vTabela are doubled so the value stays inside the SQL string literal.
-        strSQL = "SELECT * FROM RobParametri WHERE Posao = '" & Replace(vTabela, "'", "''") & "'"
+        strSQL = "SELECT * FROM RobParametri WHERE Posao = '" & Strings.Replace(vTabela, "'", "''") & "'"
         CitajTabelu(Tabela, strSQL, " ")
         ' Defaults are copied only when the parameters query returns a row. Otherwise the fields
         ' keep their current text.

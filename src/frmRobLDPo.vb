@@ -69,7 +69,7 @@ Public Class frmRobLDPo
                                 Dim datum As Date
                                 datum = RedW("DatDokumenta")
                                 datum = datum.AddDays(1)
-                                T2.Text = Day(datum)
+                                T2.Text = DateAndTime.Day(datum)
                                 T3.Text = Month(datum)
                                 ' Only the last two digits of the year are kept, so the value fits
                                 ' T4's two-character limit.

@@ -7,7 +7,7 @@ Partial Public Class frmRobTros
     ''' Shared key handler for every listed text box; the field is chosen by the control's Name, so
     ''' renaming a box in the designer changes which branch it takes.
     ''' </summary>
-    Private Sub T1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles T23.KeyDown, T22.KeyDown, T33.KeyDown, T9.KeyDown, T30.KeyDown, T21.KeyDown, T29.KeyDown, T1.KeyDown, T20.KeyDown, T28.KeyDown, T8.KeyDown, T27.KeyDown, T19.KeyDown, T26.KeyDown, T25.KeyDown, T18.KeyDown, T24.KeyDown, T7.KeyDown, T17.KeyDown, T2.KeyDown, T16.KeyDown, T15.KeyDown
+    Private Sub T1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles T23.KeyDown, T22.KeyDown, T33.KeyDown, T9.KeyDown, T30.KeyDown, T21.KeyDown, T29.KeyDown, T1.KeyDown, T20.KeyDown, T28.KeyDown, T8.KeyDown, T27.KeyDown, T19.KeyDown, T26.KeyDown, T25.KeyDown, T18.KeyDown, T24.KeyDown, T7.KeyDown, T17.KeyDown, T2.KeyDown, T16.KeyDown, T15.KeyDown, T3.KeyDown, T4.KeyDown, T5.KeyDown, T6.KeyDown, T10.KeyDown, T11.KeyDown, T12.KeyDown, T13.KeyDown, T14.KeyDown, T31.KeyDown, T32.KeyDown
 
         StojiNaTB = sender
         ImePolja = StojiNaTB.Name

@@ -1,0 +1,30 @@
+Partial Public Class rptFirma1
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+    
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "rptFirma1.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+    
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return true
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+    
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "Brarimex.rptFirma1.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+End Class

@@ -1,0 +1,20 @@
+#!/usr/bin/env bash
+# Builds the program and its tests, runs them with the xunit console runner under Mono and Xvfb,
+# and ends with the line "N passed, N failed".
+set -e
+root=$(cd "$(dirname "$0")" && pwd)
+dotnet build "$root/tests/Brarimex.Tests/Brarimex.Tests.vbproj" -nologo -v q -clp:ErrorsOnly
+runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
+cd "$root/tests/Brarimex.Tests/bin/Debug/net48"
+log=$(mktemp)
+set +e
+MONO_IOMAP=all xvfb-run -a mono "$runner" Brarimex.Tests.dll -parallel none -noshadow -noappdomain "$@" | tee "$log"
+rc=${PIPESTATUS[0]}
+set -e
+line=$(grep -E "Total: [0-9]+" "$log" | tail -1)
+total=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/')
+failed=$(echo "$line" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
+errors=$(echo "$line" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
+skipped=$(echo "$line" | sed -E 's/.*Skipped: ([0-9]+).*/\1/')
+echo "$((total - failed - skipped)) passed, $((failed + errors)) failed"
+exit $rc

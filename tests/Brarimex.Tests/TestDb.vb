@@ -1,0 +1,79 @@
+Imports System.IO
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' A fresh year's database made from the shipped schema, opened on the program's shared connection
+''' the way the login opens it.
+''' </summary>
+Public Module TestDb
+    Public Const Godina As Integer = 2026
+    ''' <summary>Captions of the message boxes that the closer shut, in order.</summary>
+    Public ReadOnly Poruke As New List(Of String)
+    Private zatvarac As Timer
+
+    ''' <summary>
+    ''' Closes every message box the program shows (a test has no one to click OK), noting its
+    ''' caption in Poruke. Runs on the test thread's message loop, so it also works inside modal loops.
+    ''' </summary>
+    Public Sub ZatvarajPoruke()
+        Poruke.Clear()
+        If zatvarac IsNot Nothing Then Return
+        zatvarac = New Timer With {.Interval = 50}
+        AddHandler zatvarac.Tick, Sub(s, e)
+                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                          If f.GetType().Name = "MessageBoxForm" Then
+                                              Poruke.Add(f.Text)
+                                              f.Close()
+                                          End If
+                                      Next
+                                  End Sub
+        zatvarac.Start()
+    End Sub
+
+    ''' <summary>The project's root folder (the one holding src/).</summary>
+    Public Function Koren() As String
+        Dim d As New DirectoryInfo(Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location))
+        While d IsNot Nothing AndAlso Not File.Exists(Path.Combine(d.FullName, "src", "Baza", "EVRILIX.sql"))
+            d = d.Parent
+        End While
+        Return d.FullName
+    End Function
+
+    ''' <summary>Makes EVRILIX&lt;year&gt;.mdb from src/Baza/EVRILIX.sql in a new folder; returns its path.</summary>
+    Public Function NovaBaza() As String
+        Dim folder = Path.Combine(Path.GetTempPath(), "brarimex-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim baza = Path.Combine(folder, "EVRILIX" & Godina & ".mdb")
+        Dim psi As New ProcessStartInfo("sqlite3", """" & baza & """") With {.UseShellExecute = False, .RedirectStandardInput = True}
+        Using p = Process.Start(psi)
+            p.StandardInput.Write(File.ReadAllText(Path.Combine(Koren(), "src", "Baza", "EVRILIX.sql")))
+            p.StandardInput.Close()
+            p.WaitForExit()
+        End Using
+        Return baza
+    End Function
+
+    ''' <summary>Opens a fresh database on cnADONet1 through OtvoriBazu, as the login's year field does.</summary>
+    Public Sub Otvori()
+        ZatvarajPoruke()
+        If cnADONet1.State <> ConnectionState.Closed Then cnADONet1.Close()
+        putD = NovaBaza()
+        strDIR = Path.GetDirectoryName(putD)
+        OtvoriBazu()
+        Assert.True(UspesnoOtvorenaBaza)
+        vlngGODINA = Godina - 2000
+    End Sub
+
+    ''' <summary>A fresh database with firm 1 and its first object of kind <paramref name="tip"/> chosen, as after the login.</summary>
+    Public Sub Prijavi(Optional ByVal tip As Integer = 0)
+        Otvori()
+        Dim t As New DataTable
+        CitajTabelu(t, "SELECT * FROM MatFirma WHERE Sifra = 1", " ")
+        vlngSIFRA_FIRME = 1 : vlngSifarnik = RedW("Sifarnik") : vstrIME_FIRME = RedW("Naziv") : vstrPDV_FIRME = RedW("PDV")
+        CitajTabelu(t, "SELECT * FROM MatRac WHERE Firma = 1 AND Tip = " & tip & " ORDER BY Sifra", " ")
+        If frmForma Is Nothing Then frmForma = New Form
+        ObjekatMag(1, RedW("Sifra"))
+        Assert.Equal(1, Prijava)
+    End Sub
+End Module
