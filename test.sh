@@ -8,7 +8,7 @@ runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.
 cd "$root/tests/Brarimex.Tests/bin/Debug/net48"
 log=$(mktemp)
 set +e
-MONO_IOMAP=all xvfb-run -a mono "$runner" Brarimex.Tests.dll -parallel none -noshadow -noappdomain "$@" | tee "$log"
+MONO_IOMAP=all timeout ${BRARIMEX_TEST_TIMEOUT:-2400} xvfb-run -a mono "$runner" Brarimex.Tests.dll -parallel none -noshadow -noappdomain "$@" | tee "$log"
 rc=${PIPESTATUS[0]}
 set -e
 line=$(grep -E "Total: [0-9]+" "$log" | tail -1)

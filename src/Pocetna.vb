@@ -13,7 +13,7 @@ Public Class Pocetna
         NazivForme = Me
         strSQL = "SELECT datum, stopa, kb from Stope"
         CitajTabelu(myTable1, strSQL, " ")
-        BrojRedova = BrojRedova
+        BrojRedova = BrojRedovaW
         T3.Text = BrojRedova
 
         red1 = RedW
@@ -35,7 +35,7 @@ Public Class Pocetna
         strSQL = "SELECT * from GKKartica"
         myTable2.Clear()
         CitajTabelu(myTable2, strSQL, " ")
-        BrojRedova = BrojRedova
+        BrojRedova = BrojRedovaW
         T11.Text = BrojRedova
         DataGridView2.DataSource = myTable2
         ' SELECT * makes these indexes follow the column order of GKKartica. "#,##0.00" always
@@ -79,14 +79,14 @@ Public Class Pocetna
         ' Unlike the load query, this one reads no kb column.
         strSQL = "SELECT datum, stopa from Stope"
         CitajTabelu(myTable1, strSQL, " ")
-        BrojRedova = BrojRedova
+        BrojRedova = BrojRedovaW
         DataGridView1.DataSource = myTable1
     End Sub
 
     Private Sub UpisiGrid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpisiGrid.Click
         strSQL = "SELECT datum, stopa, kb from Stope"
         CitajTabelu(myTable1, strSQL, " ")
-        BrojRedova = BrojRedova
+        BrojRedova = BrojRedovaW
         red1 = RedW
         ' Val stops at the first character it can't parse and reads only a period as the decimal
         ' point: "12.5%" gives 12.5, "12,5" gives 12, "abc" gives 0.

@@ -46,10 +46,10 @@ Public Class frmFAPocStanje
 
         Godinica = Godina - 1
         ' The current-year connection must be closed before putD points at the previous year's
-        ' EVRILIX<year-1>.MDB and the database is reopened.
+        ' EVRILIX<year-1>.mdb and the database is reopened.
         cnADONet1.Close()
 
-        putDire = strDIR & "\EVRILIX" & Godinica & ".MDB"
+        putDire = strDIR & "\EVRILIX" & Godinica & ".mdb"
         putD = putDire
         If Not System.IO.File.Exists(putD) Then
             VB.MsgBox("Ne posotoji baza podataka za PRETHODNU godinu !", MsgBoxStyle.Information, "Obavestenje")
@@ -74,7 +74,7 @@ Public Class frmFAPocStanje
         ' last year's database.
         cnADONet1.Close()
 
-        putDire = strDIR & "\EVRILIX" & Godina & ".MDB"
+        putDire = strDIR & "\EVRILIX" & Godina & ".mdb"
         putD = putDire
         Call OtvoriBazu()
 

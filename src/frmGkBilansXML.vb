@@ -28,8 +28,9 @@ Public Class frmGkBilansXML
         Me.cmdKnjizenje.Enabled = False
         ' Files go to a ZR folder at the root of the drive holding strDIR.
         GdeJeBaza = System.IO.Path.GetPathRoot(strDIR)
-        ' Adds the trailing backslash before "ZR\" is appended.
-        If Mid(GdeJeBaza, Len(GdeJeBaza), 1) <> "\" Then
+        ' Adds the trailing backslash before "ZR\" is appended, unless the root already ends in a
+        ' separator ("/" under Mono).
+        If Mid(GdeJeBaza, Len(GdeJeBaza), 1) <> "\" And Mid(GdeJeBaza, Len(GdeJeBaza), 1) <> System.IO.Path.DirectorySeparatorChar Then
             GdeJeBaza = GdeJeBaza + "\"
         End If
 

@@ -46,7 +46,7 @@ Public Class frmKaolin
     ''' assigned before ShowDialog, because ShowDialog blocks until the dialog closes.
     ''' </summary>
     Sub mnuFaktura_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFaktura.Click
-        NazivForme = frmRobFak
+        NazivFormeGrid = frmRobFak
         NasForm = "F a k t u r e"
         vTabelaP = "RobFak"
         NazRep = "rptrobfak.rpt"
@@ -55,7 +55,7 @@ Public Class frmKaolin
     End Sub
 
     Private Sub mnuAvansniRacun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAvansniRac.Click
-        NazivForme = frmRobAvans
+        NazivFormeGrid = frmRobAvans
         NasForm = "A v a n s n i  r a c u n"
         vTabelaP = "RobAvans"
         NazRep = "rptrobavans.rpt"
@@ -64,7 +64,7 @@ Public Class frmKaolin
     End Sub
 
     Private Sub munPredRac_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPredRac.Click
-        NazivForme = frmRobPredRac
+        NazivFormeGrid = frmRobPredRac
         NasForm = "P r e d  r a c u n"
         vTabelaP = "RobPredRac"
         NazRep = "rptrobpredrac.rpt"
@@ -92,7 +92,7 @@ Public Class frmKaolin
     ''' Sets vTabelaP before the dialog opens, for the same reason.
     ''' </summary>
     Private Sub mnuKnjigaIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKnjigaIR.Click
-        vTabelaP = "RobPDVKiR"
+        vTabelaP = "RobPDVKir"
         frmMatSif.ShowDialog()
     End Sub
 

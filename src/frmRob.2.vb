@@ -152,7 +152,7 @@ Partial Public Class frmRob
         frmRobKepuU.ShowDialog()
     End Sub
 
-    Public Sub mnuUnosenjeKPO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub mnuUnosenjeKPO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUnosenjeKPO.Click
         frmRobKpoU.ShowDialog()
     End Sub
     Public Sub mnuPromObj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPromObj.Click

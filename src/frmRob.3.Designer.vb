@@ -17,6 +17,22 @@ Partial Class frmRob
     Friend WithEvents mnuNIVELACIJENAMALO As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPazarProd As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPazarKomision As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUnosenjeKPO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKnjigaPrihoda As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUnos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLista As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKnjigaPIR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuZiroRacun As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUnosZiroR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuListanjeZiroR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuObradaZiroR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKnjigaZiroR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLDPUMeni As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnosenjeLDPU As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPreuzimanje As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuObradaKom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStanjeKom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeklaracija As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMaterijal As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPrijemnice As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuTrebovanje As System.Windows.Forms.ToolStripMenuItem

@@ -132,13 +132,13 @@ Partial Public Class frmRob
 
     End Sub
 
-    Private Sub mnuUnos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuUnos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUnos.Click
 
         frmRobKnjigaP.ShowDialog()
 
     End Sub
 
-    Private Sub mnuLista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuLista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLista.Click
 
         vTabelaP = "RobKnjigaPR"
         frmRobKnjigaL.ShowDialog()
@@ -149,36 +149,40 @@ Partial Public Class frmRob
 
     End Sub
 
-    Private Sub mnuKnjigaPIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuKnjigaPIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKnjigaPIR.Click
+
+        ' frmRobKnjigaK prints the table named by vTabelaP.
+        vTabelaP = "RobKnjigaOPR"
+        frmRobKnjigaK.ShowDialog()
 
     End Sub
 
-    Private Sub mnuUnosZiroR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuUnosZiroR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUnosZiroR.Click
 
         frmRobZRU.ShowDialog()
 
     End Sub
 
-    Private Sub mnuListanjeZiroR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuListanjeZiroR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListanjeZiroR.Click
 
         vTabelaP = "RobZRU"
         frmRobKnjigaL.ShowDialog()
 
     End Sub
 
-    Private Sub mnuObradaZiroR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuObradaZiroR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuObradaZiroR.Click
 
         frmRobZRO.ShowDialog()
 
     End Sub
 
-    Private Sub mnuKnjigaZiroR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuKnjigaZiroR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKnjigaZiroR.Click
 
         frmRobZRK.ShowDialog()
 
     End Sub
 
-    Private Sub UnosenjeLDPU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UnosenjeLDPU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnosenjeLDPU.Click
 
         NazivFormeGrid = frmRobLDPU
         NasForm = "L D P U"
@@ -224,7 +228,7 @@ Partial Public Class frmRob
         frmGridDok.ShowDialog()
     End Sub
 
-    Private Sub mnuPreuzimanje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuPreuzimanje_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreuzimanje.Click
 
         frmRobLDPo.ShowDialog()
 

@@ -259,4 +259,16 @@ Partial Public Class frmRob
     Private Sub GenerisiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenerisiToolStripMenuItem.Click
         frmRobFakGenObr.ShowDialog()
     End Sub
+
+    Private Sub mnuObradaKom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuObradaKom.Click
+        frmRobObradaKom.ShowDialog()
+    End Sub
+
+    Private Sub mnuStanjeKom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStanjeKom.Click
+        frmRobStanjeKom.ShowDialog()
+    End Sub
+
+    Private Sub mnuDeklaracija_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDeklaracija.Click
+        frmRobDeklaracija.ShowDialog()
+    End Sub
 End Class

@@ -73,6 +73,22 @@ Partial Class frmRob
         Me.RealizacijaPoPutnikuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuRealizacijaPoPutnikuZbirno = New System.Windows.Forms.ToolStripMenuItem
         Me._mnuKepu_1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuUnosenjeKPO = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuKnjigaPrihoda = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuUnos = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuLista = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuKnjigaPIR = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuZiroRacun = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuUnosZiroR = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuListanjeZiroR = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuObradaZiroR = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuKnjigaZiroR = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuLDPUMeni = New System.Windows.Forms.ToolStripMenuItem
+        Me.UnosenjeLDPU = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPreuzimanje = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuObradaKom = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStanjeKom = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuDeklaracija = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuUnosenje = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuListanje = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuObradaKEPU = New System.Windows.Forms.ToolStripMenuItem
@@ -252,7 +268,7 @@ Partial Class frmRob
         '
         'mnuMaloprodaja
         '
-        Me.mnuMaloprodaja.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuKalm, Me.mnuNIVELACIJENAMALO, Me.mnuFaktura, Me.OstaloToolStripMenuItem, Me.mnuPazarProd, Me.mnuPazarKomision, Me.mnuKomision, Me.KreditiToolStripMenuItem, Me.mnuFakturaNeEvid, Me.OtpremnicaToolStripMenuItem})
+        Me.mnuMaloprodaja.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuKalm, Me.mnuNIVELACIJENAMALO, Me.mnuFaktura, Me.OstaloToolStripMenuItem, Me.mnuPazarProd, Me.mnuPazarKomision, Me.mnuKomision, Me.KreditiToolStripMenuItem, Me.mnuFakturaNeEvid, Me.OtpremnicaToolStripMenuItem, Me.mnuLDPUMeni})
         Me.mnuMaloprodaja.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.mnuMaloprodaja.Name = "mnuMaloprodaja"
         Me.mnuMaloprodaja.Size = New System.Drawing.Size(86, 52)
@@ -408,7 +424,7 @@ Partial Class frmRob
         '
         'mnuIzvestaji
         '
-        Me.mnuIzvestaji.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuObrada1, Me.mnuKartica, Me.mnuStanje, Me.mnuStanjeKonto, Me.mnuLagerLista2, Me.RealizacijaPoKupciIArtikluToolStripMenuItem, Me.NabavkaPoDobavljacuIArtikluToolStripMenuItem, Me.mnuSlaganjeSaSintetikom, Me.RekonstrukcijaLagerListeToolStripMenuItem, Me.AutomatskaNivelacijaToolStripMenuItem1, Me.KaloToolStripMenuItem, Me.PrenosGodineToolStripMenuItem, Me.mnuPrometPoGrupamaToolStripMenuItem, Me.mnuPrenetaRobaIzMagacina, Me.RazlikaLagraIStanjaToolStripMenuItem, Me.mnuUtrosciPoMTToolStripMenuItem, Me.UtrosciPoMestuTroskaToolStripMenuItem, Me.mnuOdjavaToolStripMenuItem, Me.RealizacijaPoPutnikuToolStripMenuItem, Me.mnuRealizacijaPoPutnikuZbirno})
+        Me.mnuIzvestaji.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuObrada1, Me.mnuObradaKom, Me.mnuKartica, Me.mnuStanje, Me.mnuStanjeKom, Me.mnuStanjeKonto, Me.mnuLagerLista2, Me.RealizacijaPoKupciIArtikluToolStripMenuItem, Me.NabavkaPoDobavljacuIArtikluToolStripMenuItem, Me.mnuSlaganjeSaSintetikom, Me.RekonstrukcijaLagerListeToolStripMenuItem, Me.AutomatskaNivelacijaToolStripMenuItem1, Me.KaloToolStripMenuItem, Me.PrenosGodineToolStripMenuItem, Me.mnuPrometPoGrupamaToolStripMenuItem, Me.mnuPrenetaRobaIzMagacina, Me.RazlikaLagraIStanjaToolStripMenuItem, Me.mnuUtrosciPoMTToolStripMenuItem, Me.UtrosciPoMestuTroskaToolStripMenuItem, Me.mnuOdjavaToolStripMenuItem, Me.RealizacijaPoPutnikuToolStripMenuItem, Me.mnuRealizacijaPoPutnikuZbirno, Me.mnuDeklaracija})
         Me.mnuIzvestaji.Name = "mnuIzvestaji"
         Me.mnuIzvestaji.Size = New System.Drawing.Size(60, 52)
         Me.mnuIzvestaji.Text = "Izvestaji"
@@ -539,7 +555,7 @@ Partial Class frmRob
         '
         '_mnuKepu_1
         '
-        Me._mnuKepu_1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUnosenje, Me.mnuListanje, Me.mnuObradaKEPU, Me.mnuKnjiga})
+        Me._mnuKepu_1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUnosenje, Me.mnuListanje, Me.mnuObradaKEPU, Me.mnuKnjiga, Me.mnuUnosenjeKPO, Me.mnuKnjigaPrihoda, Me.mnuZiroRacun})
         Me._mnuKepu_1.Name = "_mnuKepu_1"
         Me._mnuKepu_1.Size = New System.Drawing.Size(46, 52)
         Me._mnuKepu_1.Text = "Kepu"
@@ -567,6 +583,89 @@ Partial Class frmRob
         Me.mnuKnjiga.Name = "mnuKnjiga"
         Me.mnuKnjiga.Size = New System.Drawing.Size(176, 22)
         Me.mnuKnjiga.Text = "Knjiga"
+        '
+        'mnuUnosenjeKPO
+        '
+        Me.mnuUnosenjeKPO.Name = "mnuUnosenjeKPO"
+        Me.mnuUnosenjeKPO.Text = "Unosenje KPO"
+        '
+        'mnuKnjigaPrihoda
+        '
+        Me.mnuKnjigaPrihoda.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUnos, Me.mnuLista, Me.mnuKnjigaPIR})
+        Me.mnuKnjigaPrihoda.Name = "mnuKnjigaPrihoda"
+        Me.mnuKnjigaPrihoda.Text = "Knjiga prihoda"
+        '
+        'mnuUnos
+        '
+        Me.mnuUnos.Name = "mnuUnos"
+        Me.mnuUnos.Text = "Unosenje"
+        '
+        'mnuLista
+        '
+        Me.mnuLista.Name = "mnuLista"
+        Me.mnuLista.Text = "Listanje za kontrolu"
+        '
+        'mnuKnjigaPIR
+        '
+        Me.mnuKnjigaPIR.Name = "mnuKnjigaPIR"
+        Me.mnuKnjigaPIR.Text = "Knjiga"
+        '
+        'mnuZiroRacun
+        '
+        Me.mnuZiroRacun.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUnosZiroR, Me.mnuListanjeZiroR, Me.mnuObradaZiroR, Me.mnuKnjigaZiroR})
+        Me.mnuZiroRacun.Name = "mnuZiroRacun"
+        Me.mnuZiroRacun.Text = "Ziro racun"
+        '
+        'mnuUnosZiroR
+        '
+        Me.mnuUnosZiroR.Name = "mnuUnosZiroR"
+        Me.mnuUnosZiroR.Text = "Unosenje"
+        '
+        'mnuListanjeZiroR
+        '
+        Me.mnuListanjeZiroR.Name = "mnuListanjeZiroR"
+        Me.mnuListanjeZiroR.Text = "Listanje za kontrolu"
+        '
+        'mnuObradaZiroR
+        '
+        Me.mnuObradaZiroR.Name = "mnuObradaZiroR"
+        Me.mnuObradaZiroR.Text = "Obrada"
+        '
+        'mnuKnjigaZiroR
+        '
+        Me.mnuKnjigaZiroR.Name = "mnuKnjigaZiroR"
+        Me.mnuKnjigaZiroR.Text = "Knjiga"
+        '
+        'mnuLDPUMeni
+        '
+        Me.mnuLDPUMeni.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UnosenjeLDPU, Me.mnuPreuzimanje})
+        Me.mnuLDPUMeni.Name = "mnuLDPUMeni"
+        Me.mnuLDPUMeni.Text = "LDPU"
+        '
+        'UnosenjeLDPU
+        '
+        Me.UnosenjeLDPU.Name = "UnosenjeLDPU"
+        Me.UnosenjeLDPU.Text = "Unosenje"
+        '
+        'mnuPreuzimanje
+        '
+        Me.mnuPreuzimanje.Name = "mnuPreuzimanje"
+        Me.mnuPreuzimanje.Text = "Preuzimanje u novi datum"
+        '
+        'mnuObradaKom
+        '
+        Me.mnuObradaKom.Name = "mnuObradaKom"
+        Me.mnuObradaKom.Text = "OBRADA komision"
+        '
+        'mnuStanjeKom
+        '
+        Me.mnuStanjeKom.Name = "mnuStanjeKom"
+        Me.mnuStanjeKom.Text = "Stanje komision"
+        '
+        'mnuDeklaracija
+        '
+        Me.mnuDeklaracija.Name = "mnuDeklaracija"
+        Me.mnuDeklaracija.Text = "Deklaracije"
         '
         'mnuPDV
         '

@@ -62,6 +62,8 @@ Public Class frmRobObrada
     ''' </summary>
     Private Sub cmdObradi_Click(ByVal Sender As Object, ByVal e As System.EventArgs) Handles cmdObradi.Click
         Dim FakPot As String = "VpVrednost"
+        Const Ista As String = "K.Firma = RobStanje.Firma AND K.Magacin = RobStanje.Magacin AND K.Konto = RobStanje.Konto AND K.SifArtikla = RobStanje.SifArtikla"
+        Const Cenovni As String = "K.Cena <> 0 AND K.Ulaz >= 0 AND K.Izlaz = 0"
         DatKal1 = T2.Text & "/" & T1.Text & "/" & T3.Text
         If Not IsDate(DatKal1) Then T1.Focus() : Exit Sub
         cmdObradi.Enabled = False
@@ -90,17 +92,21 @@ Public Class frmRobObrada
         'OSTALO, NIVELACIJE I PRENOSI IZMEDJU OBJEKATA
         Kartica("RobOst", "Magacin", "Konto", "SifKomitenta", "Ulaz", "Izlaz", "Cena", "Dug", "Pot", "")
         Kartica("RobOstM", "Magacin", "Konto", "SifKomitenta", "Ulaz", "Izlaz", "Cena", "Dug", "Pot", "")
-        Kartica("RobNive", "Magacin", "Konto", "0", "0", "0", "0", "Razlika", "0", "")
-        Kartica("RobNiveM", "Magacin", "Konto", "0", "0", "0", "0", "Razlika", "0", "")
+        Kartica("RobNive", "Magacin", "Konto", "0", "0", "0", "VpCenaN", "Razlika", "0", "")
+        Kartica("RobNiveM", "Magacin", "Konto", "0", "0", "0", "VpCenaN", "Razlika", "0", "")
         Kartica("RobMedj", "Magacin", "Konto", "0", "-Kolicina", "0", "VpCena", "-VpVrednost", "0", "")
         Kartica("RobMedj", "MagacinU", "KontoU", "0", "Kolicina", "0", "VpCena", "VpVrednost", "0", "")
         Kartica("RobIRac", "Magacin", "Konto", "0", "-Kolicina", "0", "VpCena", "-VpVrednost", "0", "")
         Kartica("RobIRac", "Prodavnica", "KontoP", "0", "Kolicina", "0", "MpCena", "VpVrednost", "0", "")
         ProgressBar1.Value = 80
-        Izvrsi("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, NabCena) " & _
-            "SELECT Firma, Magacin, Konto, SifArtikla, Sifarnik, SUM(Ulaz), SUM(Izlaz), SUM(Duguje), SUM(Potrazuje), 0 " & _
+        Izvrsi("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, NabCena, Cena, MarzaVeliko) " & _
+            "SELECT Firma, Magacin, Konto, SifArtikla, Sifarnik, SUM(Ulaz), SUM(Izlaz), SUM(Duguje), SUM(Potrazuje), 0, 0, 0 " & _
             "FROM RobKartica WHERE Firma = ? GROUP BY Firma, Magacin, Konto, SifArtikla, Sifarnik", False)
         Izvrsi("UPDATE RobStanje SET NabCena = (Dug - Pot) / (Ulaz - Izlaz) WHERE Firma = ? AND Ulaz - Izlaz > 0", False)
+        'Cena i datum poslednjeg dokumenta koji je odredio cenu (prijem, nivelacija)
+        Izvrsi("UPDATE RobStanje SET DatVeliko = (SELECT MAX(K.DatDokumenta) FROM RobKartica AS K WHERE " & Ista & " AND " & Cenovni & ") WHERE Firma = ?", False)
+        Izvrsi("UPDATE RobStanje SET Cena = (SELECT MAX(K.Cena) FROM RobKartica AS K WHERE " & Ista & " AND " & Cenovni & _
+            " AND K.DatDokumenta = RobStanje.DatVeliko) WHERE Firma = ? AND DatVeliko IS NOT NULL", False)
         ProgressBar1.Value = 100
         Me.Text = "OBRADA JE ZAVRSENA!"
         ListBox1.Items.Add("*** KRAJ ***")

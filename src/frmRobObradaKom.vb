@@ -123,7 +123,7 @@ Public Class frmRobObradaKom
         vstrSQLSel = "INSERT INTO RobStanjeKom(Firma, Magacin, Konto, SifKomitenta, SifArtikla, " & _
             " Ulaz, Izlaz, " & _
             " Dug, Pot, Sifarnik, Od, Do) SELECT " & _
-            "Firma, Magacin, Konto, SifArtikla, SifKomitenta, sum(Ulaz) AS U, sum(Izlaz) AS I, " & _
+            "Firma, Magacin, Konto, SifKomitenta, SifArtikla, sum(Ulaz) AS U, sum(Izlaz) AS I, " & _
             " sum(Duguje) AS D, sum(Potrazuje) AS P, " & _
             "Sifarnik, Od, Do FROM RobKarticaKom WHERE Firma = " & vlngSIFRA_FIRME & " GROUP BY " & _
             " Firma, Magacin, Konto, SifKomitenta, SifArtikla, Sifarnik, Od, Do"

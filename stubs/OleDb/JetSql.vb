@@ -232,9 +232,11 @@ Namespace Global.System.Data.OleDb
         ''' <summary>
         ''' Jet SQL into SQLite SQL. Each parameter becomes @p1, @p2...: the n-th ? is @pn; a name
         ''' declared in a leading PARAMETERS clause, or else a name in imena (the names given to
-        ''' the command's parameters), is @p and its position there.
+        ''' the command's parameters), is @p and its position there. A table of another file,
+        ''' "T IN 'file'", becomes jet_inN.T, the file going to spoljne (attached as jet_inN).
         ''' </summary>
-        Friend Shared Function Prevedi(ByVal sql As String, ByVal imena As IList(Of String)) As String
+        Friend Shared Function Prevedi(ByVal sql As String, ByVal imena As IList(Of String), Optional ByVal spoljne As List(Of String) = Nothing,
+                                       Optional ByVal kolone As Func(Of String, IList(Of String)) = Nothing) As String
             Dim t As List(Of Token) = Razbij(sql)
             Dim p As Integer = Sledeci(t, -1)
             Dim deklarisano As Boolean = p >= 0 AndAlso t(p).Je("PARAMETERS")
@@ -252,6 +254,7 @@ Namespace Global.System.Data.OleDb
                 t.RemoveRange(0, kraj + 1)
             End If
             While t.Count > 0 AndAlso t(0).V = Vrsta.Razmak : t.RemoveAt(0) : End While
+            While t.Count > 0 AndAlso (t(t.Count - 1).V = Vrsta.Razmak OrElse t(t.Count - 1).T = ";") : t.RemoveAt(t.Count - 1) : End While
 
             If Not deklarisano AndAlso t.Exists(Function(x) x.T = "?") Then imena = Nothing
             Dim upitnik As Integer = 0
@@ -273,6 +276,13 @@ Namespace Global.System.Data.OleDb
                 ElseIf (tk.Je("LEFT") OrElse tk.Je("RIGHT")) AndAlso Sledeci(t, k) > 0 AndAlso t(Sledeci(t, k)).T = "(" Then
                     ' LEFT( and RIGHT( are Jet string functions; in SQLite LEFT is only a join word.
                     tk.T = "Jet" & tk.T
+                ElseIf tk.Je("IN") AndAlso spoljne IsNot Nothing AndAlso Sledeci(t, k) > 0 AndAlso t(Sledeci(t, k)).V = Vrsta.Tekst Then
+                    Dim fajl As Token = t(Sledeci(t, k))
+                    Dim ime As Integer = k - 1
+                    While ime > 0 AndAlso t(ime).V = Vrsta.Razmak : ime -= 1 : End While
+                    spoljne.Add(fajl.T.Substring(1, fajl.T.Length - 2).Replace("''", "'"))
+                    t(ime).T = "jet_in" & spoljne.Count & "." & t(ime).T
+                    tk.T = "" : fajl.T = ""
                 ElseIf tk.V = Vrsta.Broj AndAlso UGrupi(t, k) Then
                     ' Jet groups by a constant as by nothing; SQLite would take it as a column number.
                     tk.T = "'" & tk.T & "'"
@@ -281,7 +291,7 @@ Namespace Global.System.Data.OleDb
 
             p = Sledeci(t, -1)
             If p >= 0 AndAlso t(p).Je("INSERT") Then
-                DodajKolone(t)
+                DodajKolone(t, kolone)
             ElseIf p >= 0 AndAlso t(p).Je("DELETE") Then
                 ' DELETE * FROM T and DELETE T.* FROM T -> DELETE FROM T
                 Dim f As Integer = t.FindIndex(Function(x) x.Je("FROM"))
@@ -316,9 +326,10 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' INSERT INTO T SELECT a, x AS b ... FROM: Jet puts each column into T's column of the same
-        ''' name, SQLite by position; the names become T's column list.
+        ''' name, SQLite by position; the names (for SELECT * FROM S, S's columns as kolone gives
+        ''' them) become T's column list.
         ''' </summary>
-        Private Shared Sub DodajKolone(ByVal t As List(Of Token))
+        Private Shared Sub DodajKolone(ByVal t As List(Of Token), ByVal kolone As Func(Of String, IList(Of String)))
             Dim s As Integer = Sledeci(t, Sledeci(t, Sledeci(t, 0)))
             If s < 0 OrElse Not t(s).Je("SELECT") Then Return
             Dim od As Integer = Sledeci(t, s)
@@ -326,6 +337,15 @@ Namespace Global.System.Data.OleDb
             Dim iz As List(Of Integer) = NaVrhu(t, "FROM")
             If od < 0 OrElse iz.Count = 0 Then Return
             Dim lista As List(Of Token) = t.GetRange(od, iz(0) - od)
+            Dim izvor As Integer = Sledeci(t, iz(0))
+            Dim posle As Integer = If(izvor > 0, Sledeci(t, izvor), -1)
+            If Spoji(lista, 0, lista.Count) = "*" Then
+                If kolone Is Nothing OrElse izvor < 0 OrElse (t(izvor).V <> Vrsta.Rec AndAlso t(izvor).V <> Vrsta.Ime) OrElse
+                   (posle >= 0 AndAlso Not (t(posle).Je("WHERE") OrElse t(posle).Je("ORDER") OrElse t(posle).Je("GROUP"))) Then Return
+                Dim sve As IList(Of String) = kolone(t(izvor).T.Trim("["c, "]"c))
+                If sve.Count > 0 Then t.Insert(s, New Token(Vrsta.Znak, "([" & String.Join("], [", sve) & "]) "))
+                Return
+            End If
             Dim zarezi As List(Of Integer) = NaVrhu(lista, ",")
             zarezi.Add(lista.Count)
             Dim imena As New List(Of String)
@@ -383,6 +403,7 @@ Namespace Global.System.Data.OleDb
 
             ' SET A.x = ..., [A].[y] = ... -> SET x = ..., [y] = ...
             Dim dodele As New List(Of String)
+            Dim kvalifikator As String = Nothing
             Dim skup As List(Of Token) = t.GetRange(s + 1, w - s - 1)
             Dim zarezi As List(Of Integer) = NaVrhu(skup, ",")
             zarezi.Add(skup.Count)
@@ -390,9 +411,23 @@ Namespace Global.System.Data.OleDb
             For Each z As Integer In zarezi
                 Dim a As Integer = Sledeci(skup, od - 1)
                 If a >= 0 AndAlso a < z AndAlso (skup(a).V = Vrsta.Rec OrElse skup(a).V = Vrsta.Ime) AndAlso
-                   a + 1 < z AndAlso skup(a + 1).T = "." Then a += 2
+                   a + 1 < z AndAlso skup(a + 1).T = "." Then
+                    If kvalifikator Is Nothing Then kvalifikator = skup(a).T.Trim("["c, "]"c)
+                    a += 2
+                End If
                 dodele.Add(Spoji(skup, If(a >= 0 AndAlso a < z, a, od), z))
                 od = z + 1
+            Next
+
+            ' Jet updates the table that the SET names, which need not be the first one.
+            For n As Integer = 0 To ostale.Count - 1
+                Dim reci As String() = ostale(n).Split(" "c)
+                If kvalifikator IsNot Nothing AndAlso reci(reci.Length - 1).Trim("["c, "]"c).Equals(kvalifikator, StringComparison.OrdinalIgnoreCase) Then
+                    Dim prvi As String = cilj
+                    cilj = ostale(n)
+                    ostale(n) = prvi
+                    Exit For
+                End If
             Next
 
             Dim sql As String = "UPDATE " & cilj & " SET " & String.Join(", ", dodele)

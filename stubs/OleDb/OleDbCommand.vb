@@ -12,6 +12,7 @@ Namespace Global.System.Data.OleDb
 
         Private _connection As OleDbConnection
         Private ReadOnly _parameters As New OleDbParameterCollection()
+        Private _prikljuceno As Integer
 
         Public Sub New()
         End Sub
@@ -77,9 +78,7 @@ Namespace Global.System.Data.OleDb
             If _connection Is Nothing Then Throw New InvalidOperationException("ExecuteReader: Connection property has not been initialized.")
             Dim baza As SqliteConnection = _connection.Otvorena()
             Dim sql As String = CommandText
-            If CommandType = CommandType.TableDirect Then
-                sql = "SELECT * FROM [" & sql.Trim().Trim("["c, "]"c) & "]"
-            ElseIf Text.RegularExpressions.Regex.IsMatch(sql, "^\s*(\w+|\[[^\]]+\])\s*;?\s*$") Then
+            If Text.RegularExpressions.Regex.IsMatch(sql, "^\s*(\w+|\[[^\]]+\])\s*;?\s*$") Then
                 ' a saved query's name, whatever CommandType says (the program leaves
                 ' StoredProcedure set on its shared command before plain SQL too)
                 sql = _connection.SacuvaniUpit(sql)
@@ -88,22 +87,47 @@ Namespace Global.System.Data.OleDb
             For Each p As OleDbParameter In _parameters
                 imena.Add(p.ParameterName)
             Next
+            Dim spoljne As New List(Of String)
             Dim cmd As SqliteCommand = baza.CreateCommand()
-            cmd.CommandText = JetSql.Prevedi(sql, imena)
+            cmd.CommandText = JetSql.Prevedi(sql, imena, spoljne, AddressOf _connection.Kolone)
+            _prikljuceno = 0
+            For Each fajl As String In spoljne
+                ' the other file named by "IN 'file'", for this command only
+                Dim put As String = OleDbConnection.Fajl("Data Source=" & fajl)
+                If Not IO.File.Exists(put) Then Throw New OleDbException("Could not find file '" & fajl & "'.", -535037517)
+                Using a As SqliteCommand = baza.CreateCommand()
+                    a.CommandText = "ATTACH DATABASE @f AS jet_in" & (_prikljuceno + 1)
+                    a.Parameters.AddWithValue("@f", put)
+                    a.ExecuteNonQuery()
+                End Using
+                _prikljuceno += 1
+            Next
             For k As Integer = 0 To _parameters.Count - 1
                 cmd.Parameters.AddWithValue("@p" & (k + 1), JetSql.USqlite(_parameters(k)))
             Next
             Return cmd
         End Function
 
+        Friend Sub Odvoji()
+            For n As Integer = 1 To _prikljuceno
+                Using d As SqliteCommand = _connection.Otvorena().CreateCommand()
+                    d.CommandText = "DETACH DATABASE jet_in" & n
+                    d.ExecuteNonQuery()
+                End Using
+            Next
+            _prikljuceno = 0
+        End Sub
+
         Public Overrides Function ExecuteNonQuery() As Integer
-            Using cmd As SqliteCommand = ZaSqlite()
-                Try
+            Try
+                Using cmd As SqliteCommand = ZaSqlite()
                     Return cmd.ExecuteNonQuery()
-                Catch ex As SqliteException
-                    Throw New OleDbException(ex)
-                End Try
-            End Using
+                End Using
+            Catch ex As SqliteException
+                Throw New OleDbException(ex)
+            Finally
+                Odvoji()
+            End Try
         End Function
 
         Public Overrides Function ExecuteScalar() As Object

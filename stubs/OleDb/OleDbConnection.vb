@@ -145,6 +145,19 @@ Namespace Global.System.Data.OleDb
             Return tabela
         End Function
 
+        ''' <summary>The column names of a table or view, in order; none when there is no such.</summary>
+        Friend Function Kolone(ByVal tabela As String) As IList(Of String)
+            Dim imena As New List(Of String)
+            Using cmd As SqliteCommand = Otvorena().CreateCommand()
+                cmd.CommandText = "SELECT name FROM pragma_table_info(@t)"
+                cmd.Parameters.AddWithValue("@t", tabela)
+                Using r As SqliteDataReader = cmd.ExecuteReader()
+                    While r.Read() : imena.Add(r.GetString(0)) : End While
+                End Using
+            End Using
+            Return imena
+        End Function
+
         ''' <summary>
         ''' The SQL of a saved query run by name: its row in JetQueries, else the table or view of
         ''' that name.

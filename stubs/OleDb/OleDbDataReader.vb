@@ -20,8 +20,8 @@ Namespace Global.System.Data.OleDb
 
         Friend Sub New(ByVal komanda As OleDbCommand, ByVal behavior As CommandBehavior)
             _sema = NovaSema()
-            Using cmd As SqliteCommand = komanda.ZaSqlite()
-                Try
+            Try
+                Using cmd As SqliteCommand = komanda.ZaSqlite()
                     Using r As SqliteDataReader = cmd.ExecuteReader()
                         Dim n As Integer = r.FieldCount
                         Dim izvor As DataTable = If(n > 0, r.GetSchemaTable(), Nothing)
@@ -44,10 +44,12 @@ Namespace Global.System.Data.OleDb
                         Next
                         _promenjeno = r.RecordsAffected
                     End Using
-                Catch ex As SqliteException
-                    Throw New OleDbException(ex)
-                End Try
-            End Using
+                End Using
+            Catch ex As SqliteException
+                Throw New OleDbException(ex)
+            Finally
+                komanda.Odvoji()
+            End Try
         End Sub
 
         Private Shared Function NovaSema() As DataTable

@@ -76,4 +76,35 @@ Public Module TestDb
         ObjekatMag(1, RedW("Sifra"))
         Assert.Equal(1, Prijava)
     End Sub
+    ''' <summary>Runs a statement on the program's connection, values as "?" parameters in order.</summary>
+    Public Function Upis(ByVal sql As String, ByVal ParamArray vrednosti() As Object) As Integer
+        Dim cmd = cnADONet1.CreateCommand()
+        cmd.CommandText = sql
+        For Each v In vrednosti
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        Return cmd.ExecuteNonQuery()
+    End Function
+
+    ''' <summary>The rows of a query, values as "?" parameters in order.</summary>
+    Public Function Redovi(ByVal sql As String, ByVal ParamArray vrednosti() As Object) As DataTable
+        Dim t As New DataTable
+        CitajTabeluP(t, sql, vrednosti)
+        Return t
+    End Function
+
+    ''' <summary>Shows the form and activates it, as clicking it would (Xvfb has no window manager to do that).</summary>
+    Public Function Prikazi(Of T As Form)(ByVal f As T) As T
+        f.Show()
+        f.GetType().GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {EventArgs.Empty})
+        Return f
+    End Function
+
+    ''' <summary>Types the text into the box and presses the key there, through the form's own KeyDown handler.</summary>
+    Public Sub Taster(ByVal forma As Form, ByVal handler As String, ByVal polje As TextBox, ByVal tekst As String, Optional ByVal taster As Keys = Keys.Enter)
+        polje.Enabled = True
+        polje.Text = tekst
+        StojiNaTB = polje
+        forma.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(forma, New Object() {polje, New KeyEventArgs(taster)})
+    End Sub
 End Module
