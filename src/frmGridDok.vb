@@ -15,7 +15,9 @@ Public Class frmGridDok
         ' because InStr returns a nonzero position for any match.
         If InStr(Pravo, vTabelaP) Then
             MessageBox.Show("Nemate licencu za ovaj program ", "PRAVA KORISCENJA", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Me.Close()
+            ' Closed from the dialog's own loop: under Mono a Close inside Load runs FormClosed (and
+            ' its Dispose) before ShowDialog has started that loop.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
             Exit Sub
         End If
 

@@ -190,6 +190,7 @@ Public Class frmRobFakGenObr
                 .Item("Proknjizen") = False
 
             End With
+            PaziMag = vlngSIFRA_RAC : PaziKonto = Redc("Konto")
             NapuniCenu()
 
             IzmenaLagera("+")
