@@ -7,7 +7,7 @@ exe="$root/src/bin/Debug/net48/Brarimex.exe"
 [ -f "$exe" ] || dotnet build "$root/src/Brarimex.vbproj" -nologo -v q
 year=${YEAR:-$(date +%Y)}
 mkdir -p "$root/data"
-[ -f "$root/data/EVRILIX$year.mdb" ] || sqlite3 "$root/data/EVRILIX$year.mdb" < "$root/src/Baza/EVRILIX.sql"
+[ -f "$root/data/EVRILIX$year.mdb" ] || cat "$root/src/Baza/EVRILIX.sql" "$root"/src/Baza/[Uu]piti*.sql | sqlite3 "$root/data/EVRILIX$year.mdb"
 cd "$root/data"
 echo "$root/data" > EVRILIX2005.TXT
 export MONO_IOMAP=all

@@ -470,7 +470,8 @@ Partial Public Class frmGkKontiranje
 
 
     Private Sub RobAvansUsluga()
-
+        KontirajDokumente("RobAvansUsluga", "SifKomitenta", "MIN(BrojDokDrugi)", "DatumValute", "SUM(BrutoVrednost)", _
+            "SUM(NetoVrednost)", "SUM(Por1Iznos + Por2Iznos + Por3Iznos)", "0", "0", "0", "SUM(NetoVrednost)")
     End Sub
 
 

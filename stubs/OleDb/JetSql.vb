@@ -184,8 +184,14 @@ Namespace Global.System.Data.OleDb
                     While j < sql.Length AndAlso (Char.IsLetterOrDigit(sql(j)) OrElse sql(j) = "_"c) : j += 1 : End While
                     lista.Add(New Token(Vrsta.Rec, sql.Substring(i, j - i)))
                 ElseIf Char.IsDigit(c) Then
-                    While j < sql.Length AndAlso (Char.IsDigit(sql(j)) OrElse sql(j) = "."c) : j += 1 : End While
+                    While j < sql.Length AndAlso (Char.IsDigit(sql(j)) OrElse sql(j) = "."c OrElse
+                          (Char.ToUpperInvariant(sql(j)) = "E"c AndAlso j + 1 < sql.Length AndAlso (Char.IsDigit(sql(j + 1)) OrElse
+                           ((sql(j + 1) = "-"c OrElse sql(j + 1) = "+"c) AndAlso j + 2 < sql.Length AndAlso Char.IsDigit(sql(j + 2))))))
+                        j += If(Char.ToUpperInvariant(sql(j)) = "E"c AndAlso Not Char.IsDigit(sql(j + 1)), 2, 1)
+                    End While
                     lista.Add(New Token(Vrsta.Broj, sql.Substring(i, j - i)))
+                    ' Jet reads "1AND" as 1 AND; SQLite needs the space.
+                    If j < sql.Length AndAlso (Char.IsLetter(sql(j)) OrElse sql(j) = "_"c) Then lista.Add(New Token(Vrsta.Razmak, " "))
                 ElseIf Char.IsWhiteSpace(c) Then
                     While j < sql.Length AndAlso Char.IsWhiteSpace(sql(j)) : j += 1 : End While
                     lista.Add(New Token(Vrsta.Razmak, " "))

@@ -47,9 +47,15 @@ Public Class RobnoTests
     ''' <summary>Runs a menu's handler, whose modal forms the queued actions drive; fails on what they threw or left undone.</summary>
     Private Shared Sub Pokreni(ByVal meni As Action)
         Greska = Nothing
-        meni()
+        Dim neotvorene As New List(Of String)
+        Try
+            meni()
+        Finally
+            neotvorene.AddRange(Cekaju.Select(Function(k) k.Key))
+            Cekaju.Clear()
+        End Try
         If Greska IsNot Nothing Then Throw New Exception(Greska.ToString(), Greska)
-        Assert.Empty(Cekaju)
+        Assert.Empty(neotvorene)
     End Sub
 
     Private Shared Sub Pozovi(ByVal f As Object, ByVal metod As String)
@@ -83,9 +89,8 @@ Public Class RobnoTests
         Next
     End Sub
 
-    Private Shared Function Lager(ByVal artikal As String, Optional ByVal konto As String = "1320") As DataRow
-        Dim t = TestDb.Redovi("SELECT * FROM RobCene WHERE Firma = ? AND Magacin = ? AND Konto = ? AND SifArtikla = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC, konto, artikal)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0))
+    Private Shared Function Lager(ByVal artikal As String) As DataRow
+        Return TestDb.Redovi("SELECT * FROM RobCene WHERE Firma = ? AND Magacin = ? AND Konto = '1320' AND SifArtikla = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC, artikal).Rows(0)
     End Function
 
     ''' <summary>Wholesale costing header: supplier 1, invoice F-1 of 500, account 1320.</summary>
@@ -362,11 +367,11 @@ Public Class RobnoTests
     End Sub
 
     ''' <summary>Opens a report form from the ROBNO menu, runs its show button and hands back the report in its viewer.</summary>
-    Private Shared Function Izvestaj(ByVal meni As String, ByVal forma As String, Optional ByVal priprema As Action(Of Form) = Nothing, Optional ByVal dugme As String = "cmdPrikazi_Click") As CrystalDecisions.CrystalReports.Engine.ReportDocument
+    Private Shared Function Izvestaj(ByVal meni As String, ByVal forma As String, Optional ByVal priprema As Action(Of Form) = Nothing) As CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Kad(forma, Sub(f)
                        If priprema IsNot Nothing Then priprema(f)
-                       Pozovi(f, dugme)
+                       Pozovi(f, "cmdPrikazi_Click")
                        rpt = CType(Polje(f, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
                        f.Close()
                    End Sub)
@@ -719,5 +724,26 @@ Public Class RobnoTests
         Assert.Equal(1, lista.Rows.Count)
         Assert.Equal(4, CInt(lista.Rows(0)(0)))
         Assert.Equal(klasa, rpt.GetType().Name)
+    End Sub
+
+    ''' <summary>The list's ledger layouts from FINANSIJSKO: TipK 2 (difference, unbalanced voucher red), 3 (by date), 7 (cash desk), 8 (set-offs).</summary>
+    <Theory>
+    <InlineData("mnuGkNalog_Click", "INSERT INTO GkNalog (Firma, Vd, Nalog, RB, Konto, DatumNal, Dug, Pot) VALUES (1, 1, 7, 1, '2040', ?, 150, 0)", True)>
+    <InlineData("mnuFANalogDatum_Click", "INSERT INTO GkAnalitika (Firma, Vd, Nalog, RB, Konto, DatumNal, Dug, Pot) VALUES (1, 1, 7, 1, '2040', ?, 150, 150)", False)>
+    <InlineData("mnuBlagajna_Click", "INSERT INTO GkBlagajna (Firma, BrojDokumenta, RB, DatDokumenta, Sifra, NaplataIsplata, Dug) VALUES (1, 7, 1, ?, 1, 1, 150)", False)>
+    <InlineData("mnuKompenzacija_Click", "INSERT INTO Kompenzacija (Firma, BrojKomitenta, SifraKomitenta, RB, DatDokumenta, Dug) VALUES (1, 7, 1, 1, ?, 150)", False)>
+    Public Sub ListaNalogaIzFinansijskog(ByVal meni As String, ByVal upis As String, ByVal crven As Boolean)
+        Sifarnici()
+        TestDb.Upis(upis, New Date(2026, 2, 1))
+        Dim grid As DataGridView = Nothing, boja As Color
+        Kad("frmGridDok", Sub(g)
+                              grid = Polje(g, "DataGridView1")
+                              boja = grid.Rows(0).DefaultCellStyle.BackColor
+                              g.Close()
+                          End Sub)
+        Dim m As New frmFin
+        Pokreni(Sub() Pozovi(m, meni))
+        Assert.Equal(1, CType(grid.DataSource, DataTable).Rows.Count)
+        Assert.Equal(crven, boja = Color.Red)
     End Sub
 End Class

@@ -40,14 +40,22 @@ Public Module TestDb
         Return d.FullName
     End Function
 
-    ''' <summary>Makes EVRILIX&lt;year&gt;.mdb from src/Baza/EVRILIX.sql in a new folder; returns its path.</summary>
+    ''' <summary>The schema, then the saved queries (src/Baza/Upiti*.sql), in the order the start command reads them.</summary>
+    Public Function SkriptBaze() As String()
+        Dim baza = Path.Combine(Koren(), "src", "Baza")
+        Return {Path.Combine(baza, "EVRILIX.sql")}.Concat(Directory.GetFiles(baza, "*.sql").Where(Function(f) Path.GetFileName(f).ToLower().StartsWith("upiti")).OrderBy(Function(f) f)).ToArray()
+    End Function
+
+    ''' <summary>Makes EVRILIX&lt;year&gt;.mdb from the schema and the saved queries in a new folder; returns its path.</summary>
     Public Function NovaBaza() As String
         Dim folder = Path.Combine(Path.GetTempPath(), "brarimex-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Dim baza = Path.Combine(folder, "EVRILIX" & Godina & ".mdb")
         Dim psi As New ProcessStartInfo("sqlite3", """" & baza & """") With {.UseShellExecute = False, .RedirectStandardInput = True}
         Using p = Process.Start(psi)
-            p.StandardInput.Write(File.ReadAllText(Path.Combine(Koren(), "src", "Baza", "EVRILIX.sql")))
+            For Each skript In SkriptBaze()
+                p.StandardInput.Write(File.ReadAllText(skript))
+            Next
             p.StandardInput.Close()
             p.WaitForExit()
         End Using

@@ -1,0 +1,642 @@
+''' <summary>
+''' The books reached from the ROBNO menu (KPO, income book, bank account, caterers' list) and the
+''' retail, material and warehouse jobs. Each job is opened through its menu item, as a user does.
+''' </summary>
+Public Class RetailTests
+
+    ''' <summary>Runs the trigger; once the form of type T that it opens shows, activates it, runs the job on it and closes it (a failure of the job is raised after the form is closed).</summary>
+    Private Shared Function Otvara(Of T As Form)(ByVal okidac As Action, ByVal posao As Action(Of T)) As T
+        Dim forma As T = Nothing
+        Dim greska As Exception = Nothing
+        Dim casovnik As New Timer With {.Interval = 40}
+        AddHandler casovnik.Tick, Sub(s, e)
+                                      forma = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                      If forma Is Nothing Then Return
+                                      casovnik.Stop()
+                                      Try
+                                          forma.GetType().GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(forma, New Object() {EventArgs.Empty})
+                                          posao(forma)
+                                      Catch ex As Exception
+                                          greska = ex
+                                      End Try
+                                      forma.Close()
+                                  End Sub
+        casovnik.Start()
+        okidac()
+        casovnik.Dispose()
+        If greska IsNot Nothing Then Throw New Exception(greska.Message, greska)
+        Assert.NotNull(forma)
+        Return forma
+    End Function
+
+    ''' <summary>Opens the form through the ROBNO menu item named, as Otvara does.</summary>
+    Private Shared Function KrozMeni(Of T As Form)(ByVal stavka As String, ByVal posao As Action(Of T)) As T
+        Dim meni As New frmRob
+        Return Otvara(Of T)(Sub() NadjiStavku(meni.MainMenu1.Items, stavka).PerformClick(), posao)
+    End Function
+
+    ''' <summary>Opens a new document from the document list that the menu item opens.</summary>
+    Private Shared Sub NoviDokument(Of T As Form)(ByVal stavka As String, ByVal posao As Action(Of T))
+        KrozMeni(Of frmGridDok)(stavka, Sub(g) Otvara(Of T)(Sub() g.cmdUnos.PerformClick(), posao))
+    End Sub
+
+    Private Shared Function NadjiStavku(ByVal stavke As ToolStripItemCollection, ByVal ime As String) As ToolStripMenuItem
+        For Each s In stavke.OfType(Of ToolStripMenuItem)()
+            Dim nadjena = If(s.Name = ime, s, NadjiStavku(s.DropDownItems, ime))
+            If nadjena IsNot Nothing Then Return nadjena
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Types each "Tn=text" into its box and presses Enter there, through the handler named.</summary>
+    Private Shared Sub Unesi(ByVal f As Form, ByVal handler As String, ByVal ParamArray polja() As String)
+        For Each p In polja
+            Dim i = p.IndexOf("=")
+            TestDb.Taster(f, handler, f.GetType().GetProperty(p.Substring(0, i), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f), p.Substring(i + 1))
+        Next
+    End Sub
+
+    Private Shared Function Danas(ByVal d As String, ByVal m As String, ByVal g As String) As String()
+        Return {d & "=" & Today.Day, m & "=" & Today.Month, g & "=" & (Today.Year - 2000)}
+    End Function
+
+    ''' <summary>Change kind 1, document kind 1, account 1320, articles A1 and A2 (tariff 1).</summary>
+    Private Shared Sub Sifarnici(Optional ByVal tip As Integer = 0)
+        TestDb.Prijavi(tip)
+        TestDb.Upis("INSERT OR IGNORE INTO MatVp (Sifra, Naziv, KontoA) VALUES (?, ?, ?)", 1, "PROBNA PROMENA", "1320")
+        TestDb.Upis("INSERT OR IGNORE INTO MatVd (Sifra, Naziv, Indikator) VALUES (?, ?, ?)", 1, "PROBNI DOKUMENT", 0)
+        TestDb.Upis("INSERT OR IGNORE INTO MatKonto (Sifra, Naziv, IndAnal, DinDev) VALUES (?, ?, ?, ?)", "1320", "ROBA", 0, 0)
+        For Each a In {"A1", "A2"}
+            TestDb.Upis("INSERT INTO MatArtikla (Firma, Sifra, Naziv, Rezerva, Jm, Tb, Tip, Indikator, IndikatorVA, Taksa, PlanskaCena, Rezerva1, Grupa, Barkod) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
+                        vlngSifarnik, a, "ARTIKAL " & a, "", "kom", 1, 0, 0, 0, 0, 0, "1320", 0, "")
+        Next
+    End Sub
+
+    Private Shared Sub Komitent()
+        TestDb.Upis("INSERT INTO MatKomitent (Sifra, Naziv, Mesto, Adresa, PTT, PDV, PIB, ValutaDana, TipRabata, Indikator1) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
+                    1, "BANKA AD", "NOVI SAD", "GLAVNA 1", "21000", "DA", "100200300", 15, 0, 0)
+    End Sub
+
+    <Fact>
+    Public Sub KpoKnjigaSeUnosiIzMenija()
+        TestDb.Prijavi(1)
+        KrozMeni(Of frmRobKpoU)("mnuUnosenjeKPO", Sub(f)
+                                                      Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                      Unesi(f, "T1_KeyDown", Danas("T2", "T3", "T4"))
+                                                      Unesi(f, "T1_KeyDown", "T5=PAZAR", "T6=1200", "T7=300")
+                                                  End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobKpoP WHERE Firma = ?", vlngSIFRA_FIRME)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(1200.0, CDbl(t.Rows(0)("POP")))
+        Assert.Equal(Today, CDate(t.Rows(0)("DatumKnjizenja")))
+    End Sub
+
+    <Fact>
+    Public Sub KnjigaPrihodaSeUnosiListaIStampa()
+        TestDb.Prijavi(1)
+        KrozMeni(Of frmRobKnjigaP)("mnuUnos", Sub(f)
+                                                  Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC, "T2=PROMET")
+                                                  Unesi(f, "T1_KeyDown", Danas("T3", "T4", "T5"))
+                                                  For i = 6 To 21
+                                                      Unesi(f, "T1_KeyDown", "T" & i & "=" & i)
+                                                  Next
+                                              End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobKnjigaPR WHERE Firma = ?", vlngSIFRA_FIRME)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(6.0, CDbl(t.Rows(0)("PriPDV18")))
+        Assert.Equal(21.0, CDbl(t.Rows(0)("OstRas")))
+        Dim l = KrozMeni(Of frmRobKnjigaL)("mnuLista", Sub(f) f.cmdPrikazi.PerformClick())
+        Assert.Contains("{RobKnjigaPR.RB}>=0", l.CrystalReportViewer1.Report.RecordSelectionFormula)
+        Dim k = KrozMeni(Of frmRobKnjigaK)("mnuKnjigaPIR", Sub(f) f.cmdPrikazi.PerformClick())
+        Assert.IsType(Of rptRobKnjigaPR)(k.CrystalReportViewer1.Report)
+    End Sub
+
+    <Fact>
+    Public Sub ZiroRacunUnosObradaIKnjiga()
+        TestDb.Prijavi(1)
+        Komitent()
+        KrozMeni(Of frmRobZRU)("mnuUnosZiroR", Sub(f)
+                                                   Unesi(f, "T1_KeyDown", "T1=1", "T2=UPLATA KUPCA")
+                                                   Unesi(f, "T1_KeyDown", Danas("T3", "T4", "T5"))
+                                                   Unesi(f, "T1_KeyDown", "T6=500", "T7=0")
+                                               End Sub)
+        Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobZRU WHERE Firma = ?", vlngSIFRA_FIRME).Rows.Count)
+        KrozMeni(Of frmRobZRO)("mnuObradaZiroR", Sub(f)
+                                                     f.T4.Text = Today.Day : f.T5.Text = Today.Month
+                                                     f.cmdObradi.PerformClick()
+                                                 End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobZRK WHERE Firma = ?", vlngSIFRA_FIRME)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(500.0, CDbl(t.Rows(0)("Uplata")))
+        Dim k = KrozMeni(Of frmRobZRK)("mnuKnjigaZiroR", Sub(f) f.cmdPrikazi.PerformClick())
+        Assert.IsType(Of rptRobZRK)(k.CrystalReportViewer1.Report)
+        Dim l = KrozMeni(Of frmRobKnjigaL)("mnuListanjeZiroR", Sub(f) f.cmdPrikazi.PerformClick())
+        Assert.IsType(Of rptRobZRL)(l.CrystalReportViewer1.Report)
+    End Sub
+
+    <Fact>
+    Public Sub LdpuSeUnosiIPrenosiUNoviDatum()
+        Sifarnici(1)
+        Dim juce = Today.AddDays(-1)
+        Dim broj = ""
+        NoviDokument(Of frmRobLDPU)("UnosenjeLDPU", Sub(f)
+                                                        Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                        broj = f.T2.Text
+                                                        Unesi(f, "T1_KeyDown", "T2=" & broj, "T3=LDPU", "T4=" & juce.Day, "T5=" & juce.Month, "T6=" & (juce.Year - 2000))
+                                                        Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1320")
+                                                        Unesi(f, "T1_KeyDown", "T11=A1", "T12=10", "T13=5", "T14=12", "T15=3", "T16=120")
+                                                        Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
+                                                        Unesi(f, "T1_KeyDown", "T11=A2", "T12=4", "T13=0", "T14=4", "T15=0", "T16=50")
+                                                        Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
+                                                    End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobLDPU WHERE Firma = ? AND BrojDokumenta = ? ORDER BY RB", vlngSIFRA_FIRME, Val(broj))
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal(3.0, CDbl(t.Rows(0)("UtroKolicina")))
+        Assert.Equal(600.0, CDbl(t.Rows(0)("ProVrednostNab")))
+        Assert.Equal(360.0, CDbl(t.Rows(0)("OstPrometPice")) + CDbl(t.Rows(0)("OstPrometHrana")))
+        KrozMeni(Of frmRobLDPo)("mnuPreuzimanje", Sub(f)
+                                                      Unesi(f, "T1_KeyDown", "T1=" & broj)
+                                                      Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=" & f.T3.Text, "T4=" & f.T4.Text)
+                                                      f.cmdObradi.PerformClick()
+                                                  End Sub)
+        t = TestDb.Redovi("SELECT * FROM RobLDPU WHERE Firma = ? AND BrojDokumenta = ? ORDER BY RB", vlngSIFRA_FIRME, Val(broj) + 1)
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal(12.0, CDbl(t.Rows(0)("PrenKolicina")))
+        Assert.Equal(0.0, CDbl(t.Rows(0)("UtroKolicina")))
+        Assert.Equal(Today, CDate(t.Rows(0)("DatDokumenta")))
+    End Sub
+
+    <Fact>
+    Public Sub ObradaKomisionaPraviStanjePoKomitentu()
+        TestDb.Prijavi(3)
+        TestDb.Upis("INSERT INTO RobKalMKom (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, SifKomitenta, SifArtikla, Kolicina, VpCena, VpVrednost, Sifarnik, AvansnaS) VALUES (?, ?, 1, 1, ?, ?, 7, 'A1', 10, 5, 50, ?, 0)", _
+                    vlngSIFRA_FIRME, vlngSIFRA_RAC, Today, Konto, vlngSifarnik)
+        TestDb.Upis("INSERT INTO RobPazar (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, SifKomitenta, SifArtikla, Kolicina, Cena, Iznos, Sifarnik) VALUES (?, ?, 1, 1, ?, ?, 7, 'A1', 4, 5, 20, ?)", _
+                    vlngSIFRA_FIRME, vlngSIFRA_RAC, Today, Konto, vlngSifarnik)
+        KrozMeni(Of frmRobObradaKom)("mnuObradaKom", Sub(f) f.cmdObradi.PerformClick())
+        Dim t = TestDb.Redovi("SELECT * FROM RobStanjeKom WHERE Firma = ?", vlngSIFRA_FIRME)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal("A1", t.Rows(0)("SifArtikla"))
+        Assert.Equal(7, CInt(t.Rows(0)("SifKomitenta")))
+        Assert.Equal(6.0, CDbl(t.Rows(0)("Ulaz")) - CDbl(t.Rows(0)("Izlaz")))
+        Assert.Equal(5.0, CDbl(t.Rows(0)("NabCena")))
+        Dim s = KrozMeni(Of frmRobStanjeKom)("mnuStanjeKom", Sub(f) f.cmdPrikazi.PerformClick())
+        Assert.Contains("{RobStanjeKom.Magacin}= " & vlngSIFRA_RAC, s.CrystalReportViewer1.Report.RecordSelectionFormula)
+    End Sub
+
+    <Fact>
+    Public Sub DeklaracijaSeUnosiIStampaPoKomadima()
+        TestDb.Prijavi(0)
+        KrozMeni(Of frmRobDeklaracija)("mnuDeklaracija", Sub(f)
+                                                             Unesi(f, "T1_KeyDown", "TextBox1=1", "T1=PROIZVOD", "T2=SASTAV", "T3=", "T4=", "T5=", "T6=", "T7=", "T8=3")
+                                                             Otvara(Of frmStampa)(Sub() f.cmdStampaj.PerformClick(), Sub(s) Assert.IsType(Of rptDeklaracija)(s.CrystalReportViewer1.Report))
+                                                         End Sub)
+        Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobDeklaracija WHERE Firma = ? AND BrojDek = 1", vlngSIFRA_FIRME).Rows.Count)
+        Dim t = TestDb.Redovi("SELECT * FROM RobDeklaracijaPom")
+        Assert.Equal(3, t.Rows.Count)
+        Assert.Equal("PROIZVOD", t.Rows(0)("Opis1"))
+    End Sub
+
+    Private Shared Function MagCena(ByVal artikal As String) As DataRow
+        Return TestDb.Redovi("SELECT * FROM MagCene WHERE Firma = ? AND Magacin = ? AND SifArtikla = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC, artikal).Rows(0)
+    End Function
+
+    <Fact>
+    Public Sub MagacinskaPrijemnicaIOtpremnicaMenjajuMagCene()
+        Sifarnici(4)
+        Komitent()
+        NoviDokument(Of frmMagPri)("ToolStripMenuItem2", Sub(f)
+                                                             Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                             Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=PRIJEM")
+                                                             Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                             Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=1", "T10=1", "T11=R-1")
+                                                             Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
+                                                             Unesi(f, "T1_KeyDown", "T15=0", "T16=0", "T22=", "T23=1320")
+                                                             Unesi(f, "T1_KeyDown", "T24=A1", "T25=10", "T26=5", "T27=0")
+                                                             Unesi(f, "T1_KeyDown", "T24=A2", "T25=4", "T26=2.5", "T27=0")
+                                                         End Sub)
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM MagPri WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        Assert.Equal(10.0, CDbl(MagCena("A1")("Ulaz")))
+        Assert.Equal(10.0, CDbl(MagCena("A2")("Dug")))
+        NoviDokument(Of frmMagOtp)("mnuOtpr", Sub(f)
+                                                  Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                  Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=OTPREMA")
+                                                  Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                  Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=1", "T10=1", "T11=")
+                                                  Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
+                                                  Unesi(f, "T1_KeyDown", "T15=1", "T16=", "T17=", "T18=0", "T19=", "T20=1320")
+                                                  Unesi(f, "T1_KeyDown", "T21=A1", "T22=3")
+                                                  Unesi(f, "T1_KeyDown", "T23=" & f.T23.Text, "T24=" & f.T24.Text, "T25=" & f.T25.Text)
+                                                  Unesi(f, "T1_KeyDown", "T21=A2", "T22=1")
+                                                  Unesi(f, "T1_KeyDown", "T23=" & f.T23.Text, "T24=" & f.T24.Text, "T25=" & f.T25.Text)
+                                              End Sub)
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM MagOtp WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        Assert.Equal(3.0, CDbl(MagCena("A1")("Izlaz")))
+        Assert.Equal(15.0, CDbl(MagCena("A1")("Pot")))
+        Assert.Equal(1.0, CDbl(MagCena("A2")("Izlaz")))
+    End Sub
+
+    <Fact>
+    Public Sub MagacinskaKarticaStanjeILagerSeStampaju()
+        TestDb.Prijavi(4)
+        Dim k = KrozMeni(Of frmMagKartica)("mnuKarticaMag", Sub(f)
+                                                                f.T1.Text = "1320"
+                                                                f.cmdPrikazi.PerformClick()
+                                                            End Sub)
+        Assert.IsType(Of rptMagKartica)(k.CrystalReportViewer1.Report)
+        Assert.Contains("{MagKartica.Magacin}=" & vlngSIFRA_RAC & " and {MagKartica.Konto}='1320'", k.CrystalReportViewer1.Report.RecordSelectionFormula)
+        Dim s = KrozMeni(Of frmMagStanjeSif)("mnuStanjeMag", Sub(f)
+                                                                 f.T1.Text = vlngSIFRA_RAC : f.T2.Text = "1320"
+                                                                 f.cmdPrikazi.PerformClick()
+                                                             End Sub)
+        Assert.IsType(Of rptMagStanje)(s.CrystalReportViewer1.Report)
+        Dim l = KrozMeni(Of frmMagLagerL)("mnuLagerMag", Sub(f)
+                                                             f.T1.Text = "1320"
+                                                             f.cmdPrikazi.PerformClick()
+                                                         End Sub)
+        Assert.Contains("{MagCene.Konto}= '1320'", l.CrystalReportViewer1.Report.RecordSelectionFormula)
+    End Sub
+
+    Private Shared Function Lager(ByVal artikal As String, Optional ByVal konto As String = "1320") As DataRow
+        Return TestDb.Redovi("SELECT * FROM RobCene WHERE Firma = ? AND Magacin = ? AND Konto = ? AND SifArtikla = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC, konto, artikal).Rows(0)
+    End Function
+
+    <Fact>
+    Public Sub KalkulacijaNaMaloStavljaRobuNaLager()
+        Sifarnici(1)
+        Komitent()
+        NoviDokument(Of frmROBKalM)("mnuKalm", Sub(f)
+                                                   Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                   Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
+                                                   Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                   Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=F-1")
+                                                   Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
+                                                   Unesi(f, "T1_KeyDown", "T15=500", "T16=0", "T19=", "T20=", "T21=", "T23=1320")
+                                                   Unesi(f, "T1_KeyDown", "T24=A1", "T25=2", "T26=100", "T27=0", "T28=0", "T29=0", "T30=150", "T31=0", "T32=0")
+                                                   Unesi(f, "T1_KeyDown", "T24=A2", "T25=3", "T26=100", "T27=0", "T28=0", "T29=0", "T30=120", "T31=0", "T32=0")
+                                               End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobKalM WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal(2.0, CDbl(Lager("A1")("Ulaz")))
+        Assert.Equal(150.0, CDbl(Lager("A1")("CenaVeliko")))
+        Assert.Equal(360.0, CDbl(Lager("A2")("Dug")))
+    End Sub
+
+    <Fact>
+    Public Sub PrijemniListKomisionaStavljaRobuNaLager()
+        Sifarnici(3)
+        Komitent()
+        NoviDokument(Of frmRobKalMKom)("mnuKomision", Sub(f)
+                                                          Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                          Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
+                                                          Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                          Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=PL-1")
+                                                          Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
+                                                          Unesi(f, "T1_KeyDown", "T15=500", "T16=0", "T19=", "T20=", "T21=", "T23=1320")
+                                                          Unesi(f, "T1_KeyDown", "T24=A1", "T25=2", "T26=100", "T27=0", "T28=0", "T29=0", "T30=150", "T31=0", "T32=0")
+                                                          Unesi(f, "T1_KeyDown", "T24=A2", "T25=3", "T26=100", "T27=0", "T28=0", "T29=0", "T30=120", "T31=0", "T32=0")
+                                                      End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobKalMKom WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal(1, CInt(t.Rows(0)("SifKomitenta")))
+        Assert.Equal(2.0, CDbl(Lager("A1")("Ulaz")))
+        Assert.Equal(3.0, CDbl(Lager("A2")("Ulaz")))
+    End Sub
+
+    <Fact>
+    Public Sub PazarKomisionaSkidaRobuSaLagera()
+        Sifarnici(3)
+        Komitent()
+        For Each a In {"A1", "A2"}
+            TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, Sifarnik) VALUES (?, ?, ?, ?, ?, 150, 10, 0, 1500, 0, ?)", _
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, a, New Date(2026, 1, 1), vlngSifarnik)
+        Next
+        NoviDokument(Of frmRobPazar)("mnuPazarKomision", Sub(f)
+                                                             Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                             Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=PAZAR")
+                                                             Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                             Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=1", "T12=" & Konto)
+                                                             Unesi(f, "T1_KeyDown", "T13=A1", "T14=2", "T15=150")
+                                                             Unesi(f, "T1_KeyDown", "T16=" & f.T16.Text)
+                                                             Unesi(f, "T1_KeyDown", "T13=A2", "T14=1", "T15=150")
+                                                             Unesi(f, "T1_KeyDown", "T16=" & f.T16.Text)
+                                                         End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobPazar WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal(300.0, CDbl(t.Rows(0)("Iznos")))
+        Assert.Equal(2.0, CDbl(Lager("A1", Konto)("Izlaz")))
+        Assert.Equal(1.0, CDbl(Lager("A2", Konto)("Izlaz")))
+    End Sub
+
+    <Fact>
+    Public Sub DnevniPazarSeUpisuje()
+        Sifarnici(1)
+        NoviDokument(Of frmRobPazarProd)("mnuPazarProd", Sub(f)
+                                                             Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                             Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=PAZAR")
+                                                             Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                             Unesi(f, "T1_KeyDown", "T7=15", "T8=" & Konto, "T9=1", "T10=1", "T11=" & f.T11.Text)
+                                                             Unesi(f, "T1_KeyDown", "T12=1000", "T13=200", "T14=0", "T15=300", "T16=1250", "T17=0", "T18=0", "T19=0", "T20=0", "T21=", "T22=", "T23=", "T24=0", "T25=DNEVNI PAZAR")
+                                                         End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobPazarProd WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(1000.0, CDbl(t.Rows(0)("Gotovina")))
+        Assert.Equal(300.0, CDbl(t.Rows(0)("Racun")))
+        Assert.Equal("DNEVNI PAZAR", t.Rows(0)("Opis"))
+    End Sub
+
+    ''' <summary>10 of A1 and of A2 at 5 on the object's account.</summary>
+    Private Shared Sub NaLager()
+        For Each a In {"A1", "A2"}
+            TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, NabCena, Sifarnik) VALUES (?, ?, ?, ?, ?, 5, 10, 0, 50, 0, 5, ?)", _
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, a, New Date(2026, 1, 1), vlngSifarnik)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TrebovanjeSkidaMaterijalSaLagera()
+        Sifarnici(4)
+        NaLager()
+        NoviDokument(Of frmRobTrebovanja)("mnuTrebovanje", Sub(f)
+                                                               Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                               Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
+                                                               Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                               Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=", "T11=", "T12=", "T13=" & Konto)
+                                                               Unesi(f, "T1_KeyDown", "T14=A1", "T15=3", "T16=5")
+                                                               Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
+                                                               Unesi(f, "T1_KeyDown", "T14=A2", "T15=2", "T16=5")
+                                                               Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
+                                                           End Sub)
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobTrebovanja WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        Assert.Equal(3.0, CDbl(Lager("A1", Konto)("Izlaz")))
+        Assert.Equal(10.0, CDbl(Lager("A2", Konto)("Pot")))
+    End Sub
+
+    <Fact>
+    Public Sub OstaliMaterijalniDokumentPrimaNaLager()
+        Sifarnici(4)
+        NoviDokument(Of frmRobOstaloM)("mnuOstaloMaterijal", Sub(f)
+                                                                 Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                                 Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=ULAZ")
+                                                                 Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                                 Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=1", "T10=0", "T11=0", "T12=" & Konto)
+                                                                 Unesi(f, "T1_KeyDown", "T13=A1", "T14=10", "T15=", "T16=5", "T17=50", "T18=", "T19=1", "T20=", "T21=")
+                                                                 Unesi(f, "T1_KeyDown", "T13=A2", "T14=4", "T15=", "T16=2.5", "T17=10", "T18=", "T19=1", "T20=", "T21=")
+                                                             End Sub)
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobOstM WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        Assert.Equal(10.0, CDbl(Lager("A1", Konto)("Ulaz")))
+        Assert.Equal(10.0, CDbl(Lager("A2", Konto)("Dug")))
+    End Sub
+
+    ''' <summary>Product P1 made of 2 of A1 and 0.5 of A2, entered through the normative form.</summary>
+    Private Shared Sub Normativ()
+        TestDb.Upis("INSERT INTO MatArtikla (Firma, Sifra, Naziv, Rezerva, Jm, Tb, Tip, Indikator, IndikatorVA, Taksa, PlanskaCena, Rezerva1, Grupa, Barkod) VALUES (?, 'P1', 'PROIZVOD', '', 'kom', 1, 0, 0, 0, 0, 0, '1200', 0, '')", vlngSifarnik)
+        KrozMeni(Of frmRobNormativ)("mnuNORMATIV", Sub(f)
+                                                      Unesi(f, "T1_KeyDown", "T1=P1", "T2=A1", "T3=2", "T4=", "T5=", "T6=")
+                                                      Unesi(f, "T1_KeyDown", "T2=A2", "T3=0.5", "T4=", "T5=", "T6=")
+                                                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NormativSeUnosiIStampa()
+        Sifarnici(2)
+        Normativ()
+        Dim t = TestDb.Redovi("SELECT * FROM RobNormativ WHERE Firma = ? AND SifArtikla = 'P1' ORDER BY SifMaterijala", vlngSIFRA_FIRME)
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal("0.5", t.Rows(1)("UtrJm").ToString())
+        Dim stampa As frmRobNormativSif = Nothing
+        KrozMeni(Of frmRobNormativ)("mnuNORMATIV", Sub(f) stampa = Otvara(Of frmRobNormativSif)(Sub() f.cmdStampa.PerformClick(), Sub(n) n.cmdPrikazi.PerformClick()))
+        Assert.IsType(Of rptRobNormativ)(stampa.CrystalReportViewer1.Report)
+    End Sub
+
+    <Fact>
+    Public Sub LansiranjeRadnogNalogaTraziNormativ()
+        Sifarnici(2)
+        Normativ()
+        KrozMeni(Of frmRobLanRadnogN)("mnuLansiranje", Sub(f)
+                                                           f.T3.Text = "500" : f.T4.Text = "A1" : f.T5.Text = "10"
+                                                           f.cmdUpisi.PerformClick()
+                                                           f.T4.Text = "P1" : f.T5.Text = "10"
+                                                           f.cmdUpisi.PerformClick()
+                                                       End Sub)
+        Assert.Contains("Obavestenje", TestDb.Poruke)
+        Dim t = TestDb.Redovi("SELECT * FROM RobRadniNalog WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal("P1", t.Rows(0)("SifArtikla"))
+        Assert.Equal(500, CInt(t.Rows(0)("MagacinMaterijala")))
+    End Sub
+
+    <Fact>
+    Public Sub IzvestajOZavrsenojProizvodnjiPrimaProizvode()
+        Sifarnici(2)
+        NoviDokument(Of frmRobIZP)("mnuIzpMaterijal", Sub(f)
+                                                          Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                          Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
+                                                          Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                          Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T11=", "T12=", "T13=" & Konto)
+                                                          Unesi(f, "T1_KeyDown", "T14=A1", "T15=5", "T16=20")
+                                                          Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
+                                                          Unesi(f, "T1_KeyDown", "T14=A2", "T15=2", "T16=10")
+                                                          Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
+                                                      End Sub)
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobIZP WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        Assert.Equal(5.0, CDbl(Lager("A1", Konto)("Ulaz")))
+        Assert.Equal(20.0, CDbl(Lager("A2", Konto)("Dug")))
+    End Sub
+
+    <Fact>
+    Public Sub PrijemnicaMaterijalaPrimaNaLager()
+        Sifarnici(4)
+        Komitent()
+        NoviDokument(Of frmRobPrijemnice)("mnuPrijemnice", Sub(f)
+                                                               Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                               Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
+                                                               Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                               Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=F-9")
+                                                               Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
+                                                               Unesi(f, "T1_KeyDown", "T15=70", "T16=0", "T19=", "T20=", "T21=", "T23=" & Konto)
+                                                               Unesi(f, "T1_KeyDown", "T24=A1", "T25=10", "T26=5", "T27=0", "T28=0", "T29=50", "T30=0", "T31=0")
+                                                               Unesi(f, "T1_KeyDown", "T24=A2", "T25=4", "T26=5", "T27=0", "T28=0", "T29=20", "T30=0", "T31=0")
+                                                           End Sub)
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobPrijemnice WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        Assert.Equal(10.0, CDbl(Lager("A1", Konto)("Ulaz")))
+        Assert.Equal(4.0, CDbl(Lager("A2", Konto)("Ulaz")))
+    End Sub
+
+    <Fact>
+    Public Sub FakturaKreditaSkidaRobuSaLagera()
+        Sifarnici(1)
+        Komitent()
+        For Each a In {"A1", "A2"}
+            TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, NabCena, Sifarnik) VALUES (?, ?, '1320', ?, ?, 100, 10, 0, 1000, 0, 80, ?)", _
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, a, New Date(2026, 1, 1), vlngSifarnik)
+        Next
+        NoviDokument(Of frmRobFakKredit)("mnuFakturaKredita", Sub(f)
+                                                                  Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                                  Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
+                                                                  Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                                  Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=1", "T10=1", "T11=")
+                                                                  Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
+                                                                  Unesi(f, "T1_KeyDown", "T15=", "T16=", "T17=", "T18=", "T19=", "T20=1320")
+                                                                  Unesi(f, "T1_KeyDown", "T21=A1", "T22=2", "T23=100", "T24=0", "T25=0", "T26=0")
+                                                                  Unesi(f, "T1_KeyDown", "T21=A2", "T22=3", "T23=100", "T24=0", "T25=0", "T26=0")
+                                                              End Sub)
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobFakKredit WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        Assert.Equal(2.0, CDbl(Lager("A1")("Izlaz")))
+        Assert.Equal(3.0, CDbl(Lager("A2")("Izlaz")))
+    End Sub
+
+    <Fact>
+    Public Sub KepuSeUnosiIListaZaKontrolu()
+        TestDb.Prijavi(1)
+        KrozMeni(Of frmRobKepuU)("mnuUnosenje", Sub(f)
+                                                    Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                    Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text)
+                                                    Unesi(f, "T1_KeyDown", Danas("T3", "T4", "T5"))
+                                                    Unesi(f, "T1_KeyDown", "T6=KALKULACIJA 1", "T7=0", "T8=1500", "T9=0", "T10=", "T11=", "T12=", "T13=0")
+                                                End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobKepuP WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(1500.0, CDbl(t.Rows(0)("Zaduzenje")))
+        Assert.Equal(Konto, t.Rows(0)("NazivTabele"))
+        Dim l = KrozMeni(Of frmRobKepuL)("mnuListanje", Sub(f)
+                                                             f.T1.Text = "1" : f.T2.Text = "99"
+                                                             f.cmdPrikazi.PerformClick()
+                                                         End Sub)
+        Assert.Contains("{RobKepuP.RB}>= 1 and {RobKepuP.RB}<= 99", l.CrystalReportViewer1.Report.RecordSelectionFormula)
+    End Sub
+
+    <Fact>
+    Public Sub KnjigaPdvListaIStampaBiranuTabelu()
+        TestDb.Prijavi(0)
+        Dim l = KrozMeni(Of frmRobKnjigaL)("mnuLUR", Sub(f) f.cmdPrikazi.PerformClick())
+        Assert.IsType(Of rptRobPDVu)(l.CrystalReportViewer1.Report)
+        Dim k = KrozMeni(Of frmMatSif)("mnuKnjigaIR", Sub(f) f.cmdPrikazi.PerformClick())
+        Assert.IsType(Of rptRobPDVKir)(k.CrystalReportViewer1.Report)
+    End Sub
+
+    <Fact>
+    Public Sub ObradaPopisaPraviManjakIVisak()
+        Sifarnici(0)
+        TestDb.Upis("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena) VALUES (?, ?, ?, 'A1', ?, 10, 0, 50, 0, 5)", vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, vlngSifarnik)
+        For Each s In {New Object() {1, "A1", 8}, New Object() {2, "A2", 3}}
+            TestDb.Upis("INSERT INTO RobPopis (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Sifarnik, SifArtikla, Ulaz, Cena, Dug) VALUES (?, ?, 1, ?, ?, ?, ?, ?, ?, 5, ?)", _
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, s(0), Today, Konto, vlngSifarnik, s(1), s(2), 5 * s(2))
+        Next
+        KrozMeni(Of frmRobPopisO)("mnuPopisObrada", Sub(f) f.cmdObradi.PerformClick())
+        Dim t = TestDb.Redovi("SELECT * FROM RobPopisKon WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = 1 ORDER BY SifArtikla", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal(10.0, CDbl(t.Rows(0)("Izlaz")))
+        Assert.Equal(2.0, CDbl(t.Rows(0)("Pot")))
+        Assert.Equal(3.0, CDbl(t.Rows(1)("Ulaz")) - CDbl(t.Rows(1)("Izlaz")))
+    End Sub
+
+    <Fact>
+    Public Sub ViskoviIManjkoviPostajuOstaliDokumenti()
+        Sifarnici(0)
+        For Each s In {New Object() {1, "A1", 3, 0}, New Object() {2, "A2", 0, 2}}
+            TestDb.Upis("INSERT INTO RobPopisKon (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Sifarnik, SifArtikla, Cena, Dug, Pot, Tb) VALUES (?, ?, 1, ?, ?, ?, ?, ?, 5, ?, ?, 1)", _
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, s(0), Today, Konto, vlngSifarnik, s(1), s(2), s(3))
+        Next
+        KrozMeni(Of frmRobPopisGenVisakManjak)("mnuGenerisanjeViskovaManjkova", Sub(f) f.cmdObradi.PerformClick())
+        Dim t = TestDb.Redovi("SELECT * FROM RobOst WHERE Firma = ? AND Magacin = ? ORDER BY BrojDokumenta", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal(40, CInt(t.Rows(0)("Vp")))
+        Assert.Equal(90, CInt(t.Rows(1)("Vp")))
+        Assert.Equal(3.0, CDbl(Lager("A1", Konto)("Ulaz")))
+        Assert.Equal(-10.0, CDbl(Lager("A2", Konto)("Dug")))
+    End Sub
+
+    <Fact>
+    Public Sub GeneratorPraviFaktureIzZahteva()
+        Sifarnici(0)
+        Komitent()
+        For Each a In {"A1", "A2"}
+            TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, NabCena, Sifarnik) VALUES (?, ?, '1320', ?, ?, 100, 10, 0, 1000, 0, 80, ?)", _
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, a, New Date(2026, 1, 1), vlngSifarnik)
+        Next
+        KrozMeni(Of frmRobFakGen)("UnosenjeOsnovaToolStripMenuItem", Sub(f)
+                                                                         Unesi(f, "T1_KeyDown", "T9=1320")
+                                                                         Unesi(f, "T1_KeyDown", "T2=1", "T3=1", "T4=A1", "T5=2", "T6=100", "T7=0", "T8=MESECNO")
+                                                                         Unesi(f, "T1_KeyDown", "T2=1", "T3=1", "T4=A2", "T5=3", "T6=50", "T7=0", "T8=MESECNO")
+                                                                     End Sub)
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobFakGen WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        KrozMeni(Of frmRobFakGenObr)("GenerisiToolStripMenuItem", Sub(f)
+                                                                      Unesi(f, "T1_KeyDown", "T0=" & f.T0.Text)
+                                                                      Unesi(f, "T1_KeyDown", "T1=" & f.T1.Text, "T2=" & Today.Month, "T3=" & (Today.Year - 2000), "T4=15")
+                                                                      f.cmdGenerisi.PerformClick()
+                                                                  End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobFak WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal(1, CInt(t.Rows(0)("SifKomitenta")))
+        Assert.Equal(2.0, CDbl(Lager("A1")("Izlaz")))
+        Assert.Equal(3.0, CDbl(Lager("A2")("Izlaz")))
+    End Sub
+
+    <Fact>
+    Public Sub AutomatskaNivelacijaPraviOstaliDokument()
+        Sifarnici(0)
+        TestDb.Upis("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena, Do) VALUES (?, ?, ?, 'A1', ?, 10, 0, 40, 0, 5, ?)", vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, vlngSifarnik, Today)
+        KrozMeni(Of frmRobNiveAut)("AutomatskaNivelacijaToolStripMenuItem1", Sub(f)
+                                                                                 f.RadioButton1.Checked = True
+                                                                                 f.cmdRadi.PerformClick()
+                                                                                 f.cmdUpisi.PerformClick()
+                                                                             End Sub)
+        Assert.Contains("Prepis u Ostalo", TestDb.Poruke)
+        Dim t = TestDb.Redovi("SELECT * FROM RobOst WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(44, CInt(t.Rows(0)("Vp")))
+        Assert.Equal(10.0, CDbl(t.Rows(0)("Dug")))
+    End Sub
+
+    <Fact>
+    Public Sub IzlazniRacunSeUpisujeKadSeIznosiSlazu()
+        Sifarnici(0)
+        Komitent()
+        NoviDokument(Of frmRobKirFak)("UnosIzlaznihRacunaToolStripMenuItem", Sub(f)
+                                                                                  Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                                                  Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=R-7")
+                                                                                  Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
+                                                                                  Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=1200")
+                                                                                  Unesi(f, "T1_KeyDown", "T12=" & f.T12.Text, "T13=" & f.T13.Text, "T14=" & f.T14.Text)
+                                                                                  Unesi(f, "T1_KeyDown", "T15=", "T16=", "T17=", "T18=", "T19=1320", "T20=1000", "T21=100", "T22=0", "T23=0", "T24=50")
+                                                                                  Assert.Equal("50", f.lb12.Text)
+                                                                                  Unesi(f, "T1_KeyDown", "T24=100", "T25=", "T26=", "T27=0")
+                                                                              End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobKirFak WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(1200.0, CDbl(t.Rows(0)("IznosZaUplatu")))
+        Assert.Equal(100.0, CDbl(t.Rows(0)("OslobodjenPDV")))
+    End Sub
+
+    <Fact>
+    Public Sub PrazneListeZaPopisIzStanja()
+        TestDb.Prijavi(0)
+        Dim s = KrozMeni(Of frmRobStanjeSif)("PrazneListeIzStanjaToolStripMenuItem", Sub(f)
+                                                                                        f.T1.Text = vlngSIFRA_RAC : f.T2.Text = Konto
+                                                                                        f.RadioButton2.Checked = True
+                                                                                        f.cmdPrikazi.PerformClick()
+                                                                                    End Sub)
+        Assert.Equal("Samo popis", s.RadioButton2.Text)
+        Dim r = s.CrystalReportViewer1.Report
+        Assert.IsType(Of rptRobStanjePopis)(r)
+        Assert.Contains("{RobStanje.Ulaz} <> {RobStanje.Izlaz}", r.RecordSelectionFormula)
+        Assert.Contains("Parameter P2 = P", r.Describe(""))
+    End Sub
+
+    <Fact>
+    Public Sub RadniNalogSeStampaPoBrojevima()
+        TestDb.Prijavi(2)
+        For Each broj In {1, 2}
+            TestDb.Upis("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, MagacinMaterijala, SifArtikla, Kolicina, Sifarnik, Proknjizen) VALUES (?, ?, ?, 1, ?, 500, 'P1', 10, ?, 0)", _
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, broj, Today, vlngSifarnik)
+        Next
+        Dim s = KrozMeni(Of frmRobStampaDok)("mnuRadniNStampanje", Sub(f)
+                                                                       Assert.Equal("1", f.T1.Text)
+                                                                       Assert.Equal("2", f.T2.Text)
+                                                                       f.cmdPrikazi.PerformClick()
+                                                                   End Sub)
+        Assert.IsType(Of rptRobRadniNalog)(s.CrystalReportViewer1.Report)
+        Assert.Contains("{RobRadniNalog.BrojDokumenta}>=1 and {RobRadniNalog.BrojDokumenta}<=2", s.CrystalReportViewer1.Report.RecordSelectionFormula)
+    End Sub
+End Class
