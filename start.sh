@@ -11,4 +11,7 @@ mkdir -p "$root/data"
 cd "$root/data"
 echo "$root/data" > EVRILIX2005.TXT
 export MONO_IOMAP=all
-if [ -n "$DISPLAY" ]; then exec mono "$exe"; else exec xvfb-run -a mono "$exe"; fi
+# Mono raises a form's Activated (which the forms' keyboard entry rests on) through the window
+# manager, so a bare Xvfb display gets openbox first.
+if [ -n "$DISPLAY" ]; then exec mono "$exe"; fi
+exec xvfb-run -a -s "-screen 0 1280x1024x24" sh -c 'openbox & sleep 1; exec mono "$0"' "$exe"

@@ -209,7 +209,7 @@ Public Class frmRobKarticaSif
         ' Dates go in as #month/day/year# literals, the same order the fields are joined in.
         ' Single quotes in the text fields are doubled. The article bounds compare as strings, so
         ' the default "ZZZZZ" only covers codes that sort at or below it.
-        strUslov = "{RobKartica.Firma}=" & vlngSIFRA_FIRME & "" & "and {RobKartica.Magacin}=" & CLng(Val(T0.Text)) & " and {RobKartica.Konto}='" & Replace(T1.Text, "'", "''") & "'" & " and {RobKartica.SifArtikla}>='" & Replace(T8.Text, "'", "''") & "'" & " and {RobKartica.SifArtikla}<='" & Replace(T9.Text, "'", "''") & "' " & " and {RobKartica.DatDokumenta} >=#" & DatKal1 & "# And {RobKartica.DatDokumenta} <=#" & DatKal2 & "#"
+        strUslov = "{RobKartica.Firma}=" & vlngSIFRA_FIRME & " and {RobKartica.Magacin}=" & CLng(Val(T0.Text)) & " and {RobKartica.Konto}='" & Replace(T1.Text, "'", "''") & "'" & " and {RobKartica.SifArtikla}>='" & Replace(T8.Text, "'", "''") & "'" & " and {RobKartica.SifArtikla}<='" & Replace(T9.Text, "'", "''") & "' " & " and {RobKartica.DatDokumenta} >=#" & DatKal1 & "# And {RobKartica.DatDokumenta} <=#" & DatKal2 & "#"
 
         reportT.RecordSelectionFormula = strUslov
         CrystalReportViewer1.DisplayGroupTree = False
