@@ -45,16 +45,18 @@ Partial Public Class frmRobAtest
             ' The Atest folder sits beside the last folder of strDIR. For example, "D:\App\Data"
             ' has its last backslash at index 6, so Mid takes "D:\App" and S becomes
             ' "D:\App\Atest".
-            k = strDIR.LastIndexOf("\")
-            S = Mid(strDIR, 1, k) & "\Atest"
+            k = strDIR.LastIndexOf(IO.Path.DirectorySeparatorChar)
+            S = IO.Path.Combine(Mid(strDIR, 1, k), "Atest")
             ' A missing folder closes the form before any report is shown.
             If IO.Directory.Exists(S) = False Then
                 MsgBox("Ne postoji forler Atest na adresi " & S, MsgBoxStyle.Information, " Kreirajte folder Atest")
 
-                Me.Close()
+                ' Closed from the dialog's own loop: under Mono a Close inside Load disposes the form
+                ' before ShowDialog has started that loop.
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
                 Exit Sub
             End If
-            S = S & "\" & vSifra & ".jpg"
+            S = IO.Path.Combine(S, vSifra & ".jpg")
 
             ' Articles with no matching jpg file are left out of the report.
             If System.IO.File.Exists(S) = True Then

@@ -261,7 +261,7 @@ Partial Public Class frmRobFakInos
         If Izlaz = True Then Exit Sub
         ' Everything after Else on this line runs only when lines exist, including enabling
         ' cmdIspravka.
-        If BrojRedovaS < 1 Then vbooPostojiS = False Else : cmdIspravka.Enabled = True : vbooPostojiS = True : RedS = myTableS.Rows(TekuciRedS) : PrikaziStavke()
+        If BrojRedovaS < 1 Then vbooPostojiS = False Else cmdIspravka.Enabled = True : vbooPostojiS = True : RedS = myTableS.Rows(TekuciRedS) : PrikaziStavke()
     End Sub
 
     Private Sub CitajPromeneKlazule()
@@ -269,7 +269,7 @@ Partial Public Class frmRobFakInos
             " AND BrojDokumenta =" & CInt(Val(T0.Text)) & " ORDER BY RB" : CitajTabeluM(myTableK, gSQL, " ")
         BrojRedovaK = BrojRedovaWM : TekuciRedK = BrojRedovaK - 1
         ' The clauses open on the last row in RB order.
-        If BrojRedovaK < 1 Then vbooPostojiK = False Else : vbooPostojiK = True : RedK = myTableK.Rows(TekuciRedK) : PrikaziKlazule()
+        If BrojRedovaK < 1 Then vbooPostojiK = False Else vbooPostojiK = True : RedK = myTableK.Rows(TekuciRedK) : PrikaziKlazule()
     End Sub
 
 End Class

@@ -686,6 +686,7 @@ CREATE TABLE MatArtikla (
   Grupa LONG DEFAULT 0,
   Barkod TEXT(50) COLLATE NOCASE,
   Zamena TEXT(50) COLLATE NOCASE,
+  StopaKala DOUBLE DEFAULT 0,
   PRIMARY KEY (Firma, Sifra)
 );
 

@@ -5,54 +5,32 @@
 ''' </summary>
 Public Class DocumentsTests
 
-    Private Shared Sub Unesi(ByVal f As Form, ByVal ParamArray polja() As String)
-        For Each p In polja
-            Dim i = p.IndexOf("=")
-            Dim polje As TextBox = f.GetType().GetProperty(p.Substring(0, i), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f)
-            TestDb.Taster(f, "T1_KeyDown", polje, p.Substring(i + 1))
-        Next
-    End Sub
-
-    Private Shared Sub Pozovi(ByVal f As Form, ByVal metod As String)
-        f.GetType().GetMethod(metod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {f, EventArgs.Empty})
-    End Sub
-
-    Private Shared Function Danas(ByVal d As String, ByVal m As String, ByVal g As String) As String()
-        Return {d & "=" & Today.Day, m & "=" & Today.Month, g & "=" & (Today.Year - 2000)}
-    End Function
-
     ''' <summary>Partner 1, accounts, articles A1 and A2 (tariff 1: 20%), each with 10 in stock at 80.</summary>
     Private Shared Sub Sifarnici()
         TestDb.Prijavi()
         vIspravkaGrid = False
-        TestDb.Upis("INSERT INTO MatKomitent (Sifra, Naziv, Mesto, Adresa, PTT, PDV, PIB, ValutaDana, TipRabata, Indikator1) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-             1, "KUPAC DOO", "NOVI SAD", "GLAVNA 1", "21000", "DA", "100200300", 15, 0, 0)
+        TestDb.Komitent("KUPAC DOO")
         For Each k In {"2700", "5130"}
             TestDb.Upis("INSERT INTO MatKonto (Sifra, Naziv, IndAnal, DinDev) VALUES (?, ?, ?, ?)", k, "KONTO " & k, 0, 0)
         Next
+        TestDb.Artikli()
         For Each a In {"A1", "A2"}
-            TestDb.Upis("INSERT INTO MatArtikla (Firma, Sifra, Naziv, Rezerva, Jm, Tb, Tip, Indikator, IndikatorVA, Taksa, PlanskaCena, Rezerva1, Grupa, Barkod) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-                 vlngSifarnik, a, "ARTIKAL " & a, "", "kom", 1, 0, 0, 0, 0, 0, "1320", 0, "")
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, MarzaVeliko, Ztv, Ulaz, Izlaz, Dug, Pot, NabCena, Bpos, Imar, Omar, MarzaIznos, Sifarnik, Korisnik) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
                  vlngSIFRA_FIRME, vlngSIFRA_RAC, "1320", a, New Date(2026, 1, 1), 100, 0, 0, 10, 0, 800, 0, 80, 0, 0, 0, 0, vlngSifarnik, "test")
         Next
     End Sub
 
-    Private Shared Function Lager(ByVal artikal As String) As DataRow
-        Return TestDb.Redovi("SELECT * FROM RobCene WHERE Firma = ? AND Magacin = ? AND Konto = ? AND SifArtikla = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC, "1320", artikal).Rows(0)
-    End Function
-
     ''' <summary>Invoice: 2 of A1 at 100 and 3 of A2 at 50 to partner 1; returns the open form.</summary>
     Private Shared Function UnesiFakturu() As frmRobFak
         Dim f As frmRobFak = TestDb.Prikazi(New frmRobFak)
-        Unesi(f, "T1=" & vlngSIFRA_RAC)
-        Unesi(f, "T2=" & f.T2.Text, "T3=")
-        Unesi(f, Danas("T4", "T5", "T6"))
-        Unesi(f, "T7=2", "T8=1", "T9=1", "T10=1", "T11=OTP-1")
-        Unesi(f, Danas("T12", "T13", "T14"))
-        Unesi(f, "T15=1", "T16=Nema", "T17=VIRMAN", "T18=15", "T19=0", "T20=1320")
-        Unesi(f, "T21=A1", "T22=2", "T23=100", "T24=0", "T25=0", "T26=0")
-        Unesi(f, "T21=A2", "T22=3", "T23=50", "T24=0", "T25=0", "T26=0")
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
+        TestDb.Unesi(f, "T2=" & f.T2.Text, "T3=")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=2", "T8=1", "T9=1", "T10=1", "T11=OTP-1")
+        TestDb.Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+        TestDb.Unesi(f, "T15=1", "T16=Nema", "T17=VIRMAN", "T18=15", "T19=0", "T20=1320")
+        TestDb.Unesi(f, "T21=A1", "T22=2", "T23=100", "T24=0", "T25=0", "T26=0")
+        TestDb.Unesi(f, "T21=A2", "T22=3", "T23=50", "T24=0", "T25=0", "T26=0")
         Return f
     End Function
 
@@ -66,9 +44,9 @@ Public Class DocumentsTests
         Assert.Equal(200.0, CDbl(t.Rows(0)("VpVrednost")))
         Assert.Equal(240.0, CDbl(t.Rows(0)("BrutoVrednost")))
         Assert.Equal(1, CInt(t.Rows(1)("SifKomitenta")))
-        Assert.Equal(2.0, CDbl(Lager("A1")("Izlaz")))
-        Assert.Equal(200.0, CDbl(Lager("A1")("Pot")))
-        Assert.Equal(3.0, CDbl(Lager("A2")("Izlaz")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A1")("Izlaz")))
+        Assert.Equal(200.0, CDbl(TestDb.Lager("A1")("Pot")))
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A2")("Izlaz")))
     End Sub
 
     <Fact>
@@ -80,18 +58,18 @@ Public Class DocumentsTests
         TestDb.Taster(f, "T1_KeyDown", f.T21, "A2", Keys.F11)
         f.Close()
         Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobFak WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, 1).Rows.Count)
-        Assert.Equal(0.0, CDbl(Lager("A2")("Izlaz")))
-        Assert.Equal(2.0, CDbl(Lager("A1")("Izlaz")))
+        Assert.Equal(0.0, CDbl(TestDb.Lager("A2")("Izlaz")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A1")("Izlaz")))
     End Sub
 
     <Fact>
     Public Sub NalogZaKnjizenjeSaDveUravnotezeneStavke()
         Sifarnici()
         Dim f As frmGkNalog = TestDb.Prikazi(New frmGkNalog)
-        Unesi(f, "T1=1", "T2=7")
-        Unesi(f, Danas("T3", "T4", "T5"))
-        Unesi(f, "T6=5130", "T7=", "T8=TROSAK", "T9=150", "T10=0")
-        Unesi(f, "T6=2700", "T7=", "T8=POREZ", "T9=0", "T10=150")
+        TestDb.Unesi(f, "T1=1", "T2=7")
+        TestDb.Unesi(f, TestDb.Danas("T3", "T4", "T5"))
+        TestDb.Unesi(f, "T6=5130", "T7=", "T8=TROSAK", "T9=150", "T10=0")
+        TestDb.Unesi(f, "T6=2700", "T7=", "T8=POREZ", "T9=0", "T10=150")
         Assert.Equal("150.00", f.ZbirDug.Text)
         Assert.Equal(f.ZbirDug.Text, f.ZbirPot.Text)
         f.Close()
@@ -105,14 +83,14 @@ Public Class DocumentsTests
     ''' <summary>Input cost: 2 of A1 at 50 from partner 1; returns the document number.</summary>
     Private Shared Function UnesiTrosak() As Integer
         Dim f As frmRobTros = TestDb.Prikazi(New frmRobTros)
-        Unesi(f, "T1=" & vlngSIFRA_RAC)
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
         Dim broj = f.T2.Text
-        Unesi(f, "T2=" & broj, "T3=")
-        Unesi(f, Danas("T4", "T5", "T6"))
-        Unesi(f, "T7=1", "T8=1", "T9=1", "T10=1", "T11=F-22")
-        Unesi(f, Danas("T12", "T13", "T14"))
-        Unesi(f, "T15=120", "T16=0", "T17=0", "T18=0", "T19=", "T20=", "T21=", "T22=0", "T23=1320")
-        Unesi(f, "T24=A1", "T25=2", "T26=50", "T27=0", "T28=0", "T29=100", "T30=0", "T31=MT1", "T32=", "T33=0")
+        TestDb.Unesi(f, "T2=" & broj, "T3=")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=1", "T8=1", "T9=1", "T10=1", "T11=F-22")
+        TestDb.Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+        TestDb.Unesi(f, "T15=120", "T16=0", "T17=0", "T18=0", "T19=", "T20=", "T21=", "T22=0", "T23=1320")
+        TestDb.Unesi(f, "T24=A1", "T25=2", "T26=50", "T27=0", "T28=0", "T29=100", "T30=0", "T31=MT1", "T32=", "T33=0")
         f.Close()
         Return Val(broj)
     End Function
@@ -126,28 +104,15 @@ Public Class DocumentsTests
         Assert.Equal(100.0, CDbl(t.Rows(0)("NabVrednost")))
         Assert.Equal(20.0, CDbl(t.Rows(0)("PPor1Iznos")))
         Assert.Equal("MT1", CStr(t.Rows(0)("BrPos")))
-        Assert.Equal(10.0, CDbl(Lager("A1")("Ulaz")))
+        Assert.Equal(10.0, CDbl(TestDb.Lager("A1")("Ulaz")))
     End Sub
 
     <Fact>
     Public Sub KontiranjeUlaznihTroskovaPraviUravnotezenNalog()
         Sifarnici()
         Dim broj = UnesiTrosak()
-        Dim kolone = "Vp, Konto, Avans"
-        For i = 0 To 15
-            Dim s = If(i = 0, "", CStr(i))
-            kolone &= ", PlusMinus" & s & ", KontoDug" & s & ", KontoPot" & s & ", Objekat" & s & ", Konstanta" & s
-        Next
-        TestDb.Upis("INSERT INTO GkSablon (" & kolone & ") VALUES (1, '1320', 0" & String.Concat(Enumerable.Repeat(", '', '', '', '', ''", 16)) & ")")
-        TestDb.Upis("UPDATE GkSablon SET KontoPot = '4350', KontoDug1 = '2700', KontoDug5 = '5130' WHERE Vp = 1")
-        Dim f As frmGkKontiranje = TestDb.Prikazi(New frmGkKontiranje)
-        f.ComboBox1.Text = "09-Ulazni troskovi"
-        Pozovi(f, "ComboBox1_LostFocus")
-        Unesi(f, "T1=1", "T2=9")
-        Unesi(f, Danas("T3", "T4", "T5"))
-        Unesi(f, "T6=" & broj, "T7=" & broj)
-        Pozovi(f, "cmdKontiraj_Click")
-        f.Close()
+        TestDb.Sablon("KontoPot = '4350', KontoDug1 = '2700', KontoDug5 = '5130'")
+        TestDb.Kontiraj("09-Ulazni troskovi", 9, broj)
         Dim t = TestDb.Redovi("SELECT Konto, SUM(Dug) AS D, SUM(Pot) AS P FROM GkNalog WHERE Firma = ? AND Vd = ? AND Nalog = ? GROUP BY Konto ORDER BY Konto", vlngSIFRA_FIRME, 1, 9)
         Assert.Equal({"2700", "4350", "5130"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Konto"))).ToArray())
         Assert.Equal(20.0, CDbl(t.Rows(0)("D")))
@@ -160,14 +125,7 @@ Public Class DocumentsTests
     Public Sub KontiranjeBezSablonaNePraviNalog()
         Sifarnici()
         Dim broj = UnesiTrosak()
-        Dim f As frmGkKontiranje = TestDb.Prikazi(New frmGkKontiranje)
-        f.ComboBox1.Text = "09-Ulazni troskovi"
-        Pozovi(f, "ComboBox1_LostFocus")
-        Unesi(f, "T1=1", "T2=9")
-        Unesi(f, Danas("T3", "T4", "T5"))
-        Unesi(f, "T6=" & broj, "T7=" & broj)
-        Pozovi(f, "cmdKontiraj_Click")
-        f.Close()
+        TestDb.Kontiraj("09-Ulazni troskovi", 9, broj)
         Assert.Contains("GRESKA U ZADAVANJU", TestDb.Poruke)
         Assert.Equal(0, TestDb.Redovi("SELECT * FROM GkNalog WHERE Firma = ?", vlngSIFRA_FIRME).Rows.Count)
     End Sub
@@ -179,8 +137,8 @@ Public Class DocumentsTests
              vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, 1, New Date(2026, 1, 1), "1320", 1, 1, 1, 0, vlngSifarnik, "A1", 10, 0, 80, 800, 0, Now)
         UnesiFakturu().Close()
         Dim f As frmRobObrada = TestDb.Prikazi(New frmRobObrada)
-        Unesi(f, "T1=" & Today.Day, "T2=" & Today.Month, "T3=" & (Today.Year - 2000))
-        Pozovi(f, "cmdObradi_Click")
+        TestDb.Unesi(f, TestDb.Danas("T1", "T2", "T3"))
+        TestDb.Pozovi(f, "cmdObradi_Click")
         f.Close()
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobKartica WHERE Firma = ? AND SifArtikla = ?", vlngSIFRA_FIRME, "A1").Rows.Count)
         Dim s = TestDb.Redovi("SELECT * FROM RobStanje WHERE Firma = ? AND SifArtikla = ?", vlngSIFRA_FIRME, "A1").Rows(0)
@@ -198,8 +156,8 @@ Public Class DocumentsTests
         TestDb.Upis("INSERT INTO MagOtp (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Vd, Nalog, Vp, SifKomitenta, Sifarnik, SifArtikla, Kolicina, Cena, VPVrednost, DatumS) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
              vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, 1, New Date(2026, 1, 2), "1010", 1, 1, 2, 1, vlngSifarnik, "A1", 4, 5, 20, Now)
         Dim f As frmMagObrada = TestDb.Prikazi(New frmMagObrada)
-        Unesi(f, "T1=" & Today.Day, "T2=" & Today.Month, "T3=" & (Today.Year - 2000))
-        Pozovi(f, "cmdObradi_Click")
+        TestDb.Unesi(f, TestDb.Danas("T1", "T2", "T3"))
+        TestDb.Pozovi(f, "cmdObradi_Click")
         f.Close()
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM MagKartica WHERE Firma = ?", vlngSIFRA_FIRME).Rows.Count)
         Dim s = TestDb.Redovi("SELECT * FROM MagStanje WHERE Firma = ? AND SifArtikla = ?", vlngSIFRA_FIRME, "A1").Rows(0)

@@ -6,109 +6,60 @@
 ''' </summary>
 Public Class FormsCTests
 
-    Private Shared Sub Upis(ByVal sql As String, ByVal ParamArray vrednosti() As Object)
-        Dim cmd = cnADONet1.CreateCommand()
-        cmd.CommandText = sql
-        For Each v In vrednosti
-            cmd.Parameters.AddWithValue("?", v)
-        Next
-        cmd.ExecuteNonQuery()
-    End Sub
-
-    Private Shared Function Redovi(ByVal sql As String, ByVal ParamArray vrednosti() As Object) As DataTable
-        Dim t As New DataTable
-        CitajTabeluP(t, sql, vrednosti)
-        Return t
-    End Function
-
-    ''' <summary>Types each "Tn=text" into its box and presses Enter there.</summary>
-    Private Shared Sub Unesi(ByVal f As Form, ByVal ParamArray polja() As String)
-        For Each p In polja
-            Dim i = p.IndexOf("=")
-            Dim polje As TextBox = CallByName(f, p.Substring(0, i), CallType.Get)
-            LoginTests.Taster(f, "T1_KeyDown", polje, p.Substring(i + 1))
-        Next
-    End Sub
-
-    ''' <summary>Shows the form and activates it, as clicking it would (Xvfb has no window manager to do that).</summary>
-    Private Shared Function Otvori(ByVal f As Form, Optional ByVal izListe As Boolean = False) As Form
-        vIspravkaGrid = izListe
-        f.Show()
-        f.GetType().GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {EventArgs.Empty})
-        Return f
-    End Function
-
     ''' <summary>The codes the lines name: change kind 1, document kind 1, partner 1, accounts, articles A1 and A2.</summary>
     Private Shared Sub Sifarnici(Optional ByVal tip As Integer = 0)
         TestDb.Prijavi(tip)
-        If Redovi("SELECT * FROM MatVp WHERE Sifra = ?", 1).Rows.Count = 0 Then Upis("INSERT INTO MatVp (Sifra, Naziv, KontoA) VALUES (?, ?, ?)", 1, "PROBNA PROMENA", "2040")
-        If Redovi("SELECT * FROM MatVd WHERE Sifra = ?", 1).Rows.Count = 0 Then Upis("INSERT INTO MatVd (Sifra, Naziv, Indikator) VALUES (?, ?, ?)", 1, "PROBNI DOKUMENT", 0)
-        If Redovi("SELECT * FROM MatKomitent WHERE Sifra = ?", 1).Rows.Count = 0 Then
-            Upis("INSERT INTO MatKomitent (Sifra, Naziv, Mesto, Adresa, PTT, PDV, PIB, ValutaDana, TipRabata, Indikator1) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-                 1, "KUPAC DOO", "NOVI SAD", "GLAVNA 1", "21000", "DA", "100200300", 15, 0, 0)
-        End If
+        vIspravkaGrid = False
+        If TestDb.Redovi("SELECT * FROM MatVp WHERE Sifra = ?", 1).Rows.Count = 0 Then TestDb.Upis("INSERT INTO MatVp (Sifra, Naziv, KontoA) VALUES (?, ?, ?)", 1, "PROBNA PROMENA", "2040")
+        If TestDb.Redovi("SELECT * FROM MatVd WHERE Sifra = ?", 1).Rows.Count = 0 Then TestDb.Upis("INSERT INTO MatVd (Sifra, Naziv, Indikator) VALUES (?, ?, ?)", 1, "PROBNI DOKUMENT", 0)
+        TestDb.Komitent("KUPAC DOO")
         For Each k In {Konto, "2040", "4350"}
-            If Redovi("SELECT * FROM MatKonto WHERE Sifra = ?", k).Rows.Count = 0 Then Upis("INSERT INTO MatKonto (Sifra, Naziv, IndAnal, DinDev) VALUES (?, ?, ?, ?)", k, "KONTO " & k, 0, 0)
+            If TestDb.Redovi("SELECT * FROM MatKonto WHERE Sifra = ?", k).Rows.Count = 0 Then TestDb.Upis("INSERT INTO MatKonto (Sifra, Naziv, IndAnal, DinDev) VALUES (?, ?, ?, ?)", k, "KONTO " & k, 0, 0)
         Next
-        For Each a In {"A1", "A2"}
-            If Redovi("SELECT * FROM MatArtikla WHERE Firma = ? AND Sifra = ?", vlngSifarnik, a).Rows.Count = 0 Then
-                Upis("INSERT INTO MatArtikla (Firma, Sifra, Naziv, Rezerva, Jm, Tb, Tip, Indikator, IndikatorVA, Taksa, PlanskaCena, Rezerva1, Grupa, Barkod) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-                     vlngSifarnik, a, "ARTIKAL " & a, "", "kom", 1, 0, 0, 0, 0, 0, "1320", 0, "")
-            End If
-        Next
+        TestDb.Artikli()
     End Sub
 
-    Private Shared Function Danas() As String()
-        Return {"T4=" & Today.Day, "T5=" & Today.Month, "T6=" & (Today.Year - 2000)}
-    End Function
-
-    Private Shared Function Cena(ByVal tabela As String, ByVal konto As String, ByVal artikal As String) As DataRow
-        Dim t = Redovi("SELECT * FROM " & tabela & " WHERE Firma = ? AND Magacin = ? AND Konto = ? AND SifArtikla = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC, konto, artikal)
-        Assert.Equal(1, t.Rows.Count)
-        Return t.Rows(0)
-    End Function
-
     Private Shared Sub StaviNaLager(ByVal artikal As String, ByVal kolicina As Double, ByVal cenaArt As Double)
-        Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, MarzaVeliko, Ztv, Ulaz, Izlaz, Dug, Pot, NabCena, Bpos, Imar, Omar, MarzaIznos, Sifarnik, Korisnik) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
+        TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, MarzaVeliko, Ztv, Ulaz, Izlaz, Dug, Pot, NabCena, Bpos, Imar, Omar, MarzaIznos, Sifarnik, Korisnik) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
              vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, artikal, New Date(2026, 1, 1), cenaArt, 0, 0, kolicina, 0, kolicina * cenaArt, 0, cenaArt, 0, 0, 0, 0, vlngSifarnik, "test")
     End Sub
 
     ''' <summary>Enters an other warehouse document: 10 of A1 at 5 and 4 of A2 at 2.5; returns its number.</summary>
     Private Shared Function UnesiMagOst(ByVal f As frmMagOst) As Integer
-        Unesi(f, "T1=" & vlngSIFRA_RAC)
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
         Dim broj = f.T2.Text
-        Unesi(f, "T2=" & broj, "T3=ULAZ")
-        Unesi(f, Danas())
-        Unesi(f, "T7=1", "T8=1", "T9=1", "T10=0", "T11=0", "T12=1320", "T13=A1", "T14=10", "T15=", "T16=5", "T17=50", "T18=", "T19=1", "T20=", "T21=")
-        Unesi(f, "T13=A2", "T14=4", "T15=", "T16=2.5", "T17=10", "T18=", "T19=1", "T20=", "T21=")
+        TestDb.Unesi(f, "T2=" & broj, "T3=ULAZ")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=1", "T8=1", "T9=1", "T10=0", "T11=0", "T12=1320", "T13=A1", "T14=10", "T15=", "T16=5", "T17=50", "T18=", "T19=1", "T20=", "T21=")
+        TestDb.Unesi(f, "T13=A2", "T14=4", "T15=", "T16=2.5", "T17=10", "T18=", "T19=1", "T20=", "T21=")
         Return Val(broj)
     End Function
 
     <Fact>
     Public Sub OstaliMagacinskiDokumentPuniMagCene()
         Sifarnici()
-        Dim f As frmMagOst = Otvori(New frmMagOst)
+        Dim f As frmMagOst = TestDb.Prikazi(New frmMagOst)
         Dim broj = UnesiMagOst(f)
         f.Close()
-        Assert.Equal(2, Redovi("SELECT * FROM MagOst WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, broj).Rows.Count)
-        Assert.Equal(10.0, CDbl(Cena("MagCene", "1320", "A1")("Ulaz")))
-        Assert.Equal(50.0, CDbl(Cena("MagCene", "1320", "A1")("Dug")))
-        Assert.Equal(4.0, CDbl(Cena("MagCene", "1320", "A2")("Ulaz")))
-        Assert.Equal(0, Redovi("SELECT * FROM RobCene WHERE SifArtikla = ?", "A1").Rows.Count)
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM MagOst WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, broj).Rows.Count)
+        Assert.Equal(10.0, CDbl(TestDb.Lager("A1", "1320", "MagCene")("Ulaz")))
+        Assert.Equal(50.0, CDbl(TestDb.Lager("A1", "1320", "MagCene")("Dug")))
+        Assert.Equal(4.0, CDbl(TestDb.Lager("A2", "1320", "MagCene")("Ulaz")))
+        Assert.Equal(0, TestDb.Redovi("SELECT * FROM RobCene WHERE SifArtikla = ?", "A1").Rows.Count)
     End Sub
 
     <Fact>
     Public Sub BrisanjeStavkeVracaMagacinskoStanje()
         Sifarnici()
-        Dim f As frmMagOst = Otvori(New frmMagOst)
+        Dim f As frmMagOst = TestDb.Prikazi(New frmMagOst)
         Dim broj = UnesiMagOst(f)
-        LoginTests.Taster(f, "T1_KeyDown", f.T13, "", Keys.F6)
+        TestDb.Taster(f, "T1_KeyDown", f.T13, "", Keys.F6)
         Assert.Equal("A2", f.T13.Text)
-        LoginTests.Taster(f, "T1_KeyDown", f.T13, "A2", Keys.F11)
+        TestDb.Taster(f, "T1_KeyDown", f.T13, "A2", Keys.F11)
         f.Close()
-        Assert.Equal(1, Redovi("SELECT * FROM MagOst WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, broj).Rows.Count)
-        Assert.Equal(0.0, CDbl(Cena("MagCene", "1320", "A2")("Ulaz")))
-        Assert.Equal(10.0, CDbl(Cena("MagCene", "1320", "A1")("Ulaz")))
+        Assert.Equal(1, TestDb.Redovi("SELECT * FROM MagOst WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, broj).Rows.Count)
+        Assert.Equal(0.0, CDbl(TestDb.Lager("A2", "1320", "MagCene")("Ulaz")))
+        Assert.Equal(10.0, CDbl(TestDb.Lager("A1", "1320", "MagCene")("Ulaz")))
     End Sub
 
     <Fact>
@@ -116,20 +67,20 @@ Public Class FormsCTests
         Sifarnici(1)
         StaviNaLager("A1", 10, 50)
         StaviNaLager("A2", 5, 20)
-        Dim f As frmRobNiveM = Otvori(New frmRobNiveM)
-        Unesi(f, "T1=" & vlngSIFRA_RAC)
+        Dim f As frmRobNiveM = TestDb.Prikazi(New frmRobNiveM)
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
         Dim broj = f.T2.Text
-        Unesi(f, "T2=" & broj, "T3=NIV")
-        Unesi(f, Danas())
-        Unesi(f, "T7=1", "T8=1", "T9=1", "T10=" & Konto, "T11=A1", "T12=10", "T13=50", "T14=60")
-        Unesi(f, "T11=A2", "T12=5", "T13=20", "T14=18")
+        TestDb.Unesi(f, "T2=" & broj, "T3=NIV")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=1", "T8=1", "T9=1", "T10=" & Konto, "T11=A1", "T12=10", "T13=50", "T14=60")
+        TestDb.Unesi(f, "T11=A2", "T12=5", "T13=20", "T14=18")
         f.Close()
-        Assert.Equal(2, Redovi("SELECT * FROM RobNiveM WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, Val(broj)).Rows.Count)
-        Dim a1 = Cena("RobCene", Konto, "A1")
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobNiveM WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, Val(broj)).Rows.Count)
+        Dim a1 = TestDb.Lager("A1", Konto)
         Assert.Equal(60.0, CDbl(a1("CenaVeliko")))
         Assert.Equal(600.0, CDbl(a1("Dug")) - CDbl(a1("Pot")))
         Assert.Equal(10.0, CDbl(a1("Ulaz")) - CDbl(a1("Izlaz")))
-        Dim a2 = Cena("RobCene", Konto, "A2")
+        Dim a2 = TestDb.Lager("A2", Konto)
         Assert.Equal(90.0, CDbl(a2("Dug")) - CDbl(a2("Pot")))
     End Sub
 
@@ -137,19 +88,19 @@ Public Class FormsCTests
     Public Sub PopisBelezIKolicineBezPromeneLagera()
         Sifarnici()
         StaviNaLager("A1", 10, 50)
-        Dim f As frmRobPopis = Otvori(New frmRobPopis)
-        Unesi(f, "T1=" & vlngSIFRA_RAC)
+        Dim f As frmRobPopis = TestDb.Prikazi(New frmRobPopis)
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
         Dim broj = f.T2.Text
-        Unesi(f, "T2=" & broj, "T3=POPIS")
-        Unesi(f, Danas())
-        Unesi(f, "T7=1", "T8=1", "T9=1", "T10=0", "T11=0", "T12=1320", "T13=A1", "T14=8", "T15=", "T16=50", "T17=400", "T18=")
-        Unesi(f, "T13=A2", "T14=3", "T15=", "T16=20", "T17=60", "T18=")
+        TestDb.Unesi(f, "T2=" & broj, "T3=POPIS")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=1", "T8=1", "T9=1", "T10=0", "T11=0", "T12=1320", "T13=A1", "T14=8", "T15=", "T16=50", "T17=400", "T18=")
+        TestDb.Unesi(f, "T13=A2", "T14=3", "T15=", "T16=20", "T17=60", "T18=")
         f.Close()
-        Dim t = Redovi("SELECT * FROM RobPopis WHERE Firma = ? AND BrojDokumenta = ? ORDER BY RB", vlngSIFRA_FIRME, Val(broj))
+        Dim t = TestDb.Redovi("SELECT * FROM RobPopis WHERE Firma = ? AND BrojDokumenta = ? ORDER BY RB", vlngSIFRA_FIRME, Val(broj))
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(8.0, CDbl(t.Rows(0)("Ulaz")))
-        Assert.Equal(10.0, CDbl(Cena("RobCene", "1320", "A1")("Ulaz")))
-        Assert.Equal(0, Redovi("SELECT * FROM RobCene WHERE SifArtikla = ?", "A2").Rows.Count)
+        Assert.Equal(10.0, CDbl(TestDb.Lager("A1")("Ulaz")))
+        Assert.Equal(0, TestDb.Redovi("SELECT * FROM RobCene WHERE SifArtikla = ?", "A2").Rows.Count)
     End Sub
 
     <Fact>
@@ -157,19 +108,19 @@ Public Class FormsCTests
         Sifarnici()
         StaviNaLager("A1", 10, 50)
         StaviNaLager("A2", 5, 20)
-        Dim f As frmRobOtp = Otvori(New frmRobOtp)
-        Unesi(f, "T1=" & vlngSIFRA_RAC)
+        Dim f As frmRobOtp = TestDb.Prikazi(New frmRobOtp)
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
         Dim broj = f.T2.Text
-        Unesi(f, "T2=" & broj, "T3=OTP")
-        Unesi(f, Danas())
-        Unesi(f, "T7=1", "T8=1", "T9=1", "T10=1", "T11=", "T12=" & Today.Day, "T13=" & Today.Month, "T14=" & (Today.Year - 2000), _
+        TestDb.Unesi(f, "T2=" & broj, "T3=OTP")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=1", "T8=1", "T9=1", "T10=1", "T11=", "T12=" & Today.Day, "T13=" & Today.Month, "T14=" & (Today.Year - 2000), _
               "T15=1", "T16=", "T17=", "T18=0", "T19=", "T20=1320", "T21=A1", "T22=3", "T23=50", "T24=150", "T25=0")
-        Unesi(f, "T21=A2", "T22=2", "T23=20", "T24=40", "T25=0")
+        TestDb.Unesi(f, "T21=A2", "T22=2", "T23=20", "T24=40", "T25=0")
         f.Close()
-        Assert.Equal(2, Redovi("SELECT * FROM RobOtp WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, Val(broj)).Rows.Count)
-        Assert.Equal(3.0, CDbl(Cena("RobCene", "1320", "A1")("Izlaz")))
-        Assert.Equal(2.0, CDbl(Cena("RobCene", "1320", "A2")("Izlaz")))
-        Assert.Equal(0, Redovi("SELECT * FROM MagCene WHERE SifArtikla = ?", "A1").Rows.Count)
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobOtp WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, Val(broj)).Rows.Count)
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A1")("Izlaz")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A2")("Izlaz")))
+        Assert.Equal(0, TestDb.Redovi("SELECT * FROM MagCene WHERE SifArtikla = ?", "A1").Rows.Count)
     End Sub
 
     <Fact>
@@ -177,34 +128,34 @@ Public Class FormsCTests
         Sifarnici()
         StaviNaLager("A1", 10, 50)
         StaviNaLager("A2", 5, 20)
-        Dim f As frmRobFakNeKupac = Otvori(New frmRobFakNeKupac)
-        Unesi(f, "T1=" & vlngSIFRA_RAC)
+        Dim f As frmRobFakNeKupac = TestDb.Prikazi(New frmRobFakNeKupac)
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
         Dim broj = f.T2.Text
-        Unesi(f, "T2=" & broj, "T3=FAK")
-        Unesi(f, Danas())
-        Unesi(f, "T7=1", "T8=1", "T9=1", "T10=1", "T11=", "T12=" & Today.Day, "T13=" & Today.Month, "T14=" & (Today.Year - 2000), _
+        TestDb.Unesi(f, "T2=" & broj, "T3=FAK")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=1", "T8=1", "T9=1", "T10=1", "T11=", "T12=" & Today.Day, "T13=" & Today.Month, "T14=" & (Today.Year - 2000), _
               "T15=1", "T16=", "T17=", "T18=", "T19=", "T20=1320", "T21=A1", "T22=3", "T23=50", "T24=", "T25=", "T26=")
-        Unesi(f, "T21=A2", "T22=2", "T23=20", "T24=", "T25=", "T26=")
+        TestDb.Unesi(f, "T21=A2", "T22=2", "T23=20", "T24=", "T25=", "T26=")
         f.Close()
-        Assert.Equal(2, Redovi("SELECT * FROM RobFakNeKupac WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, Val(broj)).Rows.Count)
-        Assert.Equal(3.0, CDbl(Cena("RobCene", "1320", "A1")("Izlaz")))
-        Assert.Equal(2.0, CDbl(Cena("RobCene", "1320", "A2")("Izlaz")))
+        Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobFakNeKupac WHERE Firma = ? AND BrojDokumenta = ?", vlngSIFRA_FIRME, Val(broj)).Rows.Count)
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A1")("Izlaz")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A2")("Izlaz")))
     End Sub
 
     <Fact>
     Public Sub NalogAnalitikeSeCuvaPoVrstiINalogu()
         Sifarnici()
-        Dim f As frmFANalog = Otvori(New frmFANalog)
-        Unesi(f, "T1=1", "T2=7", "T3=" & Today.Day, "T4=" & Today.Month, "T5=" & (Today.Year - 2000))
-        Dim datum() As String = {"T12=" & Today.Day, "T13=" & Today.Month, "T14=" & (Today.Year - 2000)}
-        Unesi(f, "T6=2040", "T7=", "T8=FAKTURA", "T9=1000", "T10=", "T11=1")
-        Unesi(f, datum)
-        Unesi(f, "T15=F-1", "T16=", "T17=", "T18=", "T19=")
-        Unesi(f, "T6=4350", "T7=", "T8=KOMPENZACIJA", "T9=", "T10=1000", "T11=1")
-        Unesi(f, datum)
-        Unesi(f, "T15=K-1", "T16=", "T17=", "T18=", "T19=")
+        Dim f As frmFANalog = TestDb.Prikazi(New frmFANalog)
+        TestDb.Unesi(f, "T1=1", "T2=7", "T3=" & Today.Day, "T4=" & Today.Month, "T5=" & (Today.Year - 2000))
+        Dim datum = TestDb.Danas("T12", "T13", "T14")
+        TestDb.Unesi(f, "T6=2040", "T7=", "T8=FAKTURA", "T9=1000", "T10=", "T11=1")
+        TestDb.Unesi(f, datum)
+        TestDb.Unesi(f, "T15=F-1", "T16=", "T17=", "T18=", "T19=")
+        TestDb.Unesi(f, "T6=4350", "T7=", "T8=KOMPENZACIJA", "T9=", "T10=1000", "T11=1")
+        TestDb.Unesi(f, datum)
+        TestDb.Unesi(f, "T15=K-1", "T16=", "T17=", "T18=", "T19=")
         f.Close()
-        Dim t = Redovi("SELECT * FROM GkAnalitika WHERE Firma = ? AND Vd = ? AND Nalog = ? ORDER BY RB", vlngSIFRA_FIRME, 1, 7)
+        Dim t = TestDb.Redovi("SELECT * FROM GkAnalitika WHERE Firma = ? AND Vd = ? AND Nalog = ? ORDER BY RB", vlngSIFRA_FIRME, 1, 7)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal("2040", CStr(t.Rows(0)("Konto")).Trim)
         Assert.Equal(1000.0, CDbl(t.Rows(0)("Dug")))
@@ -217,19 +168,19 @@ Public Class FormsCTests
     <Fact>
     Public Sub KompenzacijaSeUnosiIOtvaraIzListe()
         Sifarnici()
-        Dim f As frmKompenzacija = Otvori(New frmKompenzacija)
+        Dim f As frmKompenzacija = TestDb.Prikazi(New frmKompenzacija)
         Dim broj = f.T1.Text
-        Unesi(f, "T1=" & broj, "T2=1", "T3=" & Today.Day, "T4=" & Today.Month, "T5=" & (Today.Year - 2000))
-        Unesi(f, "T6=F-11", "T7=NASA FAKTURA", "T8=1500", "T9=")
-        Unesi(f, "T6=F-12", "T7=NJIHOVA FAKTURA", "T8=", "T9=900")
+        TestDb.Unesi(f, "T1=" & broj, "T2=1", "T3=" & Today.Day, "T4=" & Today.Month, "T5=" & (Today.Year - 2000))
+        TestDb.Unesi(f, "T6=F-11", "T7=NASA FAKTURA", "T8=1500", "T9=")
+        TestDb.Unesi(f, "T6=F-12", "T7=NJIHOVA FAKTURA", "T8=", "T9=900")
         f.Close()
-        Dim t = Redovi("SELECT * FROM Kompenzacija WHERE Firma = ? AND BrojKomitenta = ? ORDER BY RB", vlngSIFRA_FIRME, Val(broj))
+        Dim t = TestDb.Redovi("SELECT * FROM Kompenzacija WHERE Firma = ? AND BrojKomitenta = ? ORDER BY RB", vlngSIFRA_FIRME, Val(broj))
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(1, CInt(t.Rows(1)("SifraKomitenta")))
         Assert.Equal(900.0, CDbl(t.Rows(1)("Pot")))
         ' The list opens it again with its number.
-        vBrojDokumenta = Val(broj)
-        Dim g As frmKompenzacija = Otvori(New frmKompenzacija, True)
+        vBrojDokumenta = Val(broj) : vIspravkaGrid = True
+        Dim g As frmKompenzacija = TestDb.Prikazi(New frmKompenzacija)
         Assert.Equal("1", g.T2.Text)
         Assert.Equal("600.00", g.lblRazlika.Text.Replace(",", ""))
         g.Close()
@@ -238,15 +189,15 @@ Public Class FormsCTests
     <Fact>
     Public Sub KnjigaIzlaznihRacunaUzimaPodatkeKupca()
         Sifarnici()
-        Dim f As frmRobPDVi = Otvori(New frmRobPDVi)
+        Dim f As frmRobPDVi = TestDb.Prikazi(New frmRobPDVi)
         Dim iznosi = Enumerable.Range(10, 12).Select(Function(i) "T" & i & "=" & i).ToArray()
         For Each racun In {"R-1", "R-2"}
-            Unesi(f, "T1=" & racun, "T2=" & Today.Day, "T3=" & Today.Month, "T4=" & (Today.Year - 2000), "T5=" & Today.Day, "T6=" & Today.Month, "T7=" & (Today.Year - 2000), "T8=1", "T9=1")
-            Unesi(f, iznosi)
-            Unesi(f, "T22=")
+            TestDb.Unesi(f, "T1=" & racun, "T2=" & Today.Day, "T3=" & Today.Month, "T4=" & (Today.Year - 2000), "T5=" & Today.Day, "T6=" & Today.Month, "T7=" & (Today.Year - 2000), "T8=1", "T9=1")
+            TestDb.Unesi(f, iznosi)
+            TestDb.Unesi(f, "T22=")
         Next
         f.Close()
-        Dim t = Redovi("SELECT * FROM RobPDVi WHERE Firma = ? ORDER BY RB", vlngSIFRA_FIRME)
+        Dim t = TestDb.Redovi("SELECT * FROM RobPDVi WHERE Firma = ? ORDER BY RB", vlngSIFRA_FIRME)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal("R-2", t.Rows(1)("BrRacuna"))
         Assert.Equal(2, CInt(t.Rows(1)("RB")))
@@ -258,19 +209,19 @@ Public Class FormsCTests
     <Fact>
     Public Sub KnjigaUlaznihRacunaSeIspravljaPoRednomBroju()
         Sifarnici()
-        Dim f As frmRobPDVu = Otvori(New frmRobPDVu)
+        Dim f As frmRobPDVu = TestDb.Prikazi(New frmRobPDVu)
         Dim iznosi = Enumerable.Range(10, 13).Select(Function(i) "T" & i & "=" & i).ToArray()
         For Each racun In {"U-1", "U-2"}
-            Unesi(f, "T1=" & racun, "T2=" & Today.Day, "T3=" & Today.Month, "T4=" & (Today.Year - 2000), "T5=" & Today.Day, "T6=" & Today.Month, "T7=" & (Today.Year - 2000), "T8=1", "T9=2")
-            Unesi(f, iznosi)
+            TestDb.Unesi(f, "T1=" & racun, "T2=" & Today.Day, "T3=" & Today.Month, "T4=" & (Today.Year - 2000), "T5=" & Today.Day, "T6=" & Today.Month, "T7=" & (Today.Year - 2000), "T8=1", "T9=2")
+            TestDb.Unesi(f, iznosi)
         Next
         f.cmdIspravka.PerformClick()
-        LoginTests.Taster(f, "TXTRB_KeyDown", f.txtRB, "1")
+        TestDb.Taster(f, "TXTRB_KeyDown", f.txtRB, "1")
         Assert.Equal("U-1", f.T1.Text)
-        Unesi(f, "T1=U-1A", "T2=" & Today.Day, "T3=" & Today.Month, "T4=" & (Today.Year - 2000), "T5=" & Today.Day, "T6=" & Today.Month, "T7=" & (Today.Year - 2000), "T8=1", "T9=2")
-        Unesi(f, iznosi)
+        TestDb.Unesi(f, "T1=U-1A", "T2=" & Today.Day, "T3=" & Today.Month, "T4=" & (Today.Year - 2000), "T5=" & Today.Day, "T6=" & Today.Month, "T7=" & (Today.Year - 2000), "T8=1", "T9=2")
+        TestDb.Unesi(f, iznosi)
         f.Close()
-        Dim t = Redovi("SELECT * FROM RobPDVu WHERE Firma = ? ORDER BY RB", vlngSIFRA_FIRME)
+        Dim t = TestDb.Redovi("SELECT * FROM RobPDVu WHERE Firma = ? ORDER BY RB", vlngSIFRA_FIRME)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal("U-1A", t.Rows(0)("BrRacuna"))
         Assert.Equal(22.0, CDbl(t.Rows(0)("PDVNe")))

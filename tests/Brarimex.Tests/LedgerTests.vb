@@ -1,12 +1,8 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The general ledger (FINANSIJSKO: vouchers, posting, cards, balances, statements) and the finance
 ''' analytics reached from FINANSIJSKO and IZVESTAJI, on a fresh database.
 ''' </summary>
 Public Class LedgerTests
-    Private Const Sve As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
-
     ''' <summary>One voucher line of GkNalog (or a table of the same columns), dated in the login year.</summary>
     Private Shared Sub Stavka(ByVal tabela As String, ByVal vd As Integer, ByVal nalog As Integer, ByVal rb As Integer, ByVal konto As String, ByVal dug As Double, ByVal pot As Double, Optional ByVal sifAnal As Integer = 0, Optional ByVal mesec As Integer = 1)
         TestDb.Upis("INSERT INTO " & tabela & " (Firma, Vd, Nalog, RB, Konto, Pkonto, Opis, DatumNal, Dug, Pot, SifAnal, DatumDok, BrDok, DatumVal, Korisnik) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
@@ -17,33 +13,6 @@ Public Class LedgerTests
     Private Shared Sub UravnotezenNalog(Optional ByVal tabela As String = "GkNalog")
         Stavka(tabela, 1, 7, 1, "5130", 150, 0)
         Stavka(tabela, 1, 7, 2, "4350", 0, 150, 5)
-    End Sub
-
-    Private Shared Sub Klik(ByVal f As Form, ByVal handler As String)
-        f.GetType().GetMethod(handler, Sve).Invoke(f, New Object() {f, EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Runs pokreni, which opens a T modally; once it shows, runs uradi on it and closes it.</summary>
-    Private Shared Sub Modalno(Of T As Form)(ByVal pokreni As Action, ByVal uradi As Action(Of T))
-        Dim izuzetak As Exception = Nothing
-        Dim sat As New Timer With {.Interval = 50}
-        AddHandler sat.Tick, Sub(s, e)
-                                 For Each f In Application.OpenForms.OfType(Of T)().ToList()
-                                     sat.Stop()
-                                     Try
-                                         ' Xvfb has no window manager to activate it.
-                                         GetType(Form).GetMethod("OnActivated", Sve).Invoke(f, New Object() {EventArgs.Empty})
-                                         uradi(f)
-                                     Catch ex As Exception
-                                         izuzetak = ex
-                                     End Try
-                                     f.Close()
-                                 Next
-                             End Sub
-        sat.Start()
-        pokreni()
-        sat.Stop() : sat.Dispose()
-        If izuzetak IsNot Nothing Then Throw New Exception("u modalnoj formi", izuzetak)
     End Sub
 
     Private Shared Function Broj(ByVal sql As String, ByVal ParamArray vrednosti() As Object) As Double
@@ -171,13 +140,12 @@ Public Class LedgerTests
         UravnotezenNalog()
         TipK = 2 : vTabelaP = "GkNalog"
         Dim f = TestDb.Prikazi(New frmGkNalog)
-        TestDb.Taster(f, "T1_KeyDown", f.T1, "1")
-        TestDb.Taster(f, "T1_KeyDown", f.T2, "7")
+        TestDb.Unesi(f, "T1=1", "T2=7")
         For Each dugme In {"cmdStampa_Click", "cmdZbirni_Click"}
-            Modalno(Of frmRobStampaDok)(Sub() Klik(f, dugme), Sub(s)
-                                                                 Assert.Equal("7", s.T1.Text)
-                                                                 s.cmdPrikazi.PerformClick()
-                                                             End Sub)
+            TestDb.Modalno(Of frmRobStampaDok)(Sub() TestDb.Pozovi(f, dugme), Sub(s)
+                                                                                  Assert.Equal("7", s.T1.Text)
+                                                                                  s.cmdPrikazi.PerformClick()
+                                                                              End Sub)
             Assert.Contains("{Nalog.Vd}=1 and {Nalog.Nalog}>=7", reportG.RecordSelectionFormula)
         Next
         Assert.IsType(Of rptGkNalog33)(reportG)
@@ -194,13 +162,10 @@ Public Class LedgerTests
         Else
             f.cmdNov.PerformClick()
         End If
-        For Each p In {"T1=1", "T2=2", "T3=1", "T4=" & (TestDb.Godina - 2000), "T5=" & vrsta}
-            Dim polje As TextBox = f.Controls.Find(p.Substring(0, 2), True)(0)
-            TestDb.Taster(f, "T1_KeyDown", polje, p.Substring(3))
-        Next
+        TestDb.Unesi(f, "T1=1", "T2=2", "T3=1", "T4=" & (TestDb.Godina - 2000), "T5=" & vrsta)
         TestDb.Taster(f, "T1_KeyDown", f.T6, f.T6.Text)
         For Each p In {"T7=UPLATA", "T8=" & iznos, "T9=2040", "T10=5"}
-            Dim polje As TextBox = f.Controls.Find(p.Split("="c)(0), True)(0)
+            Dim polje As TextBox = TestDb.Polje(f, p.Split("="c)(0))
             If p <> "T7=UPLATA" AndAlso Not polje.Enabled Then Exit For
             TestDb.Taster(f, "T1_KeyDown", polje, p.Split("="c)(1))
         Next
@@ -227,7 +192,7 @@ Public Class LedgerTests
     Public Sub NalogIDnevnikBlagajneIBrisanjeDana()
         TestDb.Prijavi()
         Dim f = Blagajna(1, 500)
-        Modalno(Of frmGkBlaNalog)(Sub() f.cmdStampa.PerformClick(), Sub(s) s.cmdPrikazi.PerformClick())
+        TestDb.Modalno(Of frmGkBlaNalog)(Sub() f.cmdStampa.PerformClick(), Sub(s) s.cmdPrikazi.PerformClick())
         Assert.Contains("{GkBlagajna.NaplataIsplata}= 1 and {GkBlagajna.BrojDokumenta}= 1", reportG.RecordSelectionFormula)
         f.Close()
         Dim d = TestDb.Prikazi(New frmGkBlaDnevnik)
@@ -248,28 +213,20 @@ Public Class LedgerTests
 
     ' ---- G10 posting templates, G11 price difference ----
 
-    Private Shared Function Polje(ByVal f As Form, ByVal ime As String) As TextBox
-        Return f.Controls.Find(ime, True)(0)
-    End Function
-
     <Fact>
     Public Sub SablonSeUpisujeCitaIBrise()
         TestDb.Prijavi()
         Dim f = TestDb.Prikazi(New frmGkSablon)
-        TestDb.Taster(f, "T1_KeyDown", f.T0, "0")
-        TestDb.Taster(f, "T1_KeyDown", f.T1, "1")
-        TestDb.Taster(f, "T1_KeyDown", f.T2, "1320")
+        TestDb.Unesi(f, "T0=0", "T1=1", "T2=1320")
         For i = 3 To 97
-            Polje(f, "T" & i).Text = ""
+            TestDb.Polje(f, "T" & i).Text = ""
         Next
         f.T3.Text = "DOBAVLJAC" : f.T6.Text = "4350" : f.T11.Text = "2700"
-        TestDb.Taster(f, "T1_KeyDown", Polje(f, "T98"), "")
+        TestDb.Taster(f, "T1_KeyDown", TestDb.Polje(f, "T98"), "")
         f.Close()
         Assert.Equal("4350", TestDb.Redovi("SELECT KontoPot FROM GkSablon WHERE Vp = 1 AND Konto = '1320' AND Avans = 0").Rows(0)(0))
         Dim g = TestDb.Prikazi(New frmGkSablon)
-        TestDb.Taster(g, "T1_KeyDown", g.T0, "0")
-        TestDb.Taster(g, "T1_KeyDown", g.T1, "1")
-        TestDb.Taster(g, "T1_KeyDown", g.T2, "1320")
+        TestDb.Unesi(g, "T0=0", "T1=1", "T2=1320")
         Assert.Equal("2700", g.T11.Text)
         TestDb.Taster(g, "T1_KeyDown", g.T2, "1320", Keys.F11)
         g.Close()
@@ -287,9 +244,7 @@ Public Class LedgerTests
         Next
         Dim f = TestDb.Prikazi(New frmGkRazUCeni)
         Assert.Equal("1329", f.T8.Text)
-        For Each p In {"T1=1", "T2=40", "T3=31", "T4=1", "T5=" & (TestDb.Godina - 2000), "T6=1320", "T7=100", "T8=1329", "T9=100", "T10=5011", "T11=100"}
-            TestDb.Taster(f, "T1_KeyDown", Polje(f, p.Split("="c)(0)), p.Split("="c)(1))
-        Next
+        TestDb.Unesi(f, "T1=1", "T2=40", "T3=31", "T4=1", "T5=" & (TestDb.Godina - 2000), "T6=1320", "T7=100", "T8=1329", "T9=100", "T10=5011", "T11=100")
         Assert.True(f.cmdKontiraj.Enabled)
         f.cmdKontiraj.PerformClick()
         Assert.Equal("20", f.LProc.Text)
@@ -302,22 +257,16 @@ Public Class LedgerTests
 
     ' ---- G18-G20 custom report: groups, links, processing ----
 
-    Private Shared Sub Unesi(ByVal f As Form, ByVal ParamArray polja() As String)
-        For Each p In polja
-            TestDb.Taster(f, "T1_KeyDown", Polje(f, p.Split("="c)(0)), p.Substring(p.IndexOf("="c) + 1))
-        Next
-    End Sub
-
     <Fact>
     Public Sub GrupaIzvestajaSeUpisujeIspravljaIBrise()
         TestDb.Prijavi()
         Dim f = TestDb.Prikazi(New frmGkGrupa)
-        Unesi(f, "T1=3", "T2=TROSKOVI", "T3=1", "T4=KLASA 5")
-        Unesi(f, "T1=3")
+        TestDb.Unesi(f, "T1=3", "T2=TROSKOVI", "T3=1", "T4=KLASA 5")
+        TestDb.Unesi(f, "T1=3")
         Assert.Equal("TROSKOVI", f.T2.Text)
-        Unesi(f, "T2=TROSKOVI RADA", "T3=1", "T4=")
+        TestDb.Unesi(f, "T2=TROSKOVI RADA", "T3=1", "T4=")
         Assert.Equal("TROSKOVI RADA", TestDb.Redovi("SELECT Naziv FROM GkGrupa WHERE Firma = 1 AND Sifra = 3").Rows(0)(0))
-        Unesi(f, "T1=3")
+        TestDb.Unesi(f, "T1=3")
         TestDb.Taster(f, "T1_KeyDown", f.T2, f.T2.Text, Keys.F11)
         f.Close()
         Assert.Equal(0.0, Broj("SELECT COUNT(*) FROM GkGrupa"))
@@ -327,11 +276,11 @@ Public Class LedgerTests
     Public Sub VezaGrupeIKontaSeUpisujeIBrise()
         TestDb.Prijavi()
         Dim f = TestDb.Prikazi(New frmGkVeze)
-        Unesi(f, "T1=3", "T2=5130", "T3=100", "T4=MATERIJAL")
-        Unesi(f, "T1=3", "T2=5130", "T3=100")
+        TestDb.Unesi(f, "T1=3", "T2=5130", "T3=100", "T4=MATERIJAL")
+        TestDb.Unesi(f, "T1=3", "T2=5130", "T3=100")
         Assert.Equal("MATERIJAL", f.T4.Text)
         TestDb.Taster(f, "T1_KeyDown", f.T4, f.T4.Text, Keys.F11)
-        Unesi(f, "T1=3", "T2=5130", "T3=", "T4=")
+        TestDb.Unesi(f, "T1=3", "T2=5130", "T3=", "T4=")
         f.Close()
         Assert.Equal({""}, TestDb.Redovi("SELECT Pkon FROM GkVeze WHERE Firma = 1 AND Sifra = 3").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
     End Sub
@@ -344,11 +293,11 @@ Public Class LedgerTests
         UravnotezenNalog("GKKartica")
         Stavka("GKKartica", 1, 9, 1, "5130", 40, 0, 0, 3)
         Dim f = TestDb.Prikazi(New frmGkVezeO)
-        Unesi(f, "T1=1", "T2=2", "T3=" & f.T3.Text, "T4=31", "T5=12", "T6=" & f.T6.Text)
+        TestDb.Unesi(f, "T1=1", "T2=2", "T3=" & f.T3.Text, "T4=31", "T5=12", "T6=" & f.T6.Text)
         f.cmdObradi.PerformClick()
         Dim r = TestDb.Redovi("SELECT DugS, PotS, DugSD, PotSD FROM GkIzve WHERE Firma = 1 AND Sifra = 3").Rows(0)
         Assert.Equal({190.0, 150.0, 40.0, 0.0}, r.ItemArray.Select(Function(x) CDbl(x)).ToArray())
-        Modalno(Of frmStampa)(Sub() f.cmdStampa.PerformClick(), Sub(s) Assert.Equal("{GkIzve.Firma}=1", Izvestaj(s.CrystalReportViewer1).RecordSelectionFormula))
+        TestDb.Modalno(Of frmStampa)(Sub() f.cmdStampa.PerformClick(), Sub(s) Assert.Equal("{GkIzve.Firma}=1", Izvestaj(s.CrystalReportViewer1).RecordSelectionFormula))
         f.Close()
     End Sub
 
@@ -400,9 +349,9 @@ Public Class LedgerTests
         s.Close()
         Assert.Equal(500.0, Tg("GkBilansUspeha", 1100))
         Dim i = TestDb.Prikazi(New frmGkBilansUspehaIspravka)
-        Unesi(i, "T1=1002")
+        TestDb.Unesi(i, "T1=1002")
         Assert.Equal("501", i.lb1.Text)
-        Unesi(i, "T2=10", "T3=450")
+        TestDb.Unesi(i, "T2=10", "T3=450")
         i.Close()
         Assert.Equal(450.0, Tg("GkBilansUspeha", 1002))
         Assert.Equal(10.0, Broj("SELECT PG FROM GkBilansUspeha WHERE Firma = 1 AND AOPU = 1002"))
@@ -435,12 +384,12 @@ Public Class LedgerTests
         Stavka("GKKartica", 1, 7, 2, "4350", 0, 150, 5)
         Dim f = TestDb.Prikazi(New frmGridPregledGk)
         Assert.Equal(2, f.DataGridView1.Rows.Count)
-        Klik(f, "frmGridDok_Activated")
-        f.GetType().GetMethod("DataGridView1_CellClick", Sve).Invoke(f, New Object() {f, New DataGridViewCellEventArgs(0, 1)})
-        Modalno(Of frmGkKarticaSif)(Sub() f.cmdKartica.PerformClick(), Sub(k)
-                                                                          TestDb.Taster(k, "T1_KeyDown", k.T8, k.T8.Text)
-                                                                          k.cmdPrikazi.PerformClick()
-                                                                      End Sub)
+        TestDb.Pozovi(f, "frmGridDok_Activated")
+        TestDb.Pozovi(f, "DataGridView1_CellClick", f, New DataGridViewCellEventArgs(0, 1))
+        TestDb.Modalno(Of frmGkKarticaSif)(Sub() f.cmdKartica.PerformClick(), Sub(k)
+                                                                                  TestDb.Taster(k, "T1_KeyDown", k.T8, k.T8.Text)
+                                                                                  k.cmdPrikazi.PerformClick()
+                                                                              End Sub)
         f.Close()
         Assert.Contains("{GKKartica.Konto}>='4350' and {GKKartica.Konto}<='4350'", reportG.RecordSelectionFormula)
     End Sub
@@ -461,12 +410,12 @@ Public Class LedgerTests
         Analitika()
         Dim f = TestDb.Prikazi(New frmGridPregledIzvestaji)
         Assert.Equal("2040", f.DataGridView1.Rows(0).Cells(0).Value)
-        f.GetType().GetMethod("DataGridView1_CellClick", Sve).Invoke(f, New Object() {f, New DataGridViewCellEventArgs(0, 0)})
+        TestDb.Pozovi(f, "DataGridView1_CellClick", f, New DataGridViewCellEventArgs(0, 0))
         Dim red = CType(f.DataGridView2.DataSource, DataTable).Rows(0)
         Assert.Equal(5, CInt(red("Komitent")))
         Assert.Equal(600.0, CDbl(red("Saldo")))
-        f.GetType().GetMethod("DataGridView2_CellClick", Sve).Invoke(f, New Object() {f, New DataGridViewCellEventArgs(0, 0)})
-        Modalno(Of frmStampa)(Sub() f.cmdKartica.PerformClick(), Sub(s) Assert.IsType(Of rptFaKarticaAnal)(s.CrystalReportViewer1.ReportSource))
+        TestDb.Pozovi(f, "DataGridView2_CellClick", f, New DataGridViewCellEventArgs(0, 0))
+        TestDb.Modalno(Of frmStampa)(Sub() f.cmdKartica.PerformClick(), Sub(s) Assert.IsType(Of rptFaKarticaAnal)(s.CrystalReportViewer1.ReportSource))
         f.Close()
         Assert.Contains("{GkKarticaAnal.SifAnal}=5", reportG.RecordSelectionFormula)
     End Sub
@@ -479,7 +428,7 @@ Public Class LedgerTests
         For i = 0 To 3
             TipK = tipovi(i)
             Dim f = TestDb.Prikazi(New frmFAKartica)
-            TestDb.Taster(f, "T1_KeyDown", f.T2, "5")
+            TestDb.Unesi(f, "T2=5")
             Assert.Equal("KUPAC DOO", f.lb3.Text)
             f.cmdPrikazi.PerformClick()
             Assert.Contains(ocekivano(i), Izvestaj(f.CrystalReportViewer1).RecordSelectionFormula)
@@ -508,7 +457,7 @@ Public Class LedgerTests
     Public Sub IzvodOtvorenihStavkiISpornaPotrazivanja()
         Analitika()
         Dim f = TestDb.Prikazi(New frmFAIzvod)
-        TestDb.Taster(f, "T1_KeyDown", f.T5, "5")
+        TestDb.Unesi(f, "T5=5")
         f.T2.Text = "1" : f.T3.Text = "1"
         f.cmdPrikazi.PerformClick()
         Assert.Contains("{GkKarticaAnal.SifAnal}=5", Izvestaj(f.CrystalReportViewer1).RecordSelectionFormula)
@@ -518,7 +467,7 @@ Public Class LedgerTests
         f.Close()
         Dim g = TestDb.Prikazi(New frmFaKontoDana)
         g.T1.Text = "2040" : g.T2.Text = "30"
-        Modalno(Of frmStampa)(Sub() g.cmdPrikazi.PerformClick(), Sub(s) Assert.Contains("{GkKarticaAnalDospelo.Dana} > 30", Izvestaj(s.CrystalReportViewer1).RecordSelectionFormula))
+        TestDb.Modalno(Of frmStampa)(Sub() g.cmdPrikazi.PerformClick(), Sub(s) Assert.Contains("{GkKarticaAnalDospelo.Dana} > 30", Izvestaj(s.CrystalReportViewer1).RecordSelectionFormula))
         g.Close()
     End Sub
 
@@ -549,10 +498,10 @@ Public Class LedgerTests
         Stavka("GkNalog", 1, 7, 1, "5130", 150, 0)
         Stavka("GkNalog", 1, 7, 2, "1320", 0, 150)
         Dim f = TestDb.Prikazi(New frmGkNalog)
-        Unesi(f, "T1=1", "T2=7")
+        TestDb.Unesi(f, "T1=1", "T2=7")
         f.cmdIspravka.PerformClick()
         Assert.Equal("1320", f.T6.Text.Trim)
-        Unesi(f, "T6=1320", "T7=", "T8=ISPRAVKA", "T9=0", "T10=150")
+        TestDb.Unesi(f, "T6=1320", "T7=", "T8=ISPRAVKA", "T9=0", "T10=150")
         f.Close()
         Dim t = TestDb.Redovi("SELECT Opis FROM GkNalog WHERE Vd = 1 AND Nalog = 7 ORDER BY RB")
         Assert.Equal({"STAVKA 1", "ISPRAVKA"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim).ToArray())
@@ -564,8 +513,8 @@ Public Class LedgerTests
         UravnotezenNalog("GkAnalitika")
         TipK = 2 : vTabelaP = "GkAnalitika"
         Dim f = TestDb.Prikazi(New frmFANalog)
-        Unesi(f, "T1=1", "T2=7")
-        Modalno(Of frmRobStampaDok)(Sub() f.cmdStampa.PerformClick(), Sub(s) s.cmdPrikazi.PerformClick())
+        TestDb.Unesi(f, "T1=1", "T2=7")
+        TestDb.Modalno(Of frmRobStampaDok)(Sub() f.cmdStampa.PerformClick(), Sub(s) s.cmdPrikazi.PerformClick())
         f.Close()
         Assert.IsType(Of rptFaAnalitika)(reportG)
         Assert.Contains("{GkAnalitika.Vd}=1 and {GkAnalitika.Nalog}>=7", reportG.RecordSelectionFormula)
@@ -576,10 +525,10 @@ Public Class LedgerTests
         TestDb.Prijavi()
         Dim f = TestDb.Prikazi(New frmKompenzacija)
         f.T1.Text = "4"
-        Modalno(Of frmKompenzacijaStampa)(Sub() Klik(f, "cmdStampa_Click"), Sub(s)
-                                                                                Assert.Equal("4", s.T1.Text)
-                                                                                s.cmdPrikazi.PerformClick()
-                                                                            End Sub)
+        TestDb.Modalno(Of frmKompenzacijaStampa)(Sub() TestDb.Pozovi(f, "cmdStampa_Click"), Sub(s)
+                                                                                                Assert.Equal("4", s.T1.Text)
+                                                                                                s.cmdPrikazi.PerformClick()
+                                                                                            End Sub)
         f.Close()
         Assert.Equal("{Kompenzacija.Firma}=1and {Kompenzacija.BrojKomitenta}=4", reportG.RecordSelectionFormula)
     End Sub

@@ -7,26 +7,8 @@ Imports System.Reflection
 ''' </summary>
 Public Class MasterTests
 
-    ''' <summary>Runs the action; gives back the names of the modal forms it opened, each closed at once.</summary>
-    Private Shared Function Otvara(ByVal radnja As Action) As String
-        Dim imena As New List(Of String)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub(s, e)
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Modal AndAlso f.GetType().Name <> "MessageBoxForm" Then imena.Add(f.GetType().Name) : f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            radnja()
-        Finally
-            t.Dispose()
-        End Try
-        Return String.Join(",", imena)
-    End Function
-
     ''' <summary>Types the values into T1, T2, ... in entry order, each closed with Enter.</summary>
-    Private Shared Sub Unesi(ByVal f As Form, ByVal handler As String, ByVal vrednosti As String)
+    Private Shared Sub UnesiRedom(ByVal f As Form, ByVal handler As String, ByVal vrednosti As String)
         Dim i As Integer = 1
         For Each v In vrednosti.Split("|"c)
             TestDb.Taster(f, handler, CType(f.Controls.Find("T" & i, True)(0), TextBox), v)
@@ -45,11 +27,11 @@ Public Class MasterTests
     Public Sub SifraSeUnosiNalaziIIspravlja(ByVal forma As String, ByVal tabela As String, ByVal vrednosti As String)
         TestDb.Prijavi()
         Dim f = TestDb.Prikazi(CType(Activator.CreateInstance(GetType(frmMat).Assembly.GetType("Brarimex." & forma, True)), Form))
-        Unesi(f, "T1_KeyDown", vrednosti)
+        UnesiRedom(f, "T1_KeyDown", vrednosti)
         Dim t2 = CType(f.Controls.Find("T2", True)(0), TextBox)
-        Unesi(f, "T1_KeyDown", "91")
+        UnesiRedom(f, "T1_KeyDown", "91")
         Assert.Equal(vrednosti.Split("|"c)(1), t2.Text)
-        Unesi(f, "T1_KeyDown", vrednosti.Replace("PROBA", "ISPRAVKA"))
+        UnesiRedom(f, "T1_KeyDown", vrednosti.Replace("PROBA", "ISPRAVKA"))
         f.Close()
         Dim red = TestDb.Redovi("SELECT * FROM " & tabela & " WHERE Sifra = 91")
         Assert.Equal(1, red.Rows.Count)
@@ -60,16 +42,16 @@ Public Class MasterTests
     Public Sub KomitentSeUnosiUpozoravaNaIstiPibIBrise()
         TestDb.Prijavi()
         Dim f = TestDb.Prikazi(New frmMatKomitent)
-        Unesi(f, "T1_KeyDown", "91|KUPAC JEDAN")
+        UnesiRedom(f, "T1_KeyDown", "91|KUPAC JEDAN")
         TestDb.Taster(f, "T1_KeyDown", f.T10, "100200300")
         TestDb.Taster(f, "T1_KeyDown", f.T11, "DA")
         TestDb.Taster(f, "T1_KeyDown", f.T24, "")
         Assert.Equal("KUPAC JEDAN", TestDb.Redovi("SELECT Naziv FROM MatKomitent WHERE Pib = ?", "100200300").Rows(0)(0))
-        Unesi(f, "T1_KeyDown", "92|KUPAC DVA")
+        UnesiRedom(f, "T1_KeyDown", "92|KUPAC DVA")
         TestDb.Poruke.Clear()
         TestDb.Taster(f, "T1_KeyDown", f.T10, "100200300")
         Assert.Single(TestDb.Poruke)
-        Unesi(f, "T1_KeyDown", "91")
+        UnesiRedom(f, "T1_KeyDown", "91")
         TestDb.Taster(f, "T1_KeyDown", f.T2, f.T2.Text, Keys.F11)
         f.Close()
         Assert.Equal(0, TestDb.Redovi("SELECT * FROM MatKomitent WHERE Sifra = 91").Rows.Count)
@@ -82,15 +64,7 @@ Public Class MasterTests
         ' The note form reads the partner code from the default instance, as F3 opens it there.
         Dim forme = GetType(frmMat).Assembly.GetType("Brarimex.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         Dim f = TestDb.Prikazi(CType(forme.GetType().GetProperty("frmMatKomitent").GetValue(forme), frmMatKomitent))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub(s, e)
-                               For Each p In Application.OpenForms.OfType(Of frmMatKomitentPom).ToList()
-                                   p.RTB1.Text = "placa na vreme" : p.Close()
-                               Next
-                           End Sub
-        t.Start()
-        TestDb.Taster(f, "T1_KeyDown", f.T1, "91", Keys.F3)
-        t.Dispose()
+        TestDb.Modalno(Of frmMatKomitentPom)(Sub() TestDb.Taster(f, "T1_KeyDown", f.T1, "91", Keys.F3), Sub(p) p.RTB1.Text = "placa na vreme")
         f.Close()
         Assert.Equal("placa na vreme", TestDb.Redovi("SELECT Napomena FROM MatKomitentPom WHERE Sifra = 91").Rows(0)(0))
     End Sub
@@ -119,8 +93,8 @@ Public Class MasterTests
         TestDb.Prijavi()
         TestDb.Upis("INSERT INTO MatValute (Sifra, Naziv, VaziZa, Oznaka) VALUES (978, 'EVRO', 1, 'EUR')")
         Dim f = TestDb.Prikazi(New frmKurs)
-        Unesi(f, "T1_KeyDown", "10|2|2026|978|1|117.2|116.9|117.5")
-        Unesi(f, "T1_KeyDown", "10|2|2026|978")
+        UnesiRedom(f, "T1_KeyDown", "10|2|2026|978|1|117.2|116.9|117.5")
+        UnesiRedom(f, "T1_KeyDown", "10|2|2026|978")
         Assert.Equal(117.2, Val(f.T6.Text))
         f.Close()
         Assert.Equal(117.5, CDbl(TestDb.Redovi("SELECT KursP FROM Kurs WHERE Sifra = 978").Rows(0)(0)))
@@ -131,8 +105,8 @@ Public Class MasterTests
         TestDb.Prijavi()
         TestDb.Upis("INSERT INTO MatArtikla (Firma, Sifra, Naziv, Rezerva, Jm) VALUES (?, 'A1', 'ARTIKAL', '', 'KOM')", vlngSifarnik)
         Dim f = TestDb.Prikazi(New frmMatCenovnik)
-        Unesi(f, "T1_KeyDown", "3|A1|250|5")
-        Unesi(f, "T1_KeyDown", "3|A1")
+        UnesiRedom(f, "T1_KeyDown", "3|A1|250|5")
+        UnesiRedom(f, "T1_KeyDown", "3|A1")
         Assert.Equal("250", f.T3.Text)
         f.Close()
         Assert.Equal(250.0, CDbl(TestDb.Redovi("SELECT Cena FROM MatCenovnik WHERE SifCenovnika = 3 AND SifArtikla = 'A1'").Rows(0)(0)))
@@ -156,8 +130,7 @@ Public Class MasterTests
             bmp.Save(slika, Imaging.ImageFormat.Png)
         End Using
         Dim f = TestDb.Prikazi(New frmMatFirmaLogo)
-        UzFajl(slika, Sub() GetType(frmMatFirmaLogo).GetMethod("PictureBox_Click", BindingFlags.Instance Or BindingFlags.NonPublic) _
-            .Invoke(f, New Object() {f.PictureBox2, EventArgs.Empty}))
+        TestDb.UzDa(Sub() TestDb.Pozovi(f, "PictureBox_Click", f.PictureBox2), slika)
         f.Close()
         Assert.False(IsDBNull(TestDb.Redovi("SELECT Logo3 FROM MatFirmaLogo WHERE Firma = 1").Rows(0)(0)))
         f = TestDb.Prikazi(New frmMatFirmaLogo)
@@ -170,8 +143,8 @@ Public Class MasterTests
     Public Sub ParametriKnjizenjaSeUnoseIStampaju()
         TestDb.Prijavi()
         Dim f = TestDb.Prikazi(New frmRobParametri)
-        Unesi(f, "T1_KeyDown", "FAK|2|1|2040|6020")
-        Unesi(f, "T1_KeyDown", "FAK")
+        UnesiRedom(f, "T1_KeyDown", "FAK|2|1|2040|6020")
+        UnesiRedom(f, "T1_KeyDown", "FAK")
         Assert.Equal("2040", f.T4.Text)
         f.Close()
         Dim s = TestDb.Prikazi(New frmRobParametriSif)
@@ -194,42 +167,12 @@ Public Class MasterTests
         Next
     End Sub
 
-    ''' <summary>
-    ''' Answers the file dialog the action opens with the path, and "Yes" to its message boxes
-    ''' (TestDb's closer, which would only close them, is held meanwhile).
-    ''' </summary>
-    Private Shared Sub UzFajl(ByVal putanja As String, ByVal radnja As Action)
-        Dim zatvarac = CType(GetType(TestDb).GetField("zatvarac", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), Timer)
-        zatvarac.Stop()
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub(s, e)
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   Dim dugmad = f.Controls.OfType(Of Button)()
-                                   If f.GetType().Name = "MessageBoxForm" Then
-                                       TestDb.Poruke.Add(f.Text)
-                                       dugmad.First(Function(b) b.Text = "Yes" OrElse b.Text = "OK").PerformClick()
-                                   ElseIf f.GetType().Name = "DialogForm" Then
-                                       f.Controls.OfType(Of ComboBox)().Where(Function(c) c.GetType() Is GetType(ComboBox))(1).Text = putanja
-                                       dugmad.First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            radnja()
-        Finally
-            t.Dispose()
-            zatvarac.Start()
-        End Try
-    End Sub
-
     Private Shared Function IzmenaBaze() As frmIzmenaBaze
         TestDb.Prijavi()
         TestDb.Upis("INSERT INTO MatOpstina (Sifra, Naziv, Ptt) VALUES (11, 'NOVI SAD', NULL)")
         Dim f = TestDb.Prikazi(New frmIzmenaBaze)
         Assert.False(f.cmdSveTabele.Enabled)
-        GetType(frmIzmenaBaze).GetMethod("frmIzmenaBaze_MouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic) _
-            .Invoke(f, New Object() {f, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+        TestDb.Pozovi(f, "frmIzmenaBaze_MouseDoubleClick", f, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
         f.cmdSveTabele.PerformClick()
         f.ComboBox1.Text = "MatOpstina Redova=1"
         Return f
@@ -261,7 +204,7 @@ Public Class MasterTests
         File.Copy(putD, druga)
         TestDb.Upis("DELETE FROM MatOpstina")
         TestDb.Upis("DELETE FROM MatRac")
-        UzFajl(druga, Sub() f.Button2.PerformClick())
+        TestDb.UzDa(Sub() f.Button2.PerformClick(), druga)
         f.Close()
         Assert.Equal("NOVI SAD", TestDb.Redovi("SELECT Naziv FROM MatOpstina WHERE Sifra = 11").Rows(0)(0))
         Assert.Equal(5, TestDb.Redovi("SELECT * FROM MatRac").Rows.Count)
@@ -271,9 +214,9 @@ Public Class MasterTests
     Public Sub IzmenaBazeIzvoziTabeluUTekstIXml()
         Dim f = IzmenaBaze()
         Dim txt = putD & ".txt", xml = putD & ".xml"
-        UzFajl(txt, Sub() f.cmdTXT.PerformClick())
+        TestDb.UzDa(Sub() f.cmdTXT.PerformClick(), txt)
         Assert.StartsWith("11#NOVI SAD##", File.ReadAllLines(txt)(0))
-        UzFajl(xml, Sub() f.cmdXML.PerformClick())
+        TestDb.UzDa(Sub() f.cmdXML.PerformClick(), xml)
         f.Close()
         Assert.Contains("<Naziv>NOVI SAD</Naziv>", File.ReadAllText(xml))
     End Sub
@@ -283,29 +226,27 @@ Public Class MasterTests
         Direk = Path.GetDirectoryName(putD)
         Dim g = TestDb.Prikazi(New frmEVRILIX)
         Assert.Contains("GODINA :    " & TestDb.Godina, g.Text)
-        Dim klik = GetType(frmEVRILIX).GetMethod("Label1_Click", BindingFlags.Instance Or BindingFlags.NonPublic)
         Dim otvorene As New List(Of String)
         For Each n In {"Label2", "Label3", "Label4", "Label6", "Label7", "Label9", "Label10", "Label11"}
-            otvorene.Add(Otvara(Sub() klik.Invoke(g, New Object() {g.Controls.Find(n, True)(0), EventArgs.Empty})))
+            otvorene.Add(TestDb.Otvara(Sub() TestDb.Pozovi(g, "Label1_Click", TestDb.Polje(g, n))))
         Next
         Assert.Equal("frmMat frmFin frmRob frmAnaliza frmIzvestaji frmRadnje frmIzmenaBaze frmSql", String.Join(" ", otvorene))
-        Assert.Equal("frmRobFakInos", Otvara(Sub() GetType(frmEVRILIX).GetMethod("PB1_Click", BindingFlags.Instance Or BindingFlags.NonPublic) _
-            .Invoke(g, New Object() {g.PB8, EventArgs.Empty})))
+        Assert.Equal("frmRobFakInos", TestDb.Otvara(Sub() TestDb.Pozovi(g, "PB1_Click", g.PB8)))
         ' ZASTITA: the protection tool is not installed next to the program.
         TestDb.Poruke.Clear()
-        klik.Invoke(g, New Object() {g.Label5, EventArgs.Empty})
+        TestDb.Pozovi(g, "Label1_Click", g.Label5)
         Assert.Equal({"Obavestenje"}, TestDb.Poruke)
         g.Close()
     End Sub
 
     <Fact>
     Public Sub NovaGodinaBezAktivacionogKodaSeNeOtvara()
-        Dim f = LoginTests.OtvoriPrijavu()
+        Dim f = TestDb.OtvoriPrijavu()
         TestDb.Taster(f, "T0_KeyDown", f.T0, CStr(TestDb.Godina))
         TestDb.Taster(f, "T0_KeyDown", f.T1, "admin")
         TestDb.Taster(f, "T0_KeyDown", f.T2, "admin")
         Assert.True(f.NovGodina.Enabled)
-        Otvara(Sub() f.NovGodina.PerformClick())
+        TestDb.Otvara(Sub() f.NovGodina.PerformClick())
         Assert.Contains("MOZE DOCI DO PROBLEMA!.", TestDb.Poruke)
         Assert.False(File.Exists(Path.Combine(strDIR, "EVRILIX" & (TestDb.Godina + 1) & ".mdb")))
     End Sub
@@ -314,8 +255,8 @@ Public Class MasterTests
     Public Sub NalogZaPrenosSePopunjavaIStampaIzRobnog()
         TestDb.Prijavi()
         Dim r As New frmRob
-        Assert.Equal("frmKalendar", Otvara(Sub() GetType(frmRob).GetMethod("Label1_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(r, New Object() {r, EventArgs.Empty})))
-        Assert.Equal("fNalog", Otvara(Sub() GetType(frmRob).GetMethod("Label2_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(r, New Object() {r, EventArgs.Empty})))
+        Assert.Equal("frmKalendar", TestDb.Otvara(Sub() TestDb.Pozovi(r, "Label1_Click")))
+        Assert.Equal("fNalog", TestDb.Otvara(Sub() TestDb.Pozovi(r, "Label2_Click")))
         r.Dispose()
         Dim f = TestDb.Prikazi(New fNalog)
         f.ComboBox1.Text = "Telekom"
@@ -333,7 +274,7 @@ Public Class MasterTests
 
     ''' <summary>Logs in as a user whose record names the start form; gives back that form.</summary>
     Private Shared Function PrvaFormaKorisnika(ByVal forma As String) As Form
-        Dim f = LoginTests.OtvoriPrijavu()
+        Dim f = TestDb.OtvoriPrijavu()
         TestDb.Taster(f, "T0_KeyDown", f.T0, CStr(TestDb.Godina))
         TestDb.Upis("UPDATE EVRILIXUser SET Napomena = ? WHERE Korisnik = 'admin'", forma)
         For Each n In {"Druga", "frmRobPreuzVele", "frmRobKepoU", "frmKalendar"}
@@ -351,18 +292,13 @@ Public Class MasterTests
     Public Sub KaolinKaoPrvaFormaOtvaraDokumenteIKnjiguIzlaznihRacuna()
         Dim k = CType(PrvaFormaKorisnika("frmKaolin"), frmKaolin)
         Assert.True(k.mnuRacun.Enabled)
-        Assert.Equal("frmGridDok", Otvara(Sub() k.mnuAvansniRac.PerformClick()))
+        Assert.Equal("frmGridDok", TestDb.Otvara(Sub() k.mnuAvansniRac.PerformClick()))
         Assert.Equal("frmRobAvans", NazivFormeGrid.Name)
         Dim izvestaj As String = ""
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub(s, e)
-                               For Each f In Application.OpenForms.OfType(Of frmMatSif).ToList()
-                                   f.cmdPrikazi.PerformClick() : izvestaj = f.CrystalReportViewer1.Tekst.Text : f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        k.mnuKnjigaIR.PerformClick()
-        t.Dispose()
+        TestDb.Modalno(Of frmMatSif)(Sub() k.mnuKnjigaIR.PerformClick(), Sub(f)
+                                                                             f.cmdPrikazi.PerformClick()
+                                                                             izvestaj = f.CrystalReportViewer1.Tekst.Text
+                                                                         End Sub)
         Assert.Contains("Report: rptRobPDVKir", izvestaj)
         k.Close()
     End Sub
@@ -370,7 +306,7 @@ Public Class MasterTests
     <Fact>
     Public Sub UniverzalniMeniOtvaraFormeIzTabele()
         Dim m = PrvaFormaKorisnika("frmUniverzalnaMeni")
-        Dim otvorene = m.Controls.OfType(Of Button)().Select(Function(b) Otvara(Sub() b.PerformClick())).ToArray()
+        Dim otvorene = m.Controls.OfType(Of Button)().Select(Function(b) TestDb.Otvara(Sub() b.PerformClick())).ToArray()
         Assert.Equal({"Druga", "frmRobPreuzVele", "frmRobKepoU", "frmKalendar"}, otvorene)
         m.Close()
     End Sub
@@ -397,18 +333,10 @@ Public Class MasterTests
     Public Sub PromenaObjektaIzRobnogMenjaRadniObjekat()
         TestDb.Prijavi()
         Dim r = TestDb.Prikazi(New frmRob)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub(s, e)
-                               For Each f In Application.OpenForms.OfType(Of frmMatPromObj).ToList()
-                                   Dim red = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells(0).Value) = 200).Index
-                                   GetType(frmMatPromObj).GetMethod("DataGridView1_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic) _
-                                       .Invoke(f, New Object() {f.DataGridView1, New DataGridViewCellEventArgs(0, red)})
-                                   f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        r.mnuPromObj.PerformClick()
-        t.Dispose()
+        TestDb.Modalno(Of frmMatPromObj)(Sub() r.mnuPromObj.PerformClick(), Sub(f)
+                                                                                Dim red = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells(0).Value) = 200).Index
+                                                                                TestDb.Pozovi(f, "DataGridView1_CellDoubleClick", f.DataGridView1, New DataGridViewCellEventArgs(0, red))
+                                                                            End Sub)
         r.Close()
         Assert.Equal(200, vlngSIFRA_RAC)
         Assert.Equal(1, TipObjekta)
@@ -417,7 +345,7 @@ Public Class MasterTests
 
     <Fact>
     Public Sub PrijavaOdbijaGodinuBezBaze()
-        Dim f = LoginTests.OtvoriPrijavu()
+        Dim f = TestDb.OtvoriPrijavu()
         TestDb.Taster(f, "T0_KeyDown", f.T0, "2019")
         Assert.Equal({"Obavestenje"}, TestDb.Poruke)
         Assert.True(f.ListBox1.Enabled)
@@ -426,11 +354,11 @@ Public Class MasterTests
 
     <Fact>
     Public Sub PrijavaOtvaraFirmeObjekteILookupSaPolja()
-        Dim f = LoginTests.OtvoriPrijavu()
+        Dim f = TestDb.OtvoriPrijavu()
         TestDb.Taster(f, "T0_KeyDown", f.T0, CStr(TestDb.Godina))
-        Assert.Equal("frmMatFirma", Otvara(Sub() TestDb.Taster(f, "T0_KeyDown", f.T3, "", Keys.F8)))
-        Assert.Equal("frmGridF2", Otvara(Sub() TestDb.Taster(f, "T0_KeyDown", f.T3, "", Keys.F2)))
-        Assert.Equal("frmMatRac", Otvara(Sub() TestDb.Taster(f, "T0_KeyDown", f.T4, "", Keys.F8)))
+        Assert.Equal("frmMatFirma", TestDb.Otvara(Sub() TestDb.Taster(f, "T0_KeyDown", f.T3, "", Keys.F8)))
+        Assert.Equal("frmGridF2", TestDb.Otvara(Sub() TestDb.Taster(f, "T0_KeyDown", f.T3, "", Keys.F2)))
+        Assert.Equal("frmMatRac", TestDb.Otvara(Sub() TestDb.Taster(f, "T0_KeyDown", f.T4, "", Keys.F8)))
         f.Close()
     End Sub
 End Class

@@ -6,13 +6,6 @@ Imports System.IO
 ''' </summary>
 Public Class OleDbTests
 
-    Private Shared Function Izvrsi(ByVal sql As String) As Integer
-        mySelectComand.Connection = cnADONet1
-        mySelectComand.CommandType = CommandType.Text
-        mySelectComand.CommandText = sql
-        Return mySelectComand.ExecuteNonQuery()
-    End Function
-
     <Fact>
     Public Sub FizickiUpisPiseNoveIzmenjeneIObrisaneRedove()
         TestDb.Prijavi()
@@ -52,10 +45,10 @@ Public Class OleDbTests
     <Fact>
     Public Sub JetSqlDatumiFunkcijeITipovi()
         TestDb.Prijavi()
-        Izvrsi("DELETE * FROM RobRadniNalog")
-        Izvrsi("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Proknjizen, SifArtikla, Kolicina) VALUES (1, 100, 1, 1, #3/5/26#, True, ""A1001"", 100.5)")
-        Izvrsi("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Proknjizen, SifArtikla, Kolicina) VALUES (1, 100, 1, 2, #3/20/2026 12:00:00 AM#, False, 'A1009', 2.5)")
-        Izvrsi("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Proknjizen, SifArtikla, Kolicina) VALUES (1, 100, 1, 3, #4/1/2026#, False, 'B2', 7)")
+        TestDb.Upis("DELETE * FROM RobRadniNalog")
+        TestDb.Upis("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Proknjizen, SifArtikla, Kolicina) VALUES (1, 100, 1, 1, #3/5/26#, True, ""A1001"", 100.5)")
+        TestDb.Upis("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Proknjizen, SifArtikla, Kolicina) VALUES (1, 100, 1, 2, #3/20/2026 12:00:00 AM#, False, 'A1009', 2.5)")
+        TestDb.Upis("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Proknjizen, SifArtikla, Kolicina) VALUES (1, 100, 1, 3, #4/1/2026#, False, 'B2', 7)")
         Dim t As New DataTable
         CitajTabelu(t, "SELECT * FROM RobRadniNalog WHERE DatDokumenta >= #3/1/2026# AND DatDokumenta <= #3/31/2026# AND Proknjizen = True", " ")
         Assert.Equal(1, BrojRedovaW)
@@ -80,8 +73,8 @@ Public Class OleDbTests
         Assert.Equal(12.0, RedW("V"))
 
         ' Jet's UPDATE over a join, with the table name before the column
-        Izvrsi("INSERT INTO MatVd (Sifra, Naziv, Indikator) VALUES (3, 'VD', 1)")
-        Izvrsi("UPDATE RobRadniNalog INNER JOIN MatVd ON RobRadniNalog.RB = MatVd.Sifra SET RobRadniNalog.SifArtikla = MatVd.Naziv & RobRadniNalog.RB, RobRadniNalog.Proknjizen = True WHERE RobRadniNalog.Kolicina > 5")
+        TestDb.Upis("INSERT INTO MatVd (Sifra, Naziv, Indikator) VALUES (3, 'VD', 1)")
+        TestDb.Upis("UPDATE RobRadniNalog INNER JOIN MatVd ON RobRadniNalog.RB = MatVd.Sifra SET RobRadniNalog.SifArtikla = MatVd.Naziv & RobRadniNalog.RB, RobRadniNalog.Proknjizen = True WHERE RobRadniNalog.Kolicina > 5")
         CitajTabelu(t, "SELECT SifArtikla, Proknjizen FROM RobRadniNalog WHERE RB = 3", " ")
         Assert.Equal("VD3", RedW("SifArtikla"))
         Assert.True(RedW("Proknjizen"))
@@ -113,8 +106,8 @@ Public Class OleDbTests
         NazivForme.Controls.Add(New TextBox With {.Name = "T2"})
         Najveca("RobFak", 100)
         Assert.Equal("1", NazivForme.Controls("T2").Text)
-        Izvrsi("INSERT INTO RobFak (Firma, Magacin, BrojDokumenta, RB, Nalog) VALUES (1, 100, 41, 1, 7)")
-        Izvrsi("INSERT INTO RobFak (Firma, Magacin, BrojDokumenta, RB, Nalog) VALUES (1, 100, 41, 2, 7)")
+        TestDb.Upis("INSERT INTO RobFak (Firma, Magacin, BrojDokumenta, RB, Nalog) VALUES (1, 100, 41, 1, 7)")
+        TestDb.Upis("INSERT INTO RobFak (Firma, Magacin, BrojDokumenta, RB, Nalog) VALUES (1, 100, 41, 2, 7)")
         Najveca("RobFak", 100)
         Assert.Equal("42", NazivForme.Controls("T2").Text)
         Assert.Equal(7, vBrojNalogaPrethodnogDokumenta)
@@ -134,7 +127,7 @@ Public Class OleDbTests
     <Fact>
     Public Sub RekonstrukcijaBazeSabijaIPonovoOtvaraBazu()
         TestDb.Prijavi()
-        Izvrsi("INSERT INTO MatVd (Sifra, Naziv, Indikator) VALUES (902, 'PRE POPRAVKE', 1)")
+        TestDb.Upis("INSERT INTO MatVd (Sifra, Naziv, Indikator) VALUES (902, 'PRE POPRAVKE', 1)")
         Dim baza As String = putD
         RekonstrukcijaBaze(baza, baza & ".COPY")
         Assert.True(UspesnoOtvorenaBaza)
@@ -144,5 +137,4 @@ Public Class OleDbTests
         strSifra_cit = "902" : VdCit()
         Assert.Equal("PRE POPRAVKE", strNaziv_cit)
     End Sub
-
 End Class

@@ -1,44 +1,16 @@
 ''' <summary>
-''' The books reached from the ROBNO menu (KPO, income book, bank account, caterers' list) and the
-''' retail, material and warehouse jobs. Each job is opened through its menu item, as a user does.
+''' The retail, credit, material, work-order, book (KPO, income, bank, KEPU, VAT), stock-take,
+''' invoice-generator and materials-warehouse jobs of the ROBNO menu. Each job is opened through
+''' its menu item (and the document list where the menu opens one), as a user does, and typed in
+''' by keyboard.
 ''' </summary>
 Public Class RetailTests
 
-    ''' <summary>Runs the trigger; once the form of type T that it opens shows, activates it, runs the job on it and closes it (a failure of the job is raised after the form is closed).</summary>
-    Private Shared Function Otvara(Of T As Form)(ByVal okidac As Action, ByVal posao As Action(Of T)) As T
-        Dim forma As T = Nothing
-        Dim greska As Exception = Nothing
-        Dim casovnik As New Timer With {.Interval = 40}
-        AddHandler casovnik.Tick, Sub(s, e)
-                                      forma = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                                      If forma Is Nothing Then Return
-                                      casovnik.Stop()
-                                      Try
-                                          forma.GetType().GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(forma, New Object() {EventArgs.Empty})
-                                          posao(forma)
-                                      Catch ex As Exception
-                                          greska = ex
-                                      End Try
-                                      forma.Close()
-                                  End Sub
-        casovnik.Start()
-        okidac()
-        casovnik.Dispose()
-        If greska IsNot Nothing Then Throw New Exception(greska.Message, greska)
-        Assert.NotNull(forma)
-        Return forma
+    ''' <summary>Clicks the ROBNO menu item of that name, wherever it sits in the menu.</summary>
+    Private Shared Function Meni(ByVal stavka As String) As Action
+        Dim rob As New frmRob
+        Return Sub() NadjiStavku(rob.MainMenu1.Items, stavka).PerformClick()
     End Function
-
-    ''' <summary>Opens the form through the ROBNO menu item named, as Otvara does.</summary>
-    Private Shared Function KrozMeni(Of T As Form)(ByVal stavka As String, ByVal posao As Action(Of T)) As T
-        Dim meni As New frmRob
-        Return Otvara(Of T)(Sub() NadjiStavku(meni.MainMenu1.Items, stavka).PerformClick(), posao)
-    End Function
-
-    ''' <summary>Opens a new document from the document list that the menu item opens.</summary>
-    Private Shared Sub NoviDokument(Of T As Form)(ByVal stavka As String, ByVal posao As Action(Of T))
-        KrozMeni(Of frmGridDok)(stavka, Sub(g) Otvara(Of T)(Sub() g.cmdUnos.PerformClick(), posao))
-    End Sub
 
     Private Shared Function NadjiStavku(ByVal stavke As ToolStripItemCollection, ByVal ime As String) As ToolStripMenuItem
         For Each s In stavke.OfType(Of ToolStripMenuItem)()
@@ -48,42 +20,51 @@ Public Class RetailTests
         Return Nothing
     End Function
 
-    ''' <summary>Types each "Tn=text" into its box and presses Enter there, through the handler named.</summary>
-    Private Shared Sub Unesi(ByVal f As Form, ByVal handler As String, ByVal ParamArray polja() As String)
-        For Each p In polja
-            Dim i = p.IndexOf("=")
-            TestDb.Taster(f, handler, f.GetType().GetProperty(p.Substring(0, i), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f), p.Substring(i + 1))
-        Next
-    End Sub
-
-    Private Shared Function Danas(ByVal d As String, ByVal m As String, ByVal g As String) As String()
-        Return {d & "=" & Today.Day, m & "=" & Today.Month, g & "=" & (Today.Year - 2000)}
+    ''' <summary>Opens the form through the menu item, runs the job on it and closes it; returns the form.</summary>
+    Private Shared Function KrozMeni(Of T As Form)(ByVal stavka As String, ByVal posao As Action(Of T)) As T
+        Dim forma As T = Nothing
+        TestDb.Modalno(Of T)(Meni(stavka), Sub(f)
+                                              forma = f
+                                              posao(f)
+                                          End Sub)
+        Return forma
     End Function
 
-    ''' <summary>Change kind 1, document kind 1, account 1320, articles A1 and A2 (tariff 1).</summary>
-    Private Shared Sub Sifarnici(Optional ByVal tip As Integer = 0)
-        TestDb.Prijavi(tip)
-        TestDb.Upis("INSERT OR IGNORE INTO MatVp (Sifra, Naziv, KontoA) VALUES (?, ?, ?)", 1, "PROBNA PROMENA", "1320")
-        TestDb.Upis("INSERT OR IGNORE INTO MatVd (Sifra, Naziv, Indikator) VALUES (?, ?, ?)", 1, "PROBNI DOKUMENT", 0)
-        TestDb.Upis("INSERT OR IGNORE INTO MatKonto (Sifra, Naziv, IndAnal, DinDev) VALUES (?, ?, ?, ?)", "1320", "ROBA", 0, 0)
-        For Each a In {"A1", "A2"}
-            TestDb.Upis("INSERT INTO MatArtikla (Firma, Sifra, Naziv, Rezerva, Jm, Tb, Tip, Indikator, IndikatorVA, Taksa, PlanskaCena, Rezerva1, Grupa, Barkod) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-                        vlngSifarnik, a, "ARTIKAL " & a, "", "kom", 1, 0, 0, 0, 0, 0, "1320", 0, "")
+    ''' <summary>Opens a new document from the document list that the menu item opens.</summary>
+    Private Shared Sub NoviDokument(Of T As Form)(ByVal stavka As String, ByVal posao As Action(Of T))
+        TestDb.Kad("frmGridDok", Sub(g) TestDb.Pozovi(g, "cmdUnos_Click"))
+        TestDb.Kad(GetType(T).Name, Sub(f)
+                                        posao(CType(f, T))
+                                        f.Close()
+                                    End Sub)
+        TestDb.Kad("frmGridDok", Sub(g) g.Close())
+        TestDb.Pokreni(Meni(stavka))
+    End Sub
+
+    ''' <summary>
+    ''' Types each "Tn=text" into its box and presses Enter there. The box is the form's field of that
+    ''' name: some forms rename T1 to "T2" once the object is entered, so a search by Name would not do.
+    ''' </summary>
+    Private Shared Sub Unesi(ByVal f As Form, ByVal ParamArray polja() As String)
+        For Each p In polja
+            Dim i = p.IndexOf("=")
+            TestDb.Taster(f, "T1_KeyDown", f.GetType().GetProperty(p.Substring(0, i), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f), p.Substring(i + 1))
         Next
     End Sub
 
-    Private Shared Sub Komitent()
-        TestDb.Upis("INSERT INTO MatKomitent (Sifra, Naziv, Mesto, Adresa, PTT, PDV, PIB, ValutaDana, TipRabata, Indikator1) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-                    1, "BANKA AD", "NOVI SAD", "GLAVNA 1", "21000", "DA", "100200300", 15, 0, 0)
+    ''' <summary>Logs into the first object of that kind, with articles A1 and A2.</summary>
+    Private Shared Sub Sifarnici(Optional ByVal tip As Integer = 0)
+        TestDb.Prijavi(tip)
+        TestDb.Artikli()
     End Sub
 
     <Fact>
     Public Sub KpoKnjigaSeUnosiIzMenija()
         TestDb.Prijavi(1)
         KrozMeni(Of frmRobKpoU)("mnuUnosenjeKPO", Sub(f)
-                                                      Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                      Unesi(f, "T1_KeyDown", Danas("T2", "T3", "T4"))
-                                                      Unesi(f, "T1_KeyDown", "T5=PAZAR", "T6=1200", "T7=300")
+                                                      Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                      Unesi(f, TestDb.Danas("T2", "T3", "T4"))
+                                                      Unesi(f, "T5=PAZAR", "T6=1200", "T7=300")
                                                   End Sub)
         Dim t = TestDb.Redovi("SELECT * FROM RobKpoP WHERE Firma = ?", vlngSIFRA_FIRME)
         Assert.Equal(1, t.Rows.Count)
@@ -95,10 +76,10 @@ Public Class RetailTests
     Public Sub KnjigaPrihodaSeUnosiListaIStampa()
         TestDb.Prijavi(1)
         KrozMeni(Of frmRobKnjigaP)("mnuUnos", Sub(f)
-                                                  Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC, "T2=PROMET")
-                                                  Unesi(f, "T1_KeyDown", Danas("T3", "T4", "T5"))
+                                                  Unesi(f, "T1=" & vlngSIFRA_RAC, "T2=PROMET")
+                                                  Unesi(f, TestDb.Danas("T3", "T4", "T5"))
                                                   For i = 6 To 21
-                                                      Unesi(f, "T1_KeyDown", "T" & i & "=" & i)
+                                                      Unesi(f, "T" & i & "=" & i)
                                                   Next
                                               End Sub)
         Dim t = TestDb.Redovi("SELECT * FROM RobKnjigaPR WHERE Firma = ?", vlngSIFRA_FIRME)
@@ -114,11 +95,11 @@ Public Class RetailTests
     <Fact>
     Public Sub ZiroRacunUnosObradaIKnjiga()
         TestDb.Prijavi(1)
-        Komitent()
+        TestDb.Komitent("PARTNER DOO")
         KrozMeni(Of frmRobZRU)("mnuUnosZiroR", Sub(f)
-                                                   Unesi(f, "T1_KeyDown", "T1=1", "T2=UPLATA KUPCA")
-                                                   Unesi(f, "T1_KeyDown", Danas("T3", "T4", "T5"))
-                                                   Unesi(f, "T1_KeyDown", "T6=500", "T7=0")
+                                                   Unesi(f, "T1=1", "T2=UPLATA KUPCA")
+                                                   Unesi(f, TestDb.Danas("T3", "T4", "T5"))
+                                                   Unesi(f, "T6=500", "T7=0")
                                                End Sub)
         Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobZRU WHERE Firma = ?", vlngSIFRA_FIRME).Rows.Count)
         KrozMeni(Of frmRobZRO)("mnuObradaZiroR", Sub(f)
@@ -140,14 +121,14 @@ Public Class RetailTests
         Dim juce = Today.AddDays(-1)
         Dim broj = ""
         NoviDokument(Of frmRobLDPU)("UnosenjeLDPU", Sub(f)
-                                                        Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
+                                                        Unesi(f, "T1=" & vlngSIFRA_RAC)
                                                         broj = f.T2.Text
-                                                        Unesi(f, "T1_KeyDown", "T2=" & broj, "T3=LDPU", "T4=" & juce.Day, "T5=" & juce.Month, "T6=" & (juce.Year - 2000))
-                                                        Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1320")
-                                                        Unesi(f, "T1_KeyDown", "T11=A1", "T12=10", "T13=5", "T14=12", "T15=3", "T16=120")
-                                                        Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
-                                                        Unesi(f, "T1_KeyDown", "T11=A2", "T12=4", "T13=0", "T14=4", "T15=0", "T16=50")
-                                                        Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
+                                                        Unesi(f, "T2=" & broj, "T3=LDPU", "T4=" & juce.Day, "T5=" & juce.Month, "T6=" & (juce.Year - 2000))
+                                                        Unesi(f, "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1320")
+                                                        Unesi(f, "T11=A1", "T12=10", "T13=5", "T14=12", "T15=3", "T16=120")
+                                                        Unesi(f, "T17=" & f.T17.Text)
+                                                        Unesi(f, "T11=A2", "T12=4", "T13=0", "T14=4", "T15=0", "T16=50")
+                                                        Unesi(f, "T17=" & f.T17.Text)
                                                     End Sub)
         Dim t = TestDb.Redovi("SELECT * FROM RobLDPU WHERE Firma = ? AND BrojDokumenta = ? ORDER BY RB", vlngSIFRA_FIRME, Val(broj))
         Assert.Equal(2, t.Rows.Count)
@@ -155,8 +136,8 @@ Public Class RetailTests
         Assert.Equal(600.0, CDbl(t.Rows(0)("ProVrednostNab")))
         Assert.Equal(360.0, CDbl(t.Rows(0)("OstPrometPice")) + CDbl(t.Rows(0)("OstPrometHrana")))
         KrozMeni(Of frmRobLDPo)("mnuPreuzimanje", Sub(f)
-                                                      Unesi(f, "T1_KeyDown", "T1=" & broj)
-                                                      Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=" & f.T3.Text, "T4=" & f.T4.Text)
+                                                      Unesi(f, "T1=" & broj)
+                                                      Unesi(f, "T2=" & f.T2.Text, "T3=" & f.T3.Text, "T4=" & f.T4.Text)
                                                       f.cmdObradi.PerformClick()
                                                   End Sub)
         t = TestDb.Redovi("SELECT * FROM RobLDPU WHERE Firma = ? AND BrojDokumenta = ? ORDER BY RB", vlngSIFRA_FIRME, Val(broj) + 1)
@@ -188,8 +169,12 @@ Public Class RetailTests
     Public Sub DeklaracijaSeUnosiIStampaPoKomadima()
         TestDb.Prijavi(0)
         KrozMeni(Of frmRobDeklaracija)("mnuDeklaracija", Sub(f)
-                                                             Unesi(f, "T1_KeyDown", "TextBox1=1", "T1=PROIZVOD", "T2=SASTAV", "T3=", "T4=", "T5=", "T6=", "T7=", "T8=3")
-                                                             Otvara(Of frmStampa)(Sub() f.cmdStampaj.PerformClick(), Sub(s) Assert.IsType(Of rptDeklaracija)(s.CrystalReportViewer1.Report))
+                                                             Unesi(f, "TextBox1=1", "T1=PROIZVOD", "T2=SASTAV", "T3=", "T4=", "T5=", "T6=", "T7=", "T8=3")
+                                                             TestDb.Kad("frmStampa", Sub(s)
+                                                                                         Assert.IsType(Of rptDeklaracija)(TestDb.Polje(s, "CrystalReportViewer1").Report)
+                                                                                         s.Close()
+                                                                                     End Sub)
+                                                             f.cmdStampaj.PerformClick()
                                                          End Sub)
         Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobDeklaracija WHERE Firma = ? AND BrojDek = 1", vlngSIFRA_FIRME).Rows.Count)
         Dim t = TestDb.Redovi("SELECT * FROM RobDeklaracijaPom")
@@ -197,43 +182,39 @@ Public Class RetailTests
         Assert.Equal("PROIZVOD", t.Rows(0)("Opis1"))
     End Sub
 
-    Private Shared Function MagCena(ByVal artikal As String) As DataRow
-        Return TestDb.Redovi("SELECT * FROM MagCene WHERE Firma = ? AND Magacin = ? AND SifArtikla = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC, artikal).Rows(0)
-    End Function
-
     <Fact>
     Public Sub MagacinskaPrijemnicaIOtpremnicaMenjajuMagCene()
         Sifarnici(4)
-        Komitent()
+        TestDb.Komitent("PARTNER DOO")
         NoviDokument(Of frmMagPri)("ToolStripMenuItem2", Sub(f)
-                                                             Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                             Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=PRIJEM")
-                                                             Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                             Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=1", "T10=1", "T11=R-1")
-                                                             Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
-                                                             Unesi(f, "T1_KeyDown", "T15=0", "T16=0", "T22=", "T23=1320")
-                                                             Unesi(f, "T1_KeyDown", "T24=A1", "T25=10", "T26=5", "T27=0")
-                                                             Unesi(f, "T1_KeyDown", "T24=A2", "T25=4", "T26=2.5", "T27=0")
+                                                             Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                             Unesi(f, "T2=" & f.T2.Text, "T3=PRIJEM")
+                                                             Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                             Unesi(f, "T7=1", "T8=1", "T9=1", "T10=1", "T11=R-1")
+                                                             Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+                                                             Unesi(f, "T15=0", "T16=0", "T22=", "T23=1320")
+                                                             Unesi(f, "T24=A1", "T25=10", "T26=5", "T27=0")
+                                                             Unesi(f, "T24=A2", "T25=4", "T26=2.5", "T27=0")
                                                          End Sub)
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM MagPri WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
-        Assert.Equal(10.0, CDbl(MagCena("A1")("Ulaz")))
-        Assert.Equal(10.0, CDbl(MagCena("A2")("Dug")))
+        Assert.Equal(10.0, CDbl(TestDb.Lager("A1", "1320", "MagCene")("Ulaz")))
+        Assert.Equal(10.0, CDbl(TestDb.Lager("A2", "1320", "MagCene")("Dug")))
         NoviDokument(Of frmMagOtp)("mnuOtpr", Sub(f)
-                                                  Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                  Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=OTPREMA")
-                                                  Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                  Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=1", "T10=1", "T11=")
-                                                  Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
-                                                  Unesi(f, "T1_KeyDown", "T15=1", "T16=", "T17=", "T18=0", "T19=", "T20=1320")
-                                                  Unesi(f, "T1_KeyDown", "T21=A1", "T22=3")
-                                                  Unesi(f, "T1_KeyDown", "T23=" & f.T23.Text, "T24=" & f.T24.Text, "T25=" & f.T25.Text)
-                                                  Unesi(f, "T1_KeyDown", "T21=A2", "T22=1")
-                                                  Unesi(f, "T1_KeyDown", "T23=" & f.T23.Text, "T24=" & f.T24.Text, "T25=" & f.T25.Text)
+                                                  Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                  Unesi(f, "T2=" & f.T2.Text, "T3=OTPREMA")
+                                                  Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                  Unesi(f, "T7=1", "T8=1", "T9=1", "T10=1", "T11=")
+                                                  Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+                                                  Unesi(f, "T15=1", "T16=", "T17=", "T18=0", "T19=", "T20=1320")
+                                                  Unesi(f, "T21=A1", "T22=3")
+                                                  Unesi(f, "T23=" & f.T23.Text, "T24=" & f.T24.Text, "T25=" & f.T25.Text)
+                                                  Unesi(f, "T21=A2", "T22=1")
+                                                  Unesi(f, "T23=" & f.T23.Text, "T24=" & f.T24.Text, "T25=" & f.T25.Text)
                                               End Sub)
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM MagOtp WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
-        Assert.Equal(3.0, CDbl(MagCena("A1")("Izlaz")))
-        Assert.Equal(15.0, CDbl(MagCena("A1")("Pot")))
-        Assert.Equal(1.0, CDbl(MagCena("A2")("Izlaz")))
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A1", "1320", "MagCene")("Izlaz")))
+        Assert.Equal(15.0, CDbl(TestDb.Lager("A1", "1320", "MagCene")("Pot")))
+        Assert.Equal(1.0, CDbl(TestDb.Lager("A2", "1320", "MagCene")("Izlaz")))
     End Sub
 
     <Fact>
@@ -257,86 +238,82 @@ Public Class RetailTests
         Assert.Contains("{MagCene.Konto}= '1320'", l.CrystalReportViewer1.Report.RecordSelectionFormula)
     End Sub
 
-    Private Shared Function Lager(ByVal artikal As String, Optional ByVal konto As String = "1320") As DataRow
-        Return TestDb.Redovi("SELECT * FROM RobCene WHERE Firma = ? AND Magacin = ? AND Konto = ? AND SifArtikla = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC, konto, artikal).Rows(0)
-    End Function
-
     <Fact>
     Public Sub KalkulacijaNaMaloStavljaRobuNaLager()
         Sifarnici(1)
-        Komitent()
+        TestDb.Komitent("PARTNER DOO")
         NoviDokument(Of frmROBKalM)("mnuKalm", Sub(f)
-                                                   Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                   Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
-                                                   Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                   Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=F-1")
-                                                   Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
-                                                   Unesi(f, "T1_KeyDown", "T15=500", "T16=0", "T19=", "T20=", "T21=", "T23=1320")
-                                                   Unesi(f, "T1_KeyDown", "T24=A1", "T25=2", "T26=100", "T27=0", "T28=0", "T29=0", "T30=150", "T31=0", "T32=0")
-                                                   Unesi(f, "T1_KeyDown", "T24=A2", "T25=3", "T26=100", "T27=0", "T28=0", "T29=0", "T30=120", "T31=0", "T32=0")
+                                                   Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                   Unesi(f, "T2=" & f.T2.Text, "T3=")
+                                                   Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                   Unesi(f, "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=F-1")
+                                                   Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+                                                   Unesi(f, "T15=500", "T16=0", "T19=", "T20=", "T21=", "T23=1320")
+                                                   Unesi(f, "T24=A1", "T25=2", "T26=100", "T27=0", "T28=0", "T29=0", "T30=150", "T31=0", "T32=0")
+                                                   Unesi(f, "T24=A2", "T25=3", "T26=100", "T27=0", "T28=0", "T29=0", "T30=120", "T31=0", "T32=0")
                                                End Sub)
         Dim t = TestDb.Redovi("SELECT * FROM RobKalM WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
-        Assert.Equal(2.0, CDbl(Lager("A1")("Ulaz")))
-        Assert.Equal(150.0, CDbl(Lager("A1")("CenaVeliko")))
-        Assert.Equal(360.0, CDbl(Lager("A2")("Dug")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A1")("Ulaz")))
+        Assert.Equal(150.0, CDbl(TestDb.Lager("A1")("CenaVeliko")))
+        Assert.Equal(360.0, CDbl(TestDb.Lager("A2")("Dug")))
     End Sub
 
     <Fact>
     Public Sub PrijemniListKomisionaStavljaRobuNaLager()
         Sifarnici(3)
-        Komitent()
+        TestDb.Komitent("PARTNER DOO")
         NoviDokument(Of frmRobKalMKom)("mnuKomision", Sub(f)
-                                                          Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                          Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
-                                                          Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                          Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=PL-1")
-                                                          Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
-                                                          Unesi(f, "T1_KeyDown", "T15=500", "T16=0", "T19=", "T20=", "T21=", "T23=1320")
-                                                          Unesi(f, "T1_KeyDown", "T24=A1", "T25=2", "T26=100", "T27=0", "T28=0", "T29=0", "T30=150", "T31=0", "T32=0")
-                                                          Unesi(f, "T1_KeyDown", "T24=A2", "T25=3", "T26=100", "T27=0", "T28=0", "T29=0", "T30=120", "T31=0", "T32=0")
+                                                          Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                          Unesi(f, "T2=" & f.T2.Text, "T3=")
+                                                          Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                          Unesi(f, "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=PL-1")
+                                                          Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+                                                          Unesi(f, "T15=500", "T16=0", "T19=", "T20=", "T21=", "T23=1320")
+                                                          Unesi(f, "T24=A1", "T25=2", "T26=100", "T27=0", "T28=0", "T29=0", "T30=150", "T31=0", "T32=0")
+                                                          Unesi(f, "T24=A2", "T25=3", "T26=100", "T27=0", "T28=0", "T29=0", "T30=120", "T31=0", "T32=0")
                                                       End Sub)
         Dim t = TestDb.Redovi("SELECT * FROM RobKalMKom WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(1, CInt(t.Rows(0)("SifKomitenta")))
-        Assert.Equal(2.0, CDbl(Lager("A1")("Ulaz")))
-        Assert.Equal(3.0, CDbl(Lager("A2")("Ulaz")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A1")("Ulaz")))
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A2")("Ulaz")))
     End Sub
 
     <Fact>
     Public Sub PazarKomisionaSkidaRobuSaLagera()
         Sifarnici(3)
-        Komitent()
+        TestDb.Komitent("PARTNER DOO")
         For Each a In {"A1", "A2"}
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, Sifarnik) VALUES (?, ?, ?, ?, ?, 150, 10, 0, 1500, 0, ?)", _
                         vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, a, New Date(2026, 1, 1), vlngSifarnik)
         Next
         NoviDokument(Of frmRobPazar)("mnuPazarKomision", Sub(f)
-                                                             Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                             Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=PAZAR")
-                                                             Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                             Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=1", "T12=" & Konto)
-                                                             Unesi(f, "T1_KeyDown", "T13=A1", "T14=2", "T15=150")
-                                                             Unesi(f, "T1_KeyDown", "T16=" & f.T16.Text)
-                                                             Unesi(f, "T1_KeyDown", "T13=A2", "T14=1", "T15=150")
-                                                             Unesi(f, "T1_KeyDown", "T16=" & f.T16.Text)
+                                                             Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                             Unesi(f, "T2=" & f.T2.Text, "T3=PAZAR")
+                                                             Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                             Unesi(f, "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=1", "T12=" & Konto)
+                                                             Unesi(f, "T13=A1", "T14=2", "T15=150")
+                                                             Unesi(f, "T16=" & f.T16.Text)
+                                                             Unesi(f, "T13=A2", "T14=1", "T15=150")
+                                                             Unesi(f, "T16=" & f.T16.Text)
                                                          End Sub)
         Dim t = TestDb.Redovi("SELECT * FROM RobPazar WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(300.0, CDbl(t.Rows(0)("Iznos")))
-        Assert.Equal(2.0, CDbl(Lager("A1", Konto)("Izlaz")))
-        Assert.Equal(1.0, CDbl(Lager("A2", Konto)("Izlaz")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A1", Konto)("Izlaz")))
+        Assert.Equal(1.0, CDbl(TestDb.Lager("A2", Konto)("Izlaz")))
     End Sub
 
     <Fact>
     Public Sub DnevniPazarSeUpisuje()
         Sifarnici(1)
         NoviDokument(Of frmRobPazarProd)("mnuPazarProd", Sub(f)
-                                                             Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                             Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=PAZAR")
-                                                             Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                             Unesi(f, "T1_KeyDown", "T7=15", "T8=" & Konto, "T9=1", "T10=1", "T11=" & f.T11.Text)
-                                                             Unesi(f, "T1_KeyDown", "T12=1000", "T13=200", "T14=0", "T15=300", "T16=1250", "T17=0", "T18=0", "T19=0", "T20=0", "T21=", "T22=", "T23=", "T24=0", "T25=DNEVNI PAZAR")
+                                                             Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                             Unesi(f, "T2=" & f.T2.Text, "T3=PAZAR")
+                                                             Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                             Unesi(f, "T7=15", "T8=" & Konto, "T9=1", "T10=1", "T11=" & f.T11.Text)
+                                                             Unesi(f, "T12=1000", "T13=200", "T14=0", "T15=300", "T16=1250", "T17=0", "T18=0", "T19=0", "T20=0", "T21=", "T22=", "T23=", "T24=0", "T25=DNEVNI PAZAR")
                                                          End Sub)
         Dim t = TestDb.Redovi("SELECT * FROM RobPazarProd WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(1, t.Rows.Count)
@@ -358,42 +335,42 @@ Public Class RetailTests
         Sifarnici(4)
         NaLager()
         NoviDokument(Of frmRobTrebovanja)("mnuTrebovanje", Sub(f)
-                                                               Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                               Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
-                                                               Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                               Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=", "T11=", "T12=", "T13=" & Konto)
-                                                               Unesi(f, "T1_KeyDown", "T14=A1", "T15=3", "T16=5")
-                                                               Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
-                                                               Unesi(f, "T1_KeyDown", "T14=A2", "T15=2", "T16=5")
-                                                               Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
+                                                               Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                               Unesi(f, "T2=" & f.T2.Text, "T3=")
+                                                               Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                               Unesi(f, "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=", "T11=", "T12=", "T13=" & Konto)
+                                                               Unesi(f, "T14=A1", "T15=3", "T16=5")
+                                                               Unesi(f, "T17=" & f.T17.Text)
+                                                               Unesi(f, "T14=A2", "T15=2", "T16=5")
+                                                               Unesi(f, "T17=" & f.T17.Text)
                                                            End Sub)
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobTrebovanja WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
-        Assert.Equal(3.0, CDbl(Lager("A1", Konto)("Izlaz")))
-        Assert.Equal(10.0, CDbl(Lager("A2", Konto)("Pot")))
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A1", Konto)("Izlaz")))
+        Assert.Equal(10.0, CDbl(TestDb.Lager("A2", Konto)("Pot")))
     End Sub
 
     <Fact>
     Public Sub OstaliMaterijalniDokumentPrimaNaLager()
         Sifarnici(4)
         NoviDokument(Of frmRobOstaloM)("mnuOstaloMaterijal", Sub(f)
-                                                                 Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                                 Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=ULAZ")
-                                                                 Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                                 Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=1", "T10=0", "T11=0", "T12=" & Konto)
-                                                                 Unesi(f, "T1_KeyDown", "T13=A1", "T14=10", "T15=", "T16=5", "T17=50", "T18=", "T19=1", "T20=", "T21=")
-                                                                 Unesi(f, "T1_KeyDown", "T13=A2", "T14=4", "T15=", "T16=2.5", "T17=10", "T18=", "T19=1", "T20=", "T21=")
+                                                                 Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                                 Unesi(f, "T2=" & f.T2.Text, "T3=ULAZ")
+                                                                 Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                                 Unesi(f, "T7=1", "T8=1", "T9=1", "T10=0", "T11=0", "T12=" & Konto)
+                                                                 Unesi(f, "T13=A1", "T14=10", "T15=", "T16=5", "T17=50", "T18=", "T19=1", "T20=", "T21=")
+                                                                 Unesi(f, "T13=A2", "T14=4", "T15=", "T16=2.5", "T17=10", "T18=", "T19=1", "T20=", "T21=")
                                                              End Sub)
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobOstM WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
-        Assert.Equal(10.0, CDbl(Lager("A1", Konto)("Ulaz")))
-        Assert.Equal(10.0, CDbl(Lager("A2", Konto)("Dug")))
+        Assert.Equal(10.0, CDbl(TestDb.Lager("A1", Konto)("Ulaz")))
+        Assert.Equal(10.0, CDbl(TestDb.Lager("A2", Konto)("Dug")))
     End Sub
 
     ''' <summary>Product P1 made of 2 of A1 and 0.5 of A2, entered through the normative form.</summary>
     Private Shared Sub Normativ()
         TestDb.Upis("INSERT INTO MatArtikla (Firma, Sifra, Naziv, Rezerva, Jm, Tb, Tip, Indikator, IndikatorVA, Taksa, PlanskaCena, Rezerva1, Grupa, Barkod) VALUES (?, 'P1', 'PROIZVOD', '', 'kom', 1, 0, 0, 0, 0, 0, '1200', 0, '')", vlngSifarnik)
         KrozMeni(Of frmRobNormativ)("mnuNORMATIV", Sub(f)
-                                                      Unesi(f, "T1_KeyDown", "T1=P1", "T2=A1", "T3=2", "T4=", "T5=", "T6=")
-                                                      Unesi(f, "T1_KeyDown", "T2=A2", "T3=0.5", "T4=", "T5=", "T6=")
+                                                      Unesi(f, "T1=P1", "T2=A1", "T3=2", "T4=", "T5=", "T6=")
+                                                      Unesi(f, "T2=A2", "T3=0.5", "T4=", "T5=", "T6=")
                                                   End Sub)
     End Sub
 
@@ -404,9 +381,16 @@ Public Class RetailTests
         Dim t = TestDb.Redovi("SELECT * FROM RobNormativ WHERE Firma = ? AND SifArtikla = 'P1' ORDER BY SifMaterijala", vlngSIFRA_FIRME)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal("0.5", t.Rows(1)("UtrJm").ToString())
-        Dim stampa As frmRobNormativSif = Nothing
-        KrozMeni(Of frmRobNormativ)("mnuNORMATIV", Sub(f) stampa = Otvara(Of frmRobNormativSif)(Sub() f.cmdStampa.PerformClick(), Sub(n) n.cmdPrikazi.PerformClick()))
-        Assert.IsType(Of rptRobNormativ)(stampa.CrystalReportViewer1.Report)
+        Dim izvestaj As Object = Nothing
+        KrozMeni(Of frmRobNormativ)("mnuNORMATIV", Sub(f)
+                                                      TestDb.Kad("frmRobNormativSif", Sub(n)
+                                                                                          TestDb.Pozovi(n, "cmdPrikazi_Click")
+                                                                                          izvestaj = TestDb.Polje(n, "CrystalReportViewer1").Report
+                                                                                          n.Close()
+                                                                                      End Sub)
+                                                      f.cmdStampa.PerformClick()
+                                                  End Sub)
+        Assert.IsType(Of rptRobNormativ)(izvestaj)
     End Sub
 
     <Fact>
@@ -430,70 +414,70 @@ Public Class RetailTests
     Public Sub IzvestajOZavrsenojProizvodnjiPrimaProizvode()
         Sifarnici(2)
         NoviDokument(Of frmRobIZP)("mnuIzpMaterijal", Sub(f)
-                                                          Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                          Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
-                                                          Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                          Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T11=", "T12=", "T13=" & Konto)
-                                                          Unesi(f, "T1_KeyDown", "T14=A1", "T15=5", "T16=20")
-                                                          Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
-                                                          Unesi(f, "T1_KeyDown", "T14=A2", "T15=2", "T16=10")
-                                                          Unesi(f, "T1_KeyDown", "T17=" & f.T17.Text)
+                                                          Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                          Unesi(f, "T2=" & f.T2.Text, "T3=")
+                                                          Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                          Unesi(f, "T7=1", "T8=1", "T9=" & f.T9.Text, "T11=", "T12=", "T13=" & Konto)
+                                                          Unesi(f, "T14=A1", "T15=5", "T16=20")
+                                                          Unesi(f, "T17=" & f.T17.Text)
+                                                          Unesi(f, "T14=A2", "T15=2", "T16=10")
+                                                          Unesi(f, "T17=" & f.T17.Text)
                                                       End Sub)
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobIZP WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
-        Assert.Equal(5.0, CDbl(Lager("A1", Konto)("Ulaz")))
-        Assert.Equal(20.0, CDbl(Lager("A2", Konto)("Dug")))
+        Assert.Equal(5.0, CDbl(TestDb.Lager("A1", Konto)("Ulaz")))
+        Assert.Equal(20.0, CDbl(TestDb.Lager("A2", Konto)("Dug")))
     End Sub
 
     <Fact>
     Public Sub PrijemnicaMaterijalaPrimaNaLager()
         Sifarnici(4)
-        Komitent()
+        TestDb.Komitent("PARTNER DOO")
         NoviDokument(Of frmRobPrijemnice)("mnuPrijemnice", Sub(f)
-                                                               Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                               Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
-                                                               Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                               Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=F-9")
-                                                               Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
-                                                               Unesi(f, "T1_KeyDown", "T15=70", "T16=0", "T19=", "T20=", "T21=", "T23=" & Konto)
-                                                               Unesi(f, "T1_KeyDown", "T24=A1", "T25=10", "T26=5", "T27=0", "T28=0", "T29=50", "T30=0", "T31=0")
-                                                               Unesi(f, "T1_KeyDown", "T24=A2", "T25=4", "T26=5", "T27=0", "T28=0", "T29=20", "T30=0", "T31=0")
+                                                               Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                               Unesi(f, "T2=" & f.T2.Text, "T3=")
+                                                               Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                               Unesi(f, "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=F-9")
+                                                               Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+                                                               Unesi(f, "T15=70", "T16=0", "T19=", "T20=", "T21=", "T23=" & Konto)
+                                                               Unesi(f, "T24=A1", "T25=10", "T26=5", "T27=0", "T28=0", "T29=50", "T30=0", "T31=0")
+                                                               Unesi(f, "T24=A2", "T25=4", "T26=5", "T27=0", "T28=0", "T29=20", "T30=0", "T31=0")
                                                            End Sub)
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobPrijemnice WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
-        Assert.Equal(10.0, CDbl(Lager("A1", Konto)("Ulaz")))
-        Assert.Equal(4.0, CDbl(Lager("A2", Konto)("Ulaz")))
+        Assert.Equal(10.0, CDbl(TestDb.Lager("A1", Konto)("Ulaz")))
+        Assert.Equal(4.0, CDbl(TestDb.Lager("A2", Konto)("Ulaz")))
     End Sub
 
     <Fact>
     Public Sub FakturaKreditaSkidaRobuSaLagera()
         Sifarnici(1)
-        Komitent()
+        TestDb.Komitent("PARTNER DOO")
         For Each a In {"A1", "A2"}
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, NabCena, Sifarnik) VALUES (?, ?, '1320', ?, ?, 100, 10, 0, 1000, 0, 80, ?)", _
                         vlngSIFRA_FIRME, vlngSIFRA_RAC, a, New Date(2026, 1, 1), vlngSifarnik)
         Next
         NoviDokument(Of frmRobFakKredit)("mnuFakturaKredita", Sub(f)
-                                                                  Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                                  Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=")
-                                                                  Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                                  Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=1", "T10=1", "T11=")
-                                                                  Unesi(f, "T1_KeyDown", Danas("T12", "T13", "T14"))
-                                                                  Unesi(f, "T1_KeyDown", "T15=", "T16=", "T17=", "T18=", "T19=", "T20=1320")
-                                                                  Unesi(f, "T1_KeyDown", "T21=A1", "T22=2", "T23=100", "T24=0", "T25=0", "T26=0")
-                                                                  Unesi(f, "T1_KeyDown", "T21=A2", "T22=3", "T23=100", "T24=0", "T25=0", "T26=0")
+                                                                  Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                                  Unesi(f, "T2=" & f.T2.Text, "T3=")
+                                                                  Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                                  Unesi(f, "T7=1", "T8=1", "T9=1", "T10=1", "T11=")
+                                                                  Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+                                                                  Unesi(f, "T15=", "T16=", "T17=", "T18=", "T19=", "T20=1320")
+                                                                  Unesi(f, "T21=A1", "T22=2", "T23=100", "T24=0", "T25=0", "T26=0")
+                                                                  Unesi(f, "T21=A2", "T22=3", "T23=100", "T24=0", "T25=0", "T26=0")
                                                               End Sub)
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobFakKredit WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
-        Assert.Equal(2.0, CDbl(Lager("A1")("Izlaz")))
-        Assert.Equal(3.0, CDbl(Lager("A2")("Izlaz")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A1")("Izlaz")))
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A2")("Izlaz")))
     End Sub
 
     <Fact>
     Public Sub KepuSeUnosiIListaZaKontrolu()
         TestDb.Prijavi(1)
         KrozMeni(Of frmRobKepuU)("mnuUnosenje", Sub(f)
-                                                    Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                    Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text)
-                                                    Unesi(f, "T1_KeyDown", Danas("T3", "T4", "T5"))
-                                                    Unesi(f, "T1_KeyDown", "T6=KALKULACIJA 1", "T7=0", "T8=1500", "T9=0", "T10=", "T11=", "T12=", "T13=0")
+                                                    Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                    Unesi(f, "T2=" & f.T2.Text)
+                                                    Unesi(f, TestDb.Danas("T3", "T4", "T5"))
+                                                    Unesi(f, "T6=KALKULACIJA 1", "T7=0", "T8=1500", "T9=0", "T10=", "T11=", "T12=", "T13=0")
                                                 End Sub)
         Dim t = TestDb.Redovi("SELECT * FROM RobKepuP WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(1, t.Rows.Count)
@@ -543,34 +527,34 @@ Public Class RetailTests
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(40, CInt(t.Rows(0)("Vp")))
         Assert.Equal(90, CInt(t.Rows(1)("Vp")))
-        Assert.Equal(3.0, CDbl(Lager("A1", Konto)("Ulaz")))
-        Assert.Equal(-10.0, CDbl(Lager("A2", Konto)("Dug")))
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A1", Konto)("Ulaz")))
+        Assert.Equal(-10.0, CDbl(TestDb.Lager("A2", Konto)("Dug")))
     End Sub
 
     <Fact>
     Public Sub GeneratorPraviFaktureIzZahteva()
         Sifarnici(0)
-        Komitent()
+        TestDb.Komitent("PARTNER DOO")
         For Each a In {"A1", "A2"}
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, NabCena, Sifarnik) VALUES (?, ?, '1320', ?, ?, 100, 10, 0, 1000, 0, 80, ?)", _
                         vlngSIFRA_FIRME, vlngSIFRA_RAC, a, New Date(2026, 1, 1), vlngSifarnik)
         Next
         KrozMeni(Of frmRobFakGen)("UnosenjeOsnovaToolStripMenuItem", Sub(f)
-                                                                         Unesi(f, "T1_KeyDown", "T9=1320")
-                                                                         Unesi(f, "T1_KeyDown", "T2=1", "T3=1", "T4=A1", "T5=2", "T6=100", "T7=0", "T8=MESECNO")
-                                                                         Unesi(f, "T1_KeyDown", "T2=1", "T3=1", "T4=A2", "T5=3", "T6=50", "T7=0", "T8=MESECNO")
+                                                                         Unesi(f, "T9=1320")
+                                                                         Unesi(f, "T2=1", "T3=1", "T4=A1", "T5=2", "T6=100", "T7=0", "T8=MESECNO")
+                                                                         Unesi(f, "T2=1", "T3=1", "T4=A2", "T5=3", "T6=50", "T7=0", "T8=MESECNO")
                                                                      End Sub)
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobFakGen WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
         KrozMeni(Of frmRobFakGenObr)("GenerisiToolStripMenuItem", Sub(f)
-                                                                      Unesi(f, "T1_KeyDown", "T0=" & f.T0.Text)
-                                                                      Unesi(f, "T1_KeyDown", "T1=" & f.T1.Text, "T2=" & Today.Month, "T3=" & (Today.Year - 2000), "T4=15")
+                                                                      Unesi(f, "T0=" & f.T0.Text)
+                                                                      Unesi(f, "T1=" & f.T1.Text, "T2=" & Today.Month, "T3=" & (Today.Year - 2000), "T4=15")
                                                                       f.cmdGenerisi.PerformClick()
                                                                   End Sub)
         Dim t = TestDb.Redovi("SELECT * FROM RobFak WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(1, CInt(t.Rows(0)("SifKomitenta")))
-        Assert.Equal(2.0, CDbl(Lager("A1")("Izlaz")))
-        Assert.Equal(3.0, CDbl(Lager("A2")("Izlaz")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A1")("Izlaz")))
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A2")("Izlaz")))
     End Sub
 
     <Fact>
@@ -592,16 +576,16 @@ Public Class RetailTests
     <Fact>
     Public Sub IzlazniRacunSeUpisujeKadSeIznosiSlazu()
         Sifarnici(0)
-        Komitent()
+        TestDb.Komitent("PARTNER DOO")
         NoviDokument(Of frmRobKirFak)("UnosIzlaznihRacunaToolStripMenuItem", Sub(f)
-                                                                                  Unesi(f, "T1_KeyDown", "T1=" & vlngSIFRA_RAC)
-                                                                                  Unesi(f, "T1_KeyDown", "T2=" & f.T2.Text, "T3=R-7")
-                                                                                  Unesi(f, "T1_KeyDown", Danas("T4", "T5", "T6"))
-                                                                                  Unesi(f, "T1_KeyDown", "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=1200")
-                                                                                  Unesi(f, "T1_KeyDown", "T12=" & f.T12.Text, "T13=" & f.T13.Text, "T14=" & f.T14.Text)
-                                                                                  Unesi(f, "T1_KeyDown", "T15=", "T16=", "T17=", "T18=", "T19=1320", "T20=1000", "T21=100", "T22=0", "T23=0", "T24=50")
+                                                                                  Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                                                  Unesi(f, "T2=" & f.T2.Text, "T3=R-7")
+                                                                                  Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                                                  Unesi(f, "T7=1", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=1200")
+                                                                                  Unesi(f, "T12=" & f.T12.Text, "T13=" & f.T13.Text, "T14=" & f.T14.Text)
+                                                                                  Unesi(f, "T15=", "T16=", "T17=", "T18=", "T19=1320", "T20=1000", "T21=100", "T22=0", "T23=0", "T24=50")
                                                                                   Assert.Equal("50", f.lb12.Text)
-                                                                                  Unesi(f, "T1_KeyDown", "T24=100", "T25=", "T26=", "T27=0")
+                                                                                  Unesi(f, "T24=100", "T25=", "T26=", "T27=0")
                                                                               End Sub)
         Dim t = TestDb.Redovi("SELECT * FROM RobKirFak WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(1, t.Rows.Count)

@@ -1,126 +1,44 @@
 ''' <summary>
 ''' The ROBNO menu's documents reached through the document list frmGridDok, their printing through
-''' frmRobStampaDok, and the merchandise reports and stock rebuilds. Modal forms are driven by Kad.
+''' frmRobStampaDok, and the merchandise reports and stock rebuilds. Modal forms are driven by TestDb.Kad.
 ''' </summary>
 Public Class RobnoTests
-
-    Private Shared ReadOnly Cekaju As New List(Of KeyValuePair(Of String, Action(Of Form)))
-    Private Shared casovnik As Timer
-    ''' <summary>The first exception that an action threw; its form was closed.</summary>
-    Private Shared Greska As Exception
-
-    ''' <summary>Activates the form, as clicking it would (Xvfb has no window manager to do that).</summary>
-    Private Shared Sub Aktiviraj(ByVal f As Form)
-        f.GetType().GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>
-    ''' Runs the action once on the next form of that type to open (modal ones too), in the order
-    ''' queued. When that form closes, the form below it is activated again, as a window manager does.
-    ''' </summary>
-    Private Shared Sub Kad(ByVal tip As String, ByVal akcija As Action(Of Form))
-        Cekaju.Add(New KeyValuePair(Of String, Action(Of Form))(tip, akcija))
-        If casovnik IsNot Nothing Then Return
-        casovnik = New Timer With {.Interval = 40}
-        AddHandler casovnik.Tick, Sub(s, e)
-                                      If Cekaju.Count = 0 Then Return
-                                      Dim k = Cekaju(0)
-                                      Dim forme = Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x.GetType().Name <> "MessageBoxForm").ToList()
-                                      Dim f = forme.FirstOrDefault(Function(x) x.GetType().Name = k.Key AndAlso x.Enabled)
-                                      If f Is Nothing Then Return
-                                      Cekaju.RemoveAt(0)
-                                      Dim ispod = forme.LastOrDefault(Function(x) x IsNot f)
-                                      If ispod IsNot Nothing AndAlso f.Modal Then AddHandler f.FormClosed, Sub(s1, e1) If Not ispod.IsDisposed Then Aktiviraj(ispod)
-                                      f.BeginInvoke(New MethodInvoker(Sub()
-                                                                         Try
-                                                                             Aktiviraj(f)
-                                                                             k.Value.Invoke(f)
-                                                                         Catch ex As Exception
-                                                                             If Greska Is Nothing Then Greska = ex
-                                                                             f.Close()
-                                                                         End Try
-                                                                     End Sub))
-                                  End Sub
-        casovnik.Start()
-    End Sub
-
-    ''' <summary>Runs a menu's handler, whose modal forms the queued actions drive; fails on what they threw or left undone.</summary>
-    Private Shared Sub Pokreni(ByVal meni As Action)
-        Greska = Nothing
-        Dim neotvorene As New List(Of String)
-        Try
-            meni()
-        Finally
-            neotvorene.AddRange(Cekaju.Select(Function(k) k.Key))
-            Cekaju.Clear()
-        End Try
-        If Greska IsNot Nothing Then Throw New Exception(Greska.ToString(), Greska)
-        Assert.Empty(neotvorene)
-    End Sub
-
-    Private Shared Sub Pozovi(ByVal f As Object, ByVal metod As String)
-        f.GetType().GetMethod(metod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, New Object() {f, EventArgs.Empty})
-    End Sub
-
-    Private Shared Function Polje(ByVal f As Form, ByVal ime As String) As Object
-        Return f.GetType().GetProperty(ime, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f)
-    End Function
-
-    ''' <summary>Types each "Tn=text" into its box and presses Enter there.</summary>
-    Private Shared Sub Unesi(ByVal f As Form, ByVal ParamArray polja() As String)
-        For Each p In polja
-            Dim i = p.IndexOf("=")
-            TestDb.Taster(f, "T1_KeyDown", Polje(f, p.Substring(0, i)), p.Substring(i + 1))
-        Next
-    End Sub
-
-    Private Shared Function Danas(ByVal d As String, ByVal m As String, ByVal g As String) As String()
-        Return {d & "=" & Today.Day, m & "=" & Today.Month, g & "=" & (Today.Year - 2000)}
-    End Function
 
     ''' <summary>Supplier/customer 1 and articles A1, A2 (tariff 1) after logging into object <paramref name="tip"/>.</summary>
     Private Shared Sub Sifarnici(Optional ByVal tip As Integer = 0)
         TestDb.Prijavi(tip)
-        TestDb.Upis("INSERT INTO MatKomitent (Sifra, Naziv, Mesto, Adresa, PTT, PDV, PIB, ValutaDana, TipRabata, Indikator1) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-             1, "DOBAVLJAC DOO", "NOVI SAD", "GLAVNA 1", "21000", "DA", "100200300", 15, 0, 0)
-        For Each a In {"A1", "A2"}
-            TestDb.Upis("INSERT INTO MatArtikla (Firma, Sifra, Naziv, Rezerva, Jm, Tb, Tip, Indikator, IndikatorVA, Taksa, PlanskaCena, Rezerva1, Grupa, Barkod) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-                 vlngSifarnik, a, "ARTIKAL " & a, "", "kom", 1, 0, 0, 0, 0, 0, "1320", 0, "")
-        Next
+        TestDb.Komitent("DOBAVLJAC DOO")
+        TestDb.Artikli()
     End Sub
-
-    Private Shared Function Lager(ByVal artikal As String) As DataRow
-        Return TestDb.Redovi("SELECT * FROM RobCene WHERE Firma = ? AND Magacin = ? AND Konto = '1320' AND SifArtikla = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC, artikal).Rows(0)
-    End Function
 
     ''' <summary>Wholesale costing header: supplier 1, invoice F-1 of 500, account 1320.</summary>
     Private Shared Sub ZaglavljeKalV(ByVal f As Form)
-        Unesi(f, "T1=" & vlngSIFRA_RAC)
-        Unesi(f, "T2=" & Polje(f, "T2").Text, "T3=")
-        Unesi(f, Danas("T4", "T5", "T6"))
-        Unesi(f, "T7=1", "T8=1", "T9=" & Polje(f, "T9").Text, "T10=1", "T11=F-1")
-        Unesi(f, Danas("T12", "T13", "T14"))
-        Unesi(f, "T15=500", "T16=0", "T17=0", "T18=0", "T19=", "T20=", "T21=", "T22=0", "T23=1320")
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
+        TestDb.Unesi(f, "T2=" & TestDb.Polje(f, "T2").Text, "T3=")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=1", "T8=1", "T9=" & TestDb.Polje(f, "T9").Text, "T10=1", "T11=F-1")
+        TestDb.Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+        TestDb.Unesi(f, "T15=500", "T16=0", "T17=0", "T18=0", "T19=", "T20=", "T21=", "T22=0", "T23=1320")
     End Sub
 
     Private Shared Sub StavkaKalV(ByVal f As Form, ByVal artikal As String, ByVal kolicina As Integer, ByVal cena As Integer, ByVal vpCena As Integer)
-        Unesi(f, "T24=" & artikal, "T25=" & kolicina, "T26=" & cena, "T27=0", "T28=0", "T29=0", "T30=" & vpCena, "T31=0", "T32=0")
+        TestDb.Unesi(f, "T24=" & artikal, "T25=" & kolicina, "T26=" & cena, "T27=0", "T28=0", "T29=0", "T30=" & vpCena, "T31=0", "T32=0")
     End Sub
 
     ''' <summary>In the open document list: selects the first row and opens it, as a double click does.</summary>
     Private Shared Sub OtvoriPrvi(ByVal g As Form)
         Ee = New DataGridViewCellEventArgs(0, 0)
-        Pozovi(g, "cmdIspravka_Click")
+        TestDb.Pozovi(g, "cmdIspravka_Click")
     End Sub
 
     ''' <summary>Prints from the list (main layout or specification) and hands on the report that the viewer got.</summary>
     Private Shared Sub Stampaj(ByVal g As Form, ByVal dugme As String, ByVal izvestaj As Action(Of CrystalDecisions.CrystalReports.Engine.ReportDocument))
-        Kad("frmRobStampaDok", Sub(s)
-                                   Pozovi(s, "cmdPrikazi_Click")
-                                   izvestaj(CType(Polje(s, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report)
-                                   s.Close()
-                               End Sub)
-        Pozovi(g, dugme)
+        TestDb.Kad("frmRobStampaDok", Sub(s)
+                                          TestDb.Pozovi(s, "cmdPrikazi_Click")
+                                          izvestaj(CType(TestDb.Polje(s, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report)
+                                          s.Close()
+                                      End Sub)
+        TestDb.Pozovi(g, dugme)
     End Sub
 
     <Fact>
@@ -128,32 +46,32 @@ Public Class RobnoTests
         Sifarnici()
         Dim lista As DataTable = Nothing
         Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
-        Kad("frmGridDok", Sub(g) Pozovi(g, "cmdUnos_Click"))
-        Kad("frmROBKalV", Sub(f)
-                              ZaglavljeKalV(f)
-                              StavkaKalV(f, "A1", 2, 100, 150)
-                              StavkaKalV(f, "A2", 3, 100, 120)
-                              f.Close()
-                          End Sub)
-        Kad("frmGridDok", Sub(g) OtvoriPrvi(g))
-        Kad("frmROBKalV", Sub(f)
-                              TestDb.Taster(f, "T1_KeyDown", Polje(f, "T24"), "", Keys.F6)
-                              StavkaKalV(f, "A2", 4, 100, 120)
-                              f.Close()
-                          End Sub)
-        Kad("frmGridDok", Sub(g)
-                              lista = CType(Polje(g, "DataGridView1"), DataGridView).DataSource
-                              Stampaj(g, "cmdStampa_Click", Sub(r) rpt = r)
-                              g.Close()
-                          End Sub)
+        TestDb.Kad("frmGridDok", Sub(g) TestDb.Pozovi(g, "cmdUnos_Click"))
+        TestDb.Kad("frmROBKalV", Sub(f)
+                                     ZaglavljeKalV(f)
+                                     StavkaKalV(f, "A1", 2, 100, 150)
+                                     StavkaKalV(f, "A2", 3, 100, 120)
+                                     f.Close()
+                                 End Sub)
+        TestDb.Kad("frmGridDok", Sub(g) OtvoriPrvi(g))
+        TestDb.Kad("frmROBKalV", Sub(f)
+                                     TestDb.Taster(f, "T1_KeyDown", TestDb.Polje(f, "T24"), "", Keys.F6)
+                                     StavkaKalV(f, "A2", 4, 100, 120)
+                                     f.Close()
+                                 End Sub)
+        TestDb.Kad("frmGridDok", Sub(g)
+                                     lista = CType(TestDb.Polje(g, "DataGridView1"), DataGridView).DataSource
+                                     Stampaj(g, "cmdStampa_Click", Sub(r) rpt = r)
+                                     g.Close()
+                                 End Sub)
         Dim meni As New frmRob
-        Pokreni(Sub() meni.mnuKalv_Click(meni, EventArgs.Empty))
+        TestDb.Pokreni(Sub() meni.mnuKalv_Click(meni, EventArgs.Empty))
         Dim t = TestDb.Redovi("SELECT * FROM RobKalV WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(300.0, CDbl(t.Rows(0)("VpVrednost")))
         Assert.Equal(4.0, CDbl(t.Rows(1)("Kolicina")))
-        Assert.Equal(2.0, CDbl(Lager("A1")("Ulaz")))
-        Assert.Equal(4.0, CDbl(Lager("A2")("Ulaz")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A1")("Ulaz")))
+        Assert.Equal(4.0, CDbl(TestDb.Lager("A2")("Ulaz")))
         Assert.Equal(1, lista.Rows.Count)
         Assert.IsType(Of rptRobKalV2)(rpt)
         Assert.Equal("{RobKalV.Firma}=1 and {RobKalV.Magacin}=100 and {RobKalV.BrojDokumenta}>=1 and {RobKalV.BrojDokumenta}<=1", rpt.RecordSelectionFormula)
@@ -174,26 +92,26 @@ Public Class RobnoTests
     Private Shared Sub KrozListu(ByVal meni As Action, ByVal forma As String, ByVal unos As Action(Of Form), ByRef lista As DataTable, ByRef rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument, Optional ByVal dugme As String = "cmdStampa_Click")
         Dim l As DataTable = Nothing
         Dim r As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
-        Kad("frmGridDok", Sub(g) Pozovi(g, "cmdUnos_Click"))
-        Kad(forma, Sub(f)
-                       unos(f)
-                       f.Close()
-                   End Sub)
-        Kad("frmGridDok", Sub(g)
-                              l = CType(Polje(g, "DataGridView1"), DataGridView).DataSource
-                              Stampaj(g, dugme, Sub(x) r = x)
-                              g.Close()
+        TestDb.Kad("frmGridDok", Sub(g) TestDb.Pozovi(g, "cmdUnos_Click"))
+        TestDb.Kad(forma, Sub(f)
+                              unos(f)
+                              f.Close()
                           End Sub)
-        Pokreni(meni)
+        TestDb.Kad("frmGridDok", Sub(g)
+                                     l = CType(TestDb.Polje(g, "DataGridView1"), DataGridView).DataSource
+                                     Stampaj(g, dugme, Sub(x) r = x)
+                                     g.Close()
+                                 End Sub)
+        TestDb.Pokreni(meni)
         lista = l
         rpt = r
     End Sub
 
     Private Shared Sub Zaglavlje(ByVal f As Form)
-        Unesi(f, "T1=" & vlngSIFRA_RAC)
-        Unesi(f, "T2=" & Polje(f, "T2").Text, "T3=")
-        Unesi(f, Danas("T4", "T5", "T6"))
-        Unesi(f, "T7=1", "T8=1", "T9=" & Polje(f, "T9").Text)
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
+        TestDb.Unesi(f, "T2=" & TestDb.Polje(f, "T2").Text, "T3=")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=1", "T8=1", "T9=" & TestDb.Polje(f, "T9").Text)
     End Sub
 
     <Fact>
@@ -205,14 +123,14 @@ Public Class RobnoTests
         KrozListu(Sub() meni.mnuInterniRacun_Click(meni, EventArgs.Empty), "frmRobIntRac", _
                   Sub(f)
                       Zaglavlje(f)
-                      Unesi(f, "T10=200", "T11=1320")
-                      Unesi(f, "T12=A1", "T13=2", "T14=100", "T15=0", "T16=150")
-                      Unesi(f, "T12=A2", "T13=3", "T14=100", "T15=0", "T16=130")
+                      TestDb.Unesi(f, "T10=200", "T11=1320")
+                      TestDb.Unesi(f, "T12=A1", "T13=2", "T14=100", "T15=0", "T16=150")
+                      TestDb.Unesi(f, "T12=A2", "T13=3", "T14=100", "T15=0", "T16=130")
                   End Sub, lista, rpt)
         Dim t = TestDb.Redovi("SELECT * FROM RobIRac WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(200, CInt(t.Rows(0)("Prodavnica")))
-        Assert.Equal(8.0, CDbl(Lager("A1")("Ulaz")))
+        Assert.Equal(8.0, CDbl(TestDb.Lager("A1")("Ulaz")))
         Dim prodavnica = TestDb.Redovi("SELECT * FROM RobCene WHERE Firma = ? AND Magacin = ? AND Konto = ? AND SifArtikla = ?", vlngSIFRA_FIRME, 200, "1340", "A2").Rows(0)
         Assert.Equal(3.0, CDbl(prodavnica("Ulaz")))
         Assert.Equal(130.0, CDbl(prodavnica("CenaVeliko")))
@@ -226,17 +144,17 @@ Public Class RobnoTests
         NaStanju("A1", "A2")
         Dim lista As DataTable = Nothing, rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Dim meni As New frmRob
-        KrozListu(Sub() Pozovi(meni, "mnuRobMedj_Click"), "frmRobMedj", _
+        KrozListu(Sub() TestDb.Pozovi(meni, "mnuRobMedj_Click"), "frmRobMedj", _
                   Sub(f)
                       Zaglavlje(f)
-                      Unesi(f, "T10=400", "T11=", "T12=1320")
-                      Unesi(f, "T13=A1", "T14=2", "T15=100")
-                      Unesi(f, "T13=A2", "T14=3", "T15=100")
+                      TestDb.Unesi(f, "T10=400", "T11=", "T12=1320")
+                      TestDb.Unesi(f, "T13=A1", "T14=2", "T15=100")
+                      TestDb.Unesi(f, "T13=A2", "T14=3", "T15=100")
                   End Sub, lista, rpt)
         Dim t = TestDb.Redovi("SELECT * FROM RobMedj WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(400, CInt(t.Rows(0)("MagacinU")))
-        Assert.Equal(8.0, CDbl(Lager("A1")("Ulaz")))
+        Assert.Equal(8.0, CDbl(TestDb.Lager("A1")("Ulaz")))
         Assert.Equal(3.0, CDbl(TestDb.Redovi("SELECT Ulaz FROM RobCene WHERE Firma = ? AND Magacin = ? AND Konto = ? AND SifArtikla = ?", vlngSIFRA_FIRME, 400, "1330", "A2").Rows(0)(0)))
         Assert.Equal(1, lista.Rows.Count)
         Assert.IsType(Of rptRobMedj)(rpt)
@@ -248,17 +166,17 @@ Public Class RobnoTests
         NaStanju("A1", "A2")
         Dim lista As DataTable = Nothing, rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Dim meni As New frmRob
-        KrozListu(Sub() Pozovi(meni, "mnuOstalo_Click"), "frmRobOstalo", _
+        KrozListu(Sub() TestDb.Pozovi(meni, "mnuOstalo_Click"), "frmRobOstalo", _
                   Sub(f)
                       Zaglavlje(f)
-                      Unesi(f, "T10=1", "T11=", "T12=1320")
-                      Unesi(f, "T13=A1", "T14=2", "T15=", "T16=100", "T17=200", "T18=")
-                      Unesi(f, "T13=A2", "T14=0", "T15=3", "T16=100", "T17=0", "T18=300")
+                      TestDb.Unesi(f, "T10=1", "T11=", "T12=1320")
+                      TestDb.Unesi(f, "T13=A1", "T14=2", "T15=", "T16=100", "T17=200", "T18=")
+                      TestDb.Unesi(f, "T13=A2", "T14=0", "T15=3", "T16=100", "T17=0", "T18=300")
                   End Sub, lista, rpt, "cmdSpec_Click")
         Dim t = TestDb.Redovi("SELECT * FROM RobOst WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
-        Assert.Equal(12.0, CDbl(Lager("A1")("Ulaz")))
-        Assert.Equal(3.0, CDbl(Lager("A2")("Izlaz")))
+        Assert.Equal(12.0, CDbl(TestDb.Lager("A1")("Ulaz")))
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A2")("Izlaz")))
         Assert.Equal(1, lista.Rows.Count)
         Assert.IsType(Of rptRobOstSpec)(rpt)
         Assert.Equal("{RobOst.Firma}=1 and {RobOst.Magacin}=100 and {RobOst.BrojDokumenta}>=1 and {RobOst.BrojDokumenta}<=1", rpt.RecordSelectionFormula)
@@ -270,17 +188,17 @@ Public Class RobnoTests
         NaStanju("A1", "A2")
         Dim lista As DataTable = Nothing, rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Dim meni As New frmRob
-        KrozListu(Sub() Pozovi(meni, "mnuNIVALACIJE_Click"), "frmRobNivelacija", _
+        KrozListu(Sub() TestDb.Pozovi(meni, "mnuNIVALACIJE_Click"), "frmRobNivelacija", _
                   Sub(f)
                       Zaglavlje(f)
-                      Unesi(f, "T10=1320")
-                      Unesi(f, "T11=A1", "T12=10", "T13=100", "T14=110")
-                      Unesi(f, "T11=A2", "T12=10", "T13=100", "T14=90")
+                      TestDb.Unesi(f, "T10=1320")
+                      TestDb.Unesi(f, "T11=A1", "T12=10", "T13=100", "T14=110")
+                      TestDb.Unesi(f, "T11=A2", "T12=10", "T13=100", "T14=90")
                   End Sub, lista, rpt)
         Dim t = TestDb.Redovi("SELECT * FROM RobNive WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
-        Assert.Equal(110.0, CDbl(Lager("A1")("CenaVeliko")))
-        Assert.Equal(900.0, CDbl(Lager("A2")("Dug")) - CDbl(Lager("A2")("Pot")))
+        Assert.Equal(110.0, CDbl(TestDb.Lager("A1")("CenaVeliko")))
+        Assert.Equal(900.0, CDbl(TestDb.Lager("A2")("Dug")) - CDbl(TestDb.Lager("A2")("Pot")))
         Assert.Equal(1, lista.Rows.Count)
         Assert.IsType(Of rptRobNive)(rpt)
     End Sub
@@ -293,7 +211,7 @@ Public Class RobnoTests
         glavni.Hide()
         Try
             Dim meni As New frmRob
-            Pokreni(Sub() Pozovi(meni, "mnuRobMedj_Click"))
+            TestDb.Pokreni(Sub() TestDb.Pozovi(meni, "mnuRobMedj_Click"))
             Assert.Contains("PRAVA KORISCENJA", TestDb.Poruke)
             Assert.False(Application.OpenForms.Cast(Of Form).Any(Function(f) TypeOf f Is frmGridDok))
         Finally
@@ -310,21 +228,21 @@ Public Class RobnoTests
         TestDb.Upis("INSERT INTO Kurs (Sifra, Datum, Kb, Kurs, KursN, KursP) VALUES (?, ?, ?, ?, ?, ?)", 978, Today, 1, 117.5, 117, 118)
         vVp13 = 2
         Dim f = TestDb.Prikazi(New frmROBKalV)
-        Kad("frmRobUvozKurs", Sub(k)
-                                     Unesi(k, "T1=" & Today.Day, "T2=" & Today.Month, "T3=" & Today.Year, "T4=978")
-                                     Unesi(k, "T5=" & Polje(k, "T5").Text)
-                                 End Sub)
-        Kad("frmRobCarina", Sub(c) Unesi(c, "T1=JCI-7", "T2=1000", "T3=200", "T4=0", "T5=0", "T6=50", "T7=0", "T8=0"))
-        Pokreni(Sub()
-                    Unesi(f, "T1=" & vlngSIFRA_RAC)
-                    TestDb.Taster(f, "T1_KeyDown", f.T2, f.T2.Text, Keys.F9)
-                    Unesi(f, "T2=" & f.T2.Text, "T3=")
-                    Unesi(f, Danas("T4", "T5", "T6"))
-                    Unesi(f, "T7=13", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=INV-1")
-                    Unesi(f, Danas("T12", "T13", "T14"))
-                    Unesi(f, "T15=10", "T16=0")
-                End Sub)
-        Unesi(f, "T17=0", "T18=0", "T19=", "T20=", "T21=", "T22=0", "T23=1320")
+        TestDb.Kad("frmRobUvozKurs", Sub(k)
+                                         TestDb.Unesi(k, "T1=" & Today.Day, "T2=" & Today.Month, "T3=" & Today.Year, "T4=978")
+                                         TestDb.Unesi(k, "T5=" & TestDb.Polje(k, "T5").Text)
+                                     End Sub)
+        TestDb.Kad("frmRobCarina", Sub(c) TestDb.Unesi(c, "T1=JCI-7", "T2=1000", "T3=200", "T4=0", "T5=0", "T6=50", "T7=0", "T8=0"))
+        TestDb.Pokreni(Sub()
+                           TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
+                           TestDb.Taster(f, "T1_KeyDown", f.T2, f.T2.Text, Keys.F9)
+                           TestDb.Unesi(f, "T2=" & f.T2.Text, "T3=")
+                           TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                           TestDb.Unesi(f, "T7=13", "T8=1", "T9=" & f.T9.Text, "T10=1", "T11=INV-1")
+                           TestDb.Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+                           TestDb.Unesi(f, "T15=10", "T16=0")
+                       End Sub)
+        TestDb.Unesi(f, "T17=0", "T18=0", "T19=", "T20=", "T21=", "T22=0", "T23=1320")
         StavkaKalV(f, "A1", 2, 4, 600)
         f.Close()
         Dim t = TestDb.Redovi("SELECT * FROM RobKalV WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
@@ -343,25 +261,25 @@ Public Class RobnoTests
             TestDb.Upis("INSERT INTO RobOst (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Vd, Nalog, Vp, SifKomitenta, Indik, Ulaz, Cena, Sifarnik, SifArtikla, Dug, Tb, SifraPoreza1, Por1) VALUES (1, 300, 5, ?, ?, '1200', 1, 1, 78, 1, 0, ?, ?, ?, ?, ?, 1, 1, 20)", _
                         r(0), Today, -r(2), r(3), vlngSifarnik, r(1), -r(2) * r(3))
         Next
-        Kad("frmRobKalvGen", Sub(f)
-                                 Unesi(f, "T1=300")
-                                 Dim grid As DataGridView = Polje(f, "DataGridView1")
-                                 f.GetType().GetMethod("DataGridView1_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {grid, New DataGridViewCellEventArgs(0, 0)})
-                                 Unesi(f, "T2=" & Polje(f, "T2").Text, "T3=10")
-                                 Kad("frmRobCarina", Sub(c) Unesi(c, "T1=JCI-9", "T2=0", "T3=0", "T4=0", "T5=0", "T6=80", "T7=0", "T8=0"))
-                                 Pozovi(f, "cmdCarina_Click")
-                                 Pozovi(f, "cmdGenerisi_Click")
-                                 f.Close()
-                             End Sub)
+        TestDb.Kad("frmRobKalvGen", Sub(f)
+                                        TestDb.Unesi(f, "T1=300")
+                                        Dim grid As DataGridView = TestDb.Polje(f, "DataGridView1")
+                                        TestDb.Pozovi(f, "DataGridView1_CellClick", grid, New DataGridViewCellEventArgs(0, 0))
+                                        TestDb.Unesi(f, "T2=" & TestDb.Polje(f, "T2").Text, "T3=10")
+                                        TestDb.Kad("frmRobCarina", Sub(c) TestDb.Unesi(c, "T1=JCI-9", "T2=0", "T3=0", "T4=0", "T5=0", "T6=80", "T7=0", "T8=0"))
+                                        TestDb.Pozovi(f, "cmdCarina_Click")
+                                        TestDb.Pozovi(f, "cmdGenerisi_Click")
+                                        f.Close()
+                                    End Sub)
         Dim meni As New frmRob
-        Pokreni(Sub() Pozovi(meni, "mnuKalkulacijaNaVelikocarinskaToolStripMenuItem_Click"))
+        TestDb.Pokreni(Sub() TestDb.Pozovi(meni, "mnuKalkulacijaNaVelikocarinskaToolStripMenuItem_Click"))
         Assert.Contains("USPESNO", TestDb.Poruke)
         Dim t = TestDb.Redovi("SELECT * FROM RobKalV WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = 1 ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
         ' customs 80 over a note of 800: A1 (200) carries 20, so 220 + 10% = 242 for 4 pieces
         Assert.Equal(20.0, CDbl(t.Rows(0)("ZavisniTrosakIznos")))
         Assert.Equal(60.5, CDbl(t.Rows(0)("VpCena")))
-        Assert.Equal(4.0, CDbl(Lager("A1")("Ulaz")))
+        Assert.Equal(4.0, CDbl(TestDb.Lager("A1")("Ulaz")))
         Assert.Equal("JCI-9", TestDb.Redovi("SELECT JCI FROM RobKalVCarina WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = 1", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows(0)(0))
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobOst WHERE Magacin = 300 AND Indik = 1").Rows.Count)
     End Sub
@@ -369,14 +287,14 @@ Public Class RobnoTests
     ''' <summary>Opens a report form from the ROBNO menu, runs its show button and hands back the report in its viewer.</summary>
     Private Shared Function Izvestaj(ByVal meni As String, ByVal forma As String, Optional ByVal priprema As Action(Of Form) = Nothing) As CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
-        Kad(forma, Sub(f)
-                       If priprema IsNot Nothing Then priprema(f)
-                       Pozovi(f, "cmdPrikazi_Click")
-                       rpt = CType(Polje(f, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
-                       f.Close()
-                   End Sub)
+        TestDb.Kad(forma, Sub(f)
+                              If priprema IsNot Nothing Then priprema(f)
+                              TestDb.Pozovi(f, "cmdPrikazi_Click")
+                              rpt = CType(TestDb.Polje(f, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
+                              f.Close()
+                          End Sub)
         Dim m As New frmRob
-        Pokreni(Sub() Pozovi(m, meni))
+        TestDb.Pokreni(Sub() TestDb.Pozovi(m, meni))
         Return rpt
     End Function
 
@@ -404,7 +322,7 @@ Public Class RobnoTests
     <Fact>
     Public Sub RobaPrenetaProdavnicama()
         Sifarnici()
-        Dim rpt = Izvestaj("mnuPrenetaRobaIzMagacina_Click", "frmRobPrenosRobe", Sub(f) Polje(f, "T7").Text = "200")
+        Dim rpt = Izvestaj("mnuPrenetaRobaIzMagacina_Click", "frmRobPrenosRobe", Sub(f) TestDb.Polje(f, "T7").Text = "200")
         Assert.IsType(Of rptRobPrenosRobe)(rpt)
         Assert.Equal("{RobIRac.Firma}=1 and {RobIRac.DatDokumenta} >=#1/1/26# and {RobIRac.DatDokumenta} <=#12/31/26# and {RobIRac.Prodavnica} = 200", rpt.RecordSelectionFormula)
     End Sub
@@ -436,13 +354,13 @@ Public Class RobnoTests
                         rb, New Date(2026, 2, rb), If(rb = 3, "A2", "A1"), rb, rb * 100)
         Next
         Dim t As DataTable = Nothing
-        Kad("frmRobRealNab", Sub(f)
-                                 Pozovi(f, "cmdPrikazi_Click")
-                                 t = CType(Polje(f, "DataGridView1"), DataGridView).DataSource
-                                 f.Close()
-                             End Sub)
+        TestDb.Kad("frmRobRealNab", Sub(f)
+                                        TestDb.Pozovi(f, "cmdPrikazi_Click")
+                                        t = CType(TestDb.Polje(f, "DataGridView1"), DataGridView).DataSource
+                                        f.Close()
+                                    End Sub)
         Dim m As New frmRob
-        Pokreni(Sub() Pozovi(m, meni))
+        TestDb.Pokreni(Sub() TestDb.Pozovi(m, meni))
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal("DOBAVLJAC DOO", t.Rows(0)("Komitent"))
         Assert.Equal(3.0, CDbl(t.Rows(0)("SumKolicina")))
@@ -458,13 +376,13 @@ Public Class RobnoTests
             TestDb.Upis("INSERT INTO RobKartica (Firma, Magacin, BrojDokumenta, DatDokumenta, Konto, SifArtikla, Ulaz, Izlaz, Duguje, Potrazuje, Sifarnik) VALUES (1, 100, 1, ?, '1320', ?, 5, 1, 500, 100, 1)", New Date(2026, 4, 1), a)
         Next
         Dim t As DataTable = Nothing
-        Kad("frmPregledArtikala", Sub(f)
-                                      Pozovi(f, "cmdPrikazi_Click")
-                                      t = CType(Polje(f, "DataGridView1"), DataGridView).DataSource
-                                      f.Close()
-                                  End Sub)
+        TestDb.Kad("frmPregledArtikala", Sub(f)
+                                             TestDb.Pozovi(f, "cmdPrikazi_Click")
+                                             t = CType(TestDb.Polje(f, "DataGridView1"), DataGridView).DataSource
+                                             f.Close()
+                                         End Sub)
         Dim m As New frmRob
-        Pokreni(Sub() Pozovi(m, "mnuPrometPoGrupamaToolStripMenuItem_Click"))
+        TestDb.Pokreni(Sub() TestDb.Pozovi(m, "mnuPrometPoGrupamaToolStripMenuItem_Click"))
         Assert.Equal(1, t.Rows.Count)
         Assert.Equal("PICA", t.Rows(0)("Naziv"))
         Assert.Equal(10.0, CDbl(t.Rows(0)("SumUlaz")))
@@ -474,16 +392,16 @@ Public Class RobnoTests
     ''' <summary>Runs the form's show button and hands back the report that frmStampa was opened with.</summary>
     Private Shared Function IzvestajUStampi(ByVal meni As String, ByVal forma As String) As CrystalDecisions.CrystalReports.Engine.ReportDocument
         Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
-        Kad(forma, Sub(f)
-                       Kad("frmStampa", Sub(s)
-                                            rpt = CType(Polje(s, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
-                                            s.Close()
-                                        End Sub)
-                       Pozovi(f, "cmdPrikazi_Click")
-                       f.Close()
-                   End Sub)
+        TestDb.Kad(forma, Sub(f)
+                              TestDb.Kad("frmStampa", Sub(s)
+                                                          rpt = CType(TestDb.Polje(s, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
+                                                          s.Close()
+                                                      End Sub)
+                              TestDb.Pozovi(f, "cmdPrikazi_Click")
+                              f.Close()
+                          End Sub)
         Dim m As New frmRob
-        Pokreni(Sub() Pozovi(m, meni))
+        TestDb.Pokreni(Sub() TestDb.Pozovi(m, meni))
         Return rpt
     End Function
 
@@ -519,26 +437,6 @@ Public Class RobnoTests
         Assert.Equal(200.0, CDbl(t.Rows(1)("VPVrednost")))
     End Sub
 
-    ''' <summary>Runs the action answering "Yes" (or OK) to its message boxes; TestDb's closer, which would only close them, is held meanwhile.</summary>
-    Private Shared Sub UzDa(ByVal radnja As Action)
-        Dim zatvarac = CType(GetType(TestDb).GetField("zatvarac", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), Timer)
-        zatvarac.Stop()
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub(s, e)
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                   TestDb.Poruke.Add(f.Text)
-                                   f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Yes" OrElse b.Text = "OK").PerformClick()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            radnja()
-        Finally
-            t.Dispose()
-            zatvarac.Start()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub PocetnoStanjeIzPrethodneGodine()
         Sifarnici()
@@ -552,7 +450,7 @@ Public Class RobnoTests
             p.WaitForExit()
         End Using
         Dim m As New frmRob
-        UzDa(Sub() Pozovi(m, "PrenosGodineToolStripMenuItem_Click"))
+        TestDb.UzDa(Sub() TestDb.Pozovi(m, "PrenosGodineToolStripMenuItem_Click"))
         Assert.Contains("Obavestenje", TestDb.Poruke)
         Assert.EndsWith("EVRILIX" & TestDb.Godina & ".mdb", putD)
         Dim t = TestDb.Redovi("SELECT * FROM RobOst WHERE Firma = 1 AND Magacin = 100")
@@ -571,17 +469,17 @@ Public Class RobnoTests
         TestDb.Upis("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena, DatVeliko) VALUES (1, 100, '1320', ?, 1, ?, 1, ?, 100, 120, ?)", "A1", 7, 700, New Date(2026, 2, 1))
         TestDb.Upis("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena, DatVeliko) VALUES (1, 100, '1320', ?, 1, ?, 1, ?, 100, 120, ?)", "A2", 4, 480, New Date(2026, 2, 1))
         TestDb.Upis("INSERT INTO RobPredRac (Firma, Magacin, BrojDokumenta, RB, Konto, SifArtikla, Kolicina) VALUES (1, 100, 1, 1, '1320', 'A1', 2)")
-        Kad("frmRobLagerRekonstrukcija", Sub(f)
-                                             Pozovi(f, "cmdObradi_Click")
-                                             f.Close()
-                                         End Sub)
+        TestDb.Kad("frmRobLagerRekonstrukcija", Sub(f)
+                                                    TestDb.Pozovi(f, "cmdObradi_Click")
+                                                    f.Close()
+                                                End Sub)
         Dim m As New frmRob
-        Pokreni(Sub() Pozovi(m, "RekonstrukcijaLagerListeToolStripMenuItem_Click"))
-        Assert.Equal(7.0, CDbl(Lager("A1")("Ulaz")))
-        Assert.Equal(100.0, CDbl(Lager("A1")("CenaVeliko")))
-        Assert.Equal(2.0, CDbl(Lager("A1")("Ztv")))
-        Assert.Equal("Nema", Lager("A2")("Korisnik"))
-        Assert.Equal(120.0, CDbl(Lager("A2")("CenaVeliko")))
+        TestDb.Pokreni(Sub() TestDb.Pozovi(m, "RekonstrukcijaLagerListeToolStripMenuItem_Click"))
+        Assert.Equal(7.0, CDbl(TestDb.Lager("A1")("Ulaz")))
+        Assert.Equal(100.0, CDbl(TestDb.Lager("A1")("CenaVeliko")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A1")("Ztv")))
+        Assert.Equal("Nema", TestDb.Lager("A2")("Korisnik"))
+        Assert.Equal(120.0, CDbl(TestDb.Lager("A2")("CenaVeliko")))
     End Sub
 
     <Fact>
@@ -592,7 +490,7 @@ Public Class RobnoTests
             TestDb.Upis("INSERT INTO MagStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena, NabCena, DatVeliko) VALUES (1, 500, '1010', ?, 1, 6, 2, 300, 100, 60, 50, ?)", a, New Date(2026, 3, 1))
         Next
         Dim m As New frmRob
-        UzDa(Sub() Pozovi(m, "mnuRekonstrukcijaLagera_Click"))
+        TestDb.UzDa(Sub() TestDb.Pozovi(m, "mnuRekonstrukcijaLagera_Click"))
         Dim t = TestDb.Redovi("SELECT * FROM MagCene WHERE Firma = 1 AND Magacin = 500 ORDER BY SifArtikla")
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(6.0, CDbl(t.Rows(0)("Ulaz")))
@@ -608,18 +506,18 @@ Public Class RobnoTests
             TestDb.Upis("INSERT INTO RobKartica (Firma, Magacin, BrojDokumenta, DatDokumenta, Konto, SifArtikla, Ulaz, Izlaz, Duguje, Potrazuje, Sifarnik) VALUES (1, 100, 1, ?, '1320', ?, ?, ?, ?, ?, 1)", New Date(2026, 4, 1), r(0), r(1), r(2), r(3), r(4))
         Next
         Dim t As DataTable = Nothing, artikal As String = Nothing
-        Kad("frmGridPregledRobnoMat", Sub(f)
-                                          Dim grid As DataGridView = Polje(f, "DataGridView1")
-                                          t = grid.DataSource
-                                          Kad("frmRobKarticaSif", Sub(k)
-                                                                      artikal = Polje(k, "T8").Text
-                                                                      k.Close()
-                                                                  End Sub)
-                                          f.GetType().GetMethod("DataGridView1_CellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {grid, New DataGridViewCellEventArgs(0, 0)})
-                                          f.Close()
-                                      End Sub)
+        TestDb.Kad("frmGridPregledRobnoMat", Sub(f)
+                                                 Dim grid As DataGridView = TestDb.Polje(f, "DataGridView1")
+                                                 t = grid.DataSource
+                                                 TestDb.Kad("frmRobKarticaSif", Sub(k)
+                                                                                    artikal = TestDb.Polje(k, "T8").Text
+                                                                                    k.Close()
+                                                                                End Sub)
+                                                 TestDb.Pozovi(f, "DataGridView1_CellDoubleClick", grid, New DataGridViewCellEventArgs(0, 0))
+                                                 f.Close()
+                                             End Sub)
         Dim izvestaji As New frmIzvestaji
-        Pokreni(Sub() Pozovi(izvestaji, "cmdPregledRobnoMat_Click"))
+        TestDb.Pokreni(Sub() TestDb.Pozovi(izvestaji, "cmdPregledRobnoMat_Click"))
         Dim a1 = t.Select("SifArtikla = 'A1'")(0)
         Assert.Equal(3.0, CDbl(a1("Stanje")))
         Assert.Equal(240.0, CDbl(a1("Saldo")))
@@ -641,13 +539,13 @@ Public Class RobnoTests
             TestDb.Upis("INSERT INTO GKKartica (Firma, Vd, Nalog, RB, Konto, DatumNal, Dug, Pot) VALUES (1, 1, 1, ?, ?, ?, ?, ?)", r(0), r(1), If(CInt(r(0)) = 3, New Date(2026, 1, 1), New Date(2026, 3, 10)), r(2), r(3))
         Next
         Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
-        Kad("frmRobGrfikArtikla", Sub(f)
-                                      Pozovi(f, "cmdPrikazi_Click")
-                                      rpt = CType(Polje(f, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
-                                      f.Close()
-                                  End Sub)
+        TestDb.Kad("frmRobGrfikArtikla", Sub(f)
+                                             TestDb.Pozovi(f, "cmdPrikazi_Click")
+                                             rpt = CType(TestDb.Polje(f, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
+                                             f.Close()
+                                         End Sub)
         Dim analiza As New frmAnaliza
-        Pokreni(Sub() Pozovi(analiza, meni))
+        TestDb.Pokreni(Sub() TestDb.Pozovi(analiza, meni))
         Assert.Equal(klasa, rpt.GetType().Name)
         Assert.NotEmpty(CStr(CType(rpt.DataDefinition.ParameterFields("Proba").CurrentValues(0), CrystalDecisions.Shared.ParameterDiscreteValue).Value))
         Dim t = TestDb.Redovi("SELECT Mesec, Vrednost, Vrednost1 FROM RobGrafikArtikli WHERE Firma = 1")
@@ -666,22 +564,22 @@ Public Class RobnoTests
         Dim saldo As Object = Nothing, stanje As Object = Nothing
         f.lbKontoA.Text = "4350"
         f.T23.Text = "1320"
-        Kad("frmGridF1", Sub(g)
-                             CType(Polje(g, "txtNaziv"), TextBox).Text = "DOB"
-                             Dim grid As DataGridView = Polje(g, "DataGridView2")
-                             saldo = CType(grid.DataSource, DataTable).Rows(0)("Saldo")
-                             g.GetType().GetMethod("DataGridView2_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, New Object() {grid, New DataGridViewCellEventArgs(0, 0)})
-                         End Sub)
-        Kad("frmGridF1", Sub(g)
-                             CType(Polje(g, "txtNaziv"), TextBox).Text = "ARTIKAL A2"
-                             Dim grid As DataGridView = Polje(g, "DataGridView2")
-                             stanje = CType(grid.DataSource, DataTable).Rows(0)("Stanje")
-                             g.GetType().GetMethod("DataGridView2_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, New Object() {grid, New DataGridViewCellEventArgs(0, 0)})
-                         End Sub)
-        Pokreni(Sub()
-                    TestDb.Taster(f, "T1_KeyDown", f.T10, "", Keys.F1)
-                    TestDb.Taster(f, "T1_KeyDown", f.T24, "", Keys.F1)
-                End Sub)
+        TestDb.Kad("frmGridF1", Sub(g)
+                                    CType(TestDb.Polje(g, "txtNaziv"), TextBox).Text = "DOB"
+                                    Dim grid As DataGridView = TestDb.Polje(g, "DataGridView2")
+                                    saldo = CType(grid.DataSource, DataTable).Rows(0)("Saldo")
+                                    TestDb.Pozovi(g, "DataGridView2_CellClick", grid, New DataGridViewCellEventArgs(0, 0))
+                                End Sub)
+        TestDb.Kad("frmGridF1", Sub(g)
+                                    CType(TestDb.Polje(g, "txtNaziv"), TextBox).Text = "ARTIKAL A2"
+                                    Dim grid As DataGridView = TestDb.Polje(g, "DataGridView2")
+                                    stanje = CType(grid.DataSource, DataTable).Rows(0)("Stanje")
+                                    TestDb.Pozovi(g, "DataGridView2_CellClick", grid, New DataGridViewCellEventArgs(0, 0))
+                                End Sub)
+        TestDb.Pokreni(Sub()
+                           TestDb.Taster(f, "T1_KeyDown", f.T10, "", Keys.F1)
+                           TestDb.Taster(f, "T1_KeyDown", f.T24, "", Keys.F1)
+                       End Sub)
         Assert.Equal("1", f.T10.Text)
         Assert.Equal(-250.0, CDbl(saldo))
         Assert.Equal("A2", f.T24.Text)
@@ -693,15 +591,15 @@ Public Class RobnoTests
     Public Sub PromenaObjektaIzMrezeMenija()
         Sifarnici()
         Dim m = TestDb.Prikazi(New frmRob)
-        Dim grid As DataGridView = Polje(m, "DataGridView1")
+        Dim grid As DataGridView = TestDb.Polje(m, "DataGridView1")
         Dim red = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 200).Index
-        m.GetType().GetMethod("DataGridView1_CellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m, New Object() {grid, New DataGridViewCellEventArgs(0, red)})
+        TestDb.Pozovi(m, "DataGridView1_CellDoubleClick", grid, New DataGridViewCellEventArgs(0, red))
         Assert.Contains("PROMENA OBJEKTA", TestDb.Poruke)
         Assert.Equal(200, vlngSIFRA_RAC)
         Assert.Equal(1, TipObjekta)
         Assert.Equal("1340", Konto)
-        Aktiviraj(m)
-        Assert.Equal("' MALOPRODAJA '", CType(Polje(m, "lb2"), Label).Text)
+        TestDb.Aktiviraj(m)
+        Assert.Equal("' MALOPRODAJA '", CType(TestDb.Polje(m, "lb2"), Label).Text)
         m.Close()
     End Sub
 
@@ -714,13 +612,13 @@ Public Class RobnoTests
         Sifarnici(tip)
         TestDb.Upis("INSERT INTO " & tabela & " (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, " & kolona & ") VALUES (1, ?, 4, 1, ?, 1)", vlngSIFRA_RAC, New Date(2026, 2, 1))
         Dim lista As DataTable = Nothing, rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
-        Kad("frmGridDok", Sub(g)
-                              lista = CType(Polje(g, "DataGridView1"), DataGridView).DataSource
-                              Stampaj(g, "cmdStampa_Click", Sub(r) rpt = r)
-                              g.Close()
-                          End Sub)
+        TestDb.Kad("frmGridDok", Sub(g)
+                                     lista = CType(TestDb.Polje(g, "DataGridView1"), DataGridView).DataSource
+                                     Stampaj(g, "cmdStampa_Click", Sub(r) rpt = r)
+                                     g.Close()
+                                 End Sub)
         Dim m As New frmRob
-        Pokreni(Sub() Pozovi(m, meni))
+        TestDb.Pokreni(Sub() TestDb.Pozovi(m, meni))
         Assert.Equal(1, lista.Rows.Count)
         Assert.Equal(4, CInt(lista.Rows(0)(0)))
         Assert.Equal(klasa, rpt.GetType().Name)
@@ -736,13 +634,13 @@ Public Class RobnoTests
         Sifarnici()
         TestDb.Upis(upis, New Date(2026, 2, 1))
         Dim grid As DataGridView = Nothing, boja As Color
-        Kad("frmGridDok", Sub(g)
-                              grid = Polje(g, "DataGridView1")
-                              boja = grid.Rows(0).DefaultCellStyle.BackColor
-                              g.Close()
-                          End Sub)
+        TestDb.Kad("frmGridDok", Sub(g)
+                                     grid = TestDb.Polje(g, "DataGridView1")
+                                     boja = grid.Rows(0).DefaultCellStyle.BackColor
+                                     g.Close()
+                                 End Sub)
         Dim m As New frmFin
-        Pokreni(Sub() Pozovi(m, meni))
+        TestDb.Pokreni(Sub() TestDb.Pozovi(m, meni))
         Assert.Equal(1, CType(grid.DataSource, DataTable).Rows.Count)
         Assert.Equal(crven, boja = Color.Red)
     End Sub

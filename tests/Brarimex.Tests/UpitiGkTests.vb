@@ -4,18 +4,6 @@
 ''' </summary>
 Public Class UpitiGkTests
 
-    Private Shared Sub Unesi(ByVal f As Form, ByVal ParamArray polja() As String)
-        For Each p In polja
-            Dim i = p.IndexOf("=")
-            Dim polje As TextBox = f.GetType().GetProperty(p.Substring(0, i), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f)
-            TestDb.Taster(f, "T1_KeyDown", polje, p.Substring(i + 1))
-        Next
-    End Sub
-
-    Private Shared Sub Pozovi(ByVal f As Form, ByVal metod As String)
-        f.GetType().GetMethod(metod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {f, EventArgs.Empty})
-    End Sub
-
     ''' <summary>
     ''' A wholesale calculation with a line of tariff 1 and a line of tariff 2 (special rate): the
     ''' second rate's VAT goes to its own account through the merge, and the voucher balances.
@@ -27,20 +15,9 @@ Public Class UpitiGkTests
             "VALUES (?, ?, 7, ?, ?, '1320', 1, 1, 1, 1, 'F-7', 175, ?, ?, 1, ?, ?, ?, ?, ?, 0)"
         TestDb.Upis(linija, vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, Today, Today, "A1", 1, 20, 100, 20, 120)
         TestDb.Upis(linija, vlngSIFRA_FIRME, vlngSIFRA_RAC, 2, Today, Today, "A2", 2, 5, 50, 10, 60)
-        Dim kolone = "Vp, Konto, Avans"
-        For i = 0 To 15
-            Dim s = If(i = 0, "", CStr(i))
-            kolone &= ", PlusMinus" & s & ", KontoDug" & s & ", KontoPot" & s & ", Objekat" & s & ", Konstanta" & s
-        Next
-        TestDb.Upis("INSERT INTO GkSablon (" & kolone & ") VALUES (1, '1320', 0" & String.Concat(Enumerable.Repeat(", '', '', '', '', ''", 16)) & ")")
-        TestDb.Upis("UPDATE GkSablon SET KontoPot = '4350', KontoDug1 = '2700', KontoDug2 = '2710', KontoPot4 = '1329', KontoDug5 = '1320' WHERE Vp = 1")
+        TestDb.Sablon("KontoPot = '4350', KontoDug1 = '2700', KontoDug2 = '2710', KontoPot4 = '1329', KontoDug5 = '1320'")
 
-        Dim f As frmGkKontiranje = TestDb.Prikazi(New frmGkKontiranje)
-        f.ComboBox1.Text = "01-Kalkulacija na veliko"
-        Pozovi(f, "ComboBox1_LostFocus")
-        Unesi(f, "T1=1", "T2=3", "T3=" & Today.Day, "T4=" & Today.Month, "T5=" & (Today.Year - 2000), "T6=7", "T7=7")
-        Pozovi(f, "cmdKontiraj_Click")
-        f.Close()
+        TestDb.Kontiraj("01-Kalkulacija na veliko", 3, 7)
 
         Dim t = TestDb.Redovi("SELECT Konto, SUM(Dug) AS D, SUM(Pot) AS P, MAX(SifAnal) AS A FROM GkNalog WHERE Firma = ? AND Vd = 1 AND Nalog = 3 GROUP BY Konto ORDER BY Konto", vlngSIFRA_FIRME)
         Assert.Equal({"1320", "1329", "2700", "2710", "4350"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Konto"))).ToArray())
@@ -61,7 +38,7 @@ Public Class UpitiGkTests
         TestDb.Upis("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, MagacinMaterijala, Proknjizen, Sifarnik, SifArtikla, Kolicina) VALUES (?, ?, 1, 1, ?, 500, False, ?, 'P1', 4)", vlngSIFRA_FIRME, vlngSIFRA_RAC, Today, vlngSifarnik)
         TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, NabCena, CenaVeliko, DatVeliko) VALUES (?, 500, '1010', 'M1', ?, 100, 0, 800, 0, 8, 8, ?)", vlngSIFRA_FIRME, vlngSifarnik, Today)
         Dim f As frmRobRadniNKnjizi = TestDb.Prikazi(New frmRobRadniNKnjizi)
-        Pozovi(f, "Knjizi_Click")
+        TestDb.Pozovi(f, "Knjizi_Click")
         f.Close()
         Dim t = TestDb.Redovi("SELECT * FROM RobTrebovanja WHERE Firma = ? AND Magacin = 500 AND BrojDokumenta = 1", vlngSIFRA_FIRME)
         Assert.Equal(1, t.Rows.Count)

@@ -6,7 +6,7 @@ Public Class UpitiPdvTests
 
     Private Shared Sub Obradi(ByVal f As Form)
         TestDb.Prikazi(f)
-        f.GetType().GetMethod("cmdObradi_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {f, EventArgs.Empty})
+        TestDb.Pozovi(f, "cmdObradi_Click")
         f.Close()
     End Sub
 

@@ -13,7 +13,7 @@ Public Class WinApiTests
     <Fact>
     Public Sub PrijavaPostavljaFormatDatumaAZatvaranjeMenijaVracaZatecen()
         SetLocaleInfo(GetSystemDefaultLCID(), LOCALE_SSHORTDATE, "dd.MM.yyyy")
-        Dim f = LoginTests.OtvoriPrijavu()
+        Dim f = TestDb.OtvoriPrijavu()
         Assert.True(IsDate("12/31/01"))
         Assert.Equal("M/d/yyyy", KratakDatum())
         TestDb.Prijavi()
