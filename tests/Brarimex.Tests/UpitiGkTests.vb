@@ -47,4 +47,21 @@ Public Class UpitiGkTests
         Assert.True(CBool(TestDb.Redovi("SELECT Proknjizen FROM RobRadniNalog WHERE Firma = ? AND BrojDokumenta = 1", vlngSIFRA_FIRME).Rows(0)(0)))
         Assert.Equal(10.0, CDbl(TestDb.Redovi("SELECT Izlaz FROM RobCene WHERE Firma = ? AND Magacin = 500 AND SifArtikla = 'M1'", vlngSIFRA_FIRME).Rows(0)(0)))
     End Sub
+
+    ''' <summary>
+    ''' A shop's day of takings (cash 120 = sales 100 + VAT 20) posted as kind 12: cash on the
+    ''' debit side, sales and VAT on the credit side, a balanced voucher, and the day marked posted.
+    ''' </summary>
+    <Fact>
+    Public Sub KontiranjePazaraPraviUravnotezenNalog()
+        TestDb.Prijavi(1)
+        TestDb.Upis("INSERT INTO RobPazarProd (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Vp, BrojFiskIsecka, Gotovina, PrometOpstaStopa, PdvOpstaStopa, NazivTabele) VALUES (?, ?, 4, 1, ?, '1320', 1, '17', 120, 100, 20, 'RobPazarProd')", vlngSIFRA_FIRME, vlngSIFRA_RAC, Today)
+        TestDb.Sablon("KontoDug = '2430', KontoPot5 = '4700', KontoPot10 = '6040'")
+
+        TestDb.Kontiraj("12-Pazar", 3, 4)
+
+        Dim t = TestDb.Redovi("SELECT Konto, SUM(Dug), SUM(Pot) FROM GkNalog WHERE Firma = ? AND Vd = 1 AND Nalog = 3 GROUP BY Konto ORDER BY Konto", vlngSIFRA_FIRME)
+        Assert.Equal({"2430 120 0", "4700 0 20", "6040 0 100"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & CDbl(r(1)) & " " & CDbl(r(2))).ToArray())
+        Assert.True(CBool(TestDb.Redovi("SELECT Proknjizen FROM RobPazarProd WHERE Firma = ? AND BrojDokumenta = 4", vlngSIFRA_FIRME).Rows(0)(0)))
+    End Sub
 End Class

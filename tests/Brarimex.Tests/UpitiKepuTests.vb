@@ -64,6 +64,17 @@ Public Class UpitiKepuTests
     ''' </summary>
     <Fact>
     Public Sub SpisakKreditaPraviSpisakPoPoslodavcuIObelezavaFakture()
+        Spiskovi()
+
+        Dim t = TestDb.Redovi("SELECT BrSpisak, SifKomitenta, BrojDokumenta, ImePrez, Iznos, DatumValute FROM RobKredit WHERE Firma = ? ORDER BY RB", vlngSIFRA_FIRME)
+        Assert.Equal({"1 5 1 PERA 110", "1 5 2 MIKA 210", "2 6 3 ZIKA 310"},
+                     t.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray.Take(5).Select(Function(v) CStr(v)))).ToArray())
+        Assert.Equal(Today, CDate(t.Rows(0)("DatumValute")))
+        Assert.Equal(0, TestDb.Redovi("SELECT * FROM RobFakKredit WHERE Firma = ? AND Proknjizen = False", vlngSIFRA_FIRME).Rows.Count)
+    End Sub
+
+    ''' <summary>Lists 1 (employer 5, invoices 1 and 2) and 2 (employer 6, invoice 3) built through frmRobKrediti.</summary>
+    Private Shared Sub Spiskovi()
         TestDb.Prijavi(1)
         Dim fak = "INSERT INTO RobFakKredit (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, SifKomitenta, ImePrez, JMBG, SifArtikla, BrutoVrednost, NazivTabele) VALUES (?, ?, ?, ?, ?, ?, ?, '0101', 'A1', ?, 'RobFakKredit')"
         For Each d In {New Object() {1, 5, "PERA"}, New Object() {2, 5, "MIKA"}, New Object() {3, 6, "ZIKA"}}
@@ -79,11 +90,60 @@ Public Class UpitiKepuTests
         Next
         Pozovi(f, "cmdObradi_Click")
         f.Close()
+    End Sub
 
-        Dim t = TestDb.Redovi("SELECT BrSpisak, SifKomitenta, BrojDokumenta, ImePrez, Iznos, DatumValute FROM RobKredit WHERE Firma = ? ORDER BY RB", vlngSIFRA_FIRME)
-        Assert.Equal({"1 5 1 PERA 110", "1 5 2 MIKA 210", "2 6 3 ZIKA 310"},
-                     t.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray.Take(5).Select(Function(v) CStr(v)))).ToArray())
-        Assert.Equal(Today, CDate(t.Rows(0)("DatumValute")))
-        Assert.Equal(0, TestDb.Redovi("SELECT * FROM RobFakKredit WHERE Firma = ? AND Proknjizen = False", vlngSIFRA_FIRME).Rows.Count)
+    ''' <summary>
+    ''' Printing list 2 selects the firm's list 2 alone; with the second choice, list 1 and all after it.
+    ''' </summary>
+    <Fact>
+    Public Sub StampaSpiskaKreditaBiraSpisakIliSveOdNjega()
+        Spiskovi()
+        Dim f As frmRobKreditiStampa = TestDb.Prikazi(New frmRobKreditiStampa)
+        f.RadioButton1.Checked = True : f.T1.Text = "2"
+        f.cmdPrikazi.PerformClick()
+        Dim r As CrystalDecisions.CrystalReports.Engine.ReportDocument = f.CrystalReportViewer1.ReportSource
+        Assert.IsType(Of rptRobKreditiSpisak)(r)
+        Assert.StartsWith("{RobKredit.Firma}=" & vlngSIFRA_FIRME, r.RecordSelectionFormula)
+        Assert.EndsWith("{RobKredit.BrSpisak}=  2", r.RecordSelectionFormula)
+        f.RadioButton2.Checked = True : f.T1.Text = "1"
+        f.cmdPrikazi.PerformClick()
+        r = f.CrystalReportViewer1.ReportSource
+        Assert.EndsWith("{RobKredit.BrSpisak} >=1", r.RecordSelectionFormula)
+        f.Close()
+    End Sub
+
+    ''' <summary>Deleting from list 2 on, once confirmed, removes list 2 and keeps list 1.</summary>
+    <Fact>
+    Public Sub BrisanjeSpiskovaKreditaBriseOdBrojaNaDalje()
+        Spiskovi()
+        Dim f As frmRobKreditBrisanje = TestDb.Prikazi(New frmRobKreditBrisanje)
+        f.T1.Text = "2"
+        TestDb.UzDa(Sub() f.cmdBrisi.PerformClick())
+        f.Close()
+        Dim t = TestDb.Redovi("SELECT DISTINCT BrSpisak FROM RobKredit WHERE Firma = ?", vlngSIFRA_FIRME)
+        Assert.Equal({1.0}, t.Rows.Cast(Of DataRow).Select(Function(x) CDbl(x(0))).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' The book of the object whose code is entered shows that firm's and object's rows of RobKepuK,
+    ''' which processing filled from a shop's daily report.
+    ''' </summary>
+    <Fact>
+    Public Sub StampaKnjigeKepuBiraObjekatFirme()
+        TestDb.Prijavi(1)
+        TestDb.Upis("INSERT INTO RobPazarProd (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Vp, BrojFiskIsecka, Gotovina, NazivTabele) VALUES (?, ?, 4, 1, ?, '1340', 60, '17', 100, 'RobPazarProd')", vlngSIFRA_FIRME, vlngSIFRA_RAC, Today)
+        Dim o As frmRobKepuO = TestDb.Prikazi(New frmRobKepuO)
+        Pozovi(o, "cmdObradi_Click")
+        o.Close()
+        Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobKepuK WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+
+        Dim f As frmRobKepuK = TestDb.Prikazi(New frmRobKepuK)
+        TestDb.Taster(f, "T0_KeyDown", f.T0, CStr(vlngSIFRA_RAC))
+        Assert.NotEqual("", f.txtIme.Text)
+        f.cmdPrikazi.PerformClick()
+        Dim r As CrystalDecisions.CrystalReports.Engine.ReportDocument = f.CrystalReportViewer1.ReportSource
+        Assert.IsType(Of rptRobKepuK)(r)
+        Assert.Equal("{RobKepuK.Firma}=" & vlngSIFRA_FIRME & " and {RobKepuK.Magacin}=" & vlngSIFRA_RAC & " ", r.RecordSelectionFormula)
+        f.Close()
     End Sub
 End Class
