@@ -37,4 +37,20 @@ Public Class LoginTests
         Assert.Null(frmForma)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub ZatvorenDijalogPonovoAktiviraGlavniMeni()
+        TestDb.Prijavi()
+        AddHandler Application.Idle, AddressOf Brarimex.My.MyApplication.PratiForme
+        Dim meni = TestDb.Prikazi(New frmEVRILIX)
+        Try
+            Assert.Equal("frmGridF1", TestDb.Otvara(Sub() TRAZI1(EventArgs.Empty, "K", "2020")))
+            Assert.Same(meni, NazivForme)
+            TestDb.Pozovi(meni, "Label1_MouseMove", meni.Label3, New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
+            Assert.Equal(Color.Red, meni.Label3.ForeColor)
+        Finally
+            RemoveHandler Application.Idle, AddressOf Brarimex.My.MyApplication.PratiForme
+            meni.Dispose()
+        End Try
+    End Sub
 End Class
