@@ -1,7 +1,7 @@
 ''' <summary>
-''' The document forms whose data and handler pieces were rebuilt (invoice, input costs, general
-''' ledger voucher), the automatic posting of input costs, and the two stock processings. Each
-''' enters its lines by keyboard, as a user does, then checks the tables the job writes.
+''' The invoice, input-cost and general ledger voucher forms, the automatic posting of input costs,
+''' and the two stock processings. Each enters its lines by keyboard, as a user does, then checks
+''' the tables the job writes.
 ''' </summary>
 Public Class DocumentsTests
 

@@ -2,7 +2,10 @@ Public Class LoginTests
 
     <Fact>
     Public Sub PrijavaOtvaraGlavniMeniSaFirmomObjektomIGodinom()
+        SetLocaleInfo(GetSystemDefaultLCID(), LOCALE_SSHORTDATE, "dd.MM.yyyy")
         Dim f = TestDb.OtvoriPrijavu()
+        Assert.Equal("dd.MM.yyyy", StariFormatDatuma)
+        Assert.True(IsDate("12/31/01"))
         Assert.Contains(CStr(TestDb.Godina), f.ListBox1.Items.Cast(Of Object).Select(Function(x) CStr(x)))
         TestDb.Taster(f, "T0_KeyDown", f.T0, CStr(TestDb.Godina))
         Assert.True(UspesnoOtvorenaBaza)
@@ -21,6 +24,9 @@ Public Class LoginTests
         Assert.Contains(vstrIME_FIRME, naslov)
         Assert.Contains("Objekat :     100", naslov)
         Assert.Contains("GODINA :    " & TestDb.Godina, naslov)
+        ' closing the main menu gave the user's date format back
+        GetUserLocaleInfo(GetSystemDefaultLCID(), LOCALE_SSHORTDATE)
+        Assert.Equal("dd.MM.yyyy", StariFormatDatuma)
         f.Close()
     End Sub
 

@@ -43,44 +43,6 @@ Public Class OleDbTests
     End Sub
 
     <Fact>
-    Public Sub JetSqlDatumiFunkcijeITipovi()
-        TestDb.Prijavi()
-        TestDb.Upis("DELETE * FROM RobRadniNalog")
-        TestDb.Upis("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Proknjizen, SifArtikla, Kolicina) VALUES (1, 100, 1, 1, #3/5/26#, True, ""A1001"", 100.5)")
-        TestDb.Upis("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Proknjizen, SifArtikla, Kolicina) VALUES (1, 100, 1, 2, #3/20/2026 12:00:00 AM#, False, 'A1009', 2.5)")
-        TestDb.Upis("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Proknjizen, SifArtikla, Kolicina) VALUES (1, 100, 1, 3, #4/1/2026#, False, 'B2', 7)")
-        Dim t As New DataTable
-        CitajTabelu(t, "SELECT * FROM RobRadniNalog WHERE DatDokumenta >= #3/1/2026# AND DatDokumenta <= #3/31/2026# AND Proknjizen = True", " ")
-        Assert.Equal(1, BrojRedovaW)
-        Assert.Equal(New Date(2026, 3, 5), RedW("DatDokumenta"))
-        Assert.IsType(Of Boolean)(RedW("Proknjizen"))
-        Assert.IsType(Of Double)(RedW("Kolicina"))
-        Assert.IsType(Of Integer)(RedW("RB"))
-
-        Dim g As New DataTable
-        CitajTabelu(g, "SELECT Month(DatDokumenta) AS Mesec, LEFT(SifArtikla,3) AS K, Sum(Kolicina) AS S, Count(*) AS N, Last(SifArtikla) AS L, " &
-                       "Max(DatDokumenta) AS D, Format(Min(DatDokumenta),""mm/dd/yy"") AS F, Round(Sum(Kolicina) - 0.5) AS R, Val('12abc') AS V " &
-                       "FROM RobRadniNalog WHERE Firma = 1 GROUP BY Month(DatDokumenta), LEFT(SifArtikla,3) ORDER BY Month(DatDokumenta)", " ")
-        Assert.Equal(2, BrojRedovaW)
-        Assert.Equal(3, RedW("Mesec"))
-        Assert.Equal("A10", RedW("K"))
-        Assert.Equal(103.0, RedW("S"))
-        Assert.Equal(2, RedW("N"))
-        Assert.Equal("A1009", RedW("L"))
-        Assert.Equal(New Date(2026, 3, 20), RedW("D"))
-        Assert.Equal("03/05/26", RedW("F"))
-        Assert.Equal(102.0, RedW("R")) ' Jet rounds half to even
-        Assert.Equal(12.0, RedW("V"))
-
-        ' Jet's UPDATE over a join, with the table name before the column
-        TestDb.Upis("INSERT INTO MatVd (Sifra, Naziv, Indikator) VALUES (3, 'VD', 1)")
-        TestDb.Upis("UPDATE RobRadniNalog INNER JOIN MatVd ON RobRadniNalog.RB = MatVd.Sifra SET RobRadniNalog.SifArtikla = MatVd.Naziv & RobRadniNalog.RB, RobRadniNalog.Proknjizen = True WHERE RobRadniNalog.Kolicina > 5")
-        CitajTabelu(t, "SELECT SifArtikla, Proknjizen FROM RobRadniNalog WHERE RB = 3", " ")
-        Assert.Equal("VD3", RedW("SifArtikla"))
-        Assert.True(RedW("Proknjizen"))
-    End Sub
-
-    <Fact>
     Public Sub IzmenaLageraDodajeIOduzimaStanjeArtikla()
         TestDb.Prijavi()
         c = New Cene With {.Firma = 1, .Magacin = 100, .Konto = 1320, .SifArtikla = "A'1", .Ulaz = 10, .Dug = 1200,

@@ -605,7 +605,7 @@ Public Class RetailTests
         Dim r = s.CrystalReportViewer1.Report
         Assert.IsType(Of rptRobStanjePopis)(r)
         Assert.Contains("{RobStanje.Ulaz} <> {RobStanje.Izlaz}", r.RecordSelectionFormula)
-        Assert.Contains("Parameter P2 = P", r.Describe(""))
+        Assert.Equal("P", CType(r.DataDefinition.ParameterFields("P2").CurrentValues(0), CrystalDecisions.Shared.ParameterDiscreteValue).Value)
     End Sub
 
     <Fact>

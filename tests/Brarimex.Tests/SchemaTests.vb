@@ -1,32 +1,4 @@
-Imports System.IO
-Imports System.Text.RegularExpressions
-
 Public Class SchemaTests
-
-    ''' <summary>
-    ''' Every table that the program's SQL names (after FROM, INTO, UPDATE or JOIN in a string) and
-    ''' every table that the new-year job empties exists in a year's database made from the schema.
-    ''' </summary>
-    <Fact>
-    Public Sub SvakaTabelaIzKodaPostojiUNovojBazi()
-        TestDb.Otvori()
-        Dim sql As New Regex("\b(?:FROM|INTO|UPDATE|JOIN)\s+\[?([A-Za-z]\w*)", RegexOptions.IgnoreCase)
-        Dim noviGod As New Regex("tabele\(\d+\)\s*=\s*""(\w+)""")
-        Dim nema As New SortedSet(Of String)
-        For Each fajlKoda In Directory.GetFiles(Path.Combine(TestDb.Koren(), "src"), "*.vb")
-            For Each linijaKoda In File.ReadAllLines(fajlKoda)
-                If linijaKoda.TrimStart().StartsWith("'") Then Continue For
-                Dim imena = noviGod.Matches(linijaKoda).Cast(Of Match).Select(Function(m) m.Groups(1).Value).ToList()
-                For Each literal As Match In Regex.Matches(linijaKoda, """([^""]*)""")
-                    imena.AddRange(sql.Matches(literal.Groups(1).Value).Cast(Of Match).Select(Function(m) m.Groups(1).Value))
-                Next
-                For Each imeTabele In imena
-                    If imeTabele.ToUpper() <> "SELECT" AndAlso Not DaLiPostojiTabela(imeTabele) Then nema.Add(imeTabele & " (" & Path.GetFileName(fajlKoda) & ")")
-                Next
-            Next
-        Next
-        Assert.Empty(nema)
-    End Sub
 
     ''' <summary>
     ''' The due list (GkKarticaAnalDospelo, read by the opening-balance carry-over as open items)

@@ -1,6 +1,16 @@
 Imports System.IO
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: BazeTesta>
+
+''' <summary>After each test, removes the folders of the fresh databases that it made.</summary>
+<AttributeUsage(AttributeTargets.Assembly)>
+Public NotInheritable Class BazeTesta
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+    Public Overrides Sub After(ByVal test As Reflection.MethodInfo)
+        TestDb.Ukloni()
+    End Sub
+End Class
 
 ''' <summary>
 ''' A fresh year's database made from the shipped schema, opened on the program's shared connection
@@ -11,6 +21,8 @@ Public Module TestDb
     ''' <summary>Captions of the message boxes that the closer shut, in order.</summary>
     Public ReadOnly Poruke As New List(Of String)
     Private zatvarac As Timer
+    ''' <summary>The folders of the fresh databases that the running test made.</summary>
+    Private ReadOnly Folderi As New List(Of String)
 
     ''' <summary>
     ''' Closes every message box the program shows (a test has no one to click OK), noting its
@@ -50,6 +62,7 @@ Public Module TestDb
     Public Function NovaBaza() As String
         Dim folder = Path.Combine(Path.GetTempPath(), "brarimex-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
+        Folderi.Add(folder)
         Dim baza = Path.Combine(folder, "EVRILIX" & Godina & ".mdb")
         Dim psi As New ProcessStartInfo("sqlite3", """" & baza & """") With {.UseShellExecute = False, .RedirectStandardInput = True}
         Using p = Process.Start(psi)
@@ -62,6 +75,16 @@ Public Module TestDb
         Return baza
     End Function
 
+    ''' <summary>Closes the program's connection and removes the folders of the test's databases.</summary>
+    Public Sub Ukloni()
+        If cnADONet1.State <> ConnectionState.Closed Then cnADONet1.Close()
+        If Folderi.Any(Function(f) Directory.GetCurrentDirectory().StartsWith(f)) Then Directory.SetCurrentDirectory(Path.GetTempPath())
+        For Each folder In Folderi
+            Directory.Delete(folder, True)
+        Next
+        Folderi.Clear()
+    End Sub
+
     ''' <summary>Opens a fresh database on cnADONet1 through OtvoriBazu, as the login's year field does.</summary>
     Public Sub Otvori()
         ZatvarajPoruke()
@@ -73,15 +96,19 @@ Public Module TestDb
         vlngGODINA = Godina - 2000
     End Sub
 
-    ''' <summary>A fresh database with firm 1 and its first object of kind <paramref name="tip"/> chosen, as after the login.</summary>
+    ''' <summary>
+    ''' A fresh database with firm 1 and its first object of kind <paramref name="tip"/> typed into the
+    ''' login form's firm and object boxes, so that the firm's parameters stand as the login leaves them.
+    ''' </summary>
     Public Sub Prijavi(Optional ByVal tip As Integer = 0)
         Otvori()
-        Dim t As New DataTable
-        CitajTabelu(t, "SELECT * FROM MatFirma WHERE Sifra = 1", " ")
-        vlngSIFRA_FIRME = 1 : vlngSifarnik = RedW("Sifarnik") : vstrIME_FIRME = RedW("Naziv") : vstrPDV_FIRME = RedW("PDV")
-        CitajTabelu(t, "SELECT * FROM MatRac WHERE Firma = 1 AND Tip = " & tip & " ORDER BY Sifra", " ")
+        Dim objekat = Redovi("SELECT Sifra FROM MatRac WHERE Firma = 1 AND Tip = ? ORDER BY Sifra", tip).Rows(0)("Sifra")
         If frmForma Is Nothing Then frmForma = New Form
-        ObjekatMag(1, RedW("Sifra"))
+        Using f As New frmEVRILIXPrijava
+            NazivForme = f
+            Taster(f, "T0_KeyDown", f.T3, "1")
+            Taster(f, "T0_KeyDown", f.T4, CStr(objekat))
+        End Using
         Assert.Equal(1, Prijava)
     End Sub
     ''' <summary>Runs a statement on the program's connection, values as "?" parameters in order.</summary>
