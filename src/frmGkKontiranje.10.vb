@@ -114,8 +114,10 @@ Partial Public Class frmGkKontiranje
                     End If
                 End If
             End If
-            strSQLC = "SELECT * FROM GkSablon WHERE Vp = " & VPw & " AND Konto = '" & Replace(Kontow, "'", "''") & "' AND Avans = " & AvansnaSw
-            CitajTabeluC(myTableC, strSQLC, " ")
+            strSQLC = "SELECT * FROM GkSablon WHERE Vp = ? AND Konto = ? AND Avans = ?"
+            CitajTabeluP(myTableC, strSQLC, VPw, Kontow, AvansnaSw)
+            BrojRedovaWc = myTableC.Rows.Count
+            If BrojRedovaWc > 0 Then RedWc = myTableC.Rows(0)
             If BrojRedovaWc < 1 Then
                 MsgBox("Za DOKUMENAT : " & BrDokN & " NEMA ELEMENATA KONTIRANJA, AZURIRAJ SABLON :  VP " & VPw & " KONTO " & Kontow & " AVANSNA STAVKA " & AvansnaSw, , "GRESKA U ZADAVANJU")
             Else

@@ -55,7 +55,7 @@ Partial Public Class frmGkNalog
         End If
         dr("DatumNal") = DateValue(DatKal1)
         dr("Konto") = T6.Text
-        dr("Pkonto") = T7.Text & " "
+        dr("Pkonto") = T7.Text
         dr("Opis") = T8.Text & " "
         dr("Dug") = Val(T9.Text)
         dr("Pot") = Val(T10.Text)
@@ -168,12 +168,12 @@ Partial Public Class frmGkNalog
     ''' </summary>
     Private Sub NajveciNalog(ByVal Tabela As String, ByVal Vdn As Long)
         Dim tNajveci As New DataTable
-        strSQL = "SELECT MAX(Nalog) AS [NajvecaSifra] FROM " & Tabela & " WHERE Firma= " & vlngSIFRA_FIRME & " AND Vd= " & Vdn
-        CitajTabelu(tNajveci, strSQL, " ")
-        If IsDBNull(RedW("NajvecaSifra")) Then
+        strSQL = "SELECT MAX(Nalog) AS [NajvecaSifra] FROM " & Tabela & " WHERE Firma = ? AND Vd = ?"
+        CitajTabeluP(tNajveci, strSQL, vlngSIFRA_FIRME, Vdn)
+        If IsDBNull(tNajveci.Rows(0)("NajvecaSifra")) Then
             PredlozenBroj = 1
         Else
-            PredlozenBroj = RedW("NajvecaSifra") + 1
+            PredlozenBroj = tNajveci.Rows(0)("NajvecaSifra") + 1
         End If
     End Sub
 

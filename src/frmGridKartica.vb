@@ -1,6 +1,7 @@
 ''' <summary>
-''' The account card of the general ledger (GkKartica) for the account in KontoKartica, one
-''' analytic code SifraAnalitike (0 = all of them), oldest posting first with the running saldo.
+''' The account card of the general ledger (GkKartica) for the account in KontoKartica, its
+''' sub-account PKKartica (blank = all of them) and one analytic code SifraAnalitike (0 = all of
+''' them), oldest posting first with the running saldo.
 ''' Shown over the document forms (Kartica kupca / dobavljaca) and frmGkRazUCeni.
 ''' </summary>
 Public Class frmGridKartica
@@ -17,12 +18,15 @@ Public Class frmGridKartica
 
         Me.Text = "Kartica konta " & Trim(KontoKartica) & " " & Trim(PKKartica)
         strPom = "SELECT DatumNal, Vd, Nalog, SifAnal, Opis, BrDok, Dug, Pot FROM GkKartica WHERE Firma = ? AND Konto = ?"
-        If SifraAnalitike = 0 Then
-            CitajTabeluP(myTable1, strPom & " ORDER BY DatumNal, Vd, Nalog, RB", vlngSIFRA_FIRME, Trim(KontoKartica))
-        Else
-            Me.Text = Me.Text & " / " & SifraAnalitike
-            CitajTabeluP(myTable1, strPom & " AND SifAnal = ? ORDER BY DatumNal, Vd, Nalog, RB", vlngSIFRA_FIRME, Trim(KontoKartica), SifraAnalitike)
+        Dim Vrednosti As New List(Of Object) From {vlngSIFRA_FIRME, Trim(KontoKartica)}
+        If Trim(PKKartica) <> "" Then
+            strPom = strPom & " AND Pkonto = ?" : Vrednosti.Add(Trim(PKKartica))
         End If
+        If SifraAnalitike <> 0 Then
+            Me.Text = Me.Text & " / " & SifraAnalitike
+            strPom = strPom & " AND SifAnal = ?" : Vrednosti.Add(SifraAnalitike)
+        End If
+        CitajTabeluP(myTable1, strPom & " ORDER BY DatumNal, Vd, Nalog, RB", Vrednosti.ToArray)
 
         If Not myTable1.Columns.Contains("Saldo") Then myTable1.Columns.Add("Saldo", GetType(Double))
         For Each Red As DataRow In myTable1.Rows

@@ -229,8 +229,10 @@ Partial Public Class frmRobFak
 
     Private Sub Parametri()
         Dim Tabela As New DataTable
-        strSQL = "SELECT * FROM RobParametri WHERE Posao = '" & vTabela & "'"
-        CitajTabelu(Tabela, strSQL, " ")
+        strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
+        CitajTabeluP(Tabela, strSQL, vTabela)
+        BrojRedovaW = Tabela.Rows.Count
+        If BrojRedovaW > 0 Then RedW = Tabela.Rows(0)
         If BrojRedovaW > 0 Then
             T1.Text = Magacin
             T7.Text = RedW("VP")

@@ -120,13 +120,14 @@ Public Class frmRobObrada
         Razno = Izvrsi("INSERT INTO RobKartica (Firma, Magacin, Konto, SifArtikla, DatDokumenta, Vd, Nalog, Vp, SifKomitenta, " & _
             "BrojDokumenta, Ulaz, Izlaz, Cena, Duguje, Potrazuje, Sifarnik, DatumS, NazivTabele) SELECT Firma, " & Magacin & ", " & Konto & ", " & _
             "SifArtikla, DatDokumenta, Vd, Nalog, Vp, " & Komitent & ", BrojDokumenta, " & Ulaz & ", " & Izlaz & ", " & Cena & ", " & _
-            Duguje & ", " & Potrazuje & ", Sifarnik, DatumS, '" & Tabela & "' FROM " & Tabela & " WHERE Firma = ? AND DatDokumenta <= ?" & Uslov, True)
+            Duguje & ", " & Potrazuje & ", Sifarnik, DatumS, ? FROM " & Tabela & " WHERE Firma = ? AND DatDokumenta <= ?" & Uslov, True, Tabela)
         ListBox1.Items.Add(Tabela & " " & Now() & " " & Razno)
         ListBox1.Refresh()
     End Sub
 
-    Private Function Izvrsi(ByVal Sql As String, ByVal SaDatumom As Boolean) As Integer
+    Private Function Izvrsi(ByVal Sql As String, ByVal SaDatumom As Boolean, Optional ByVal NazivTabele As String = "") As Integer
         Dim Komanda As New OleDb.OleDbCommand(Sql, cnADONet1)
+        If NazivTabele <> "" Then Komanda.Parameters.AddWithValue("?", NazivTabele)
         Komanda.Parameters.AddWithValue("?", vlngSIFRA_FIRME)
         If SaDatumom Then Komanda.Parameters.AddWithValue("?", DateValue(DatKal1))
         Return Komanda.ExecuteNonQuery

@@ -42,8 +42,9 @@ Partial Public Class frmRobTros
 
 #Region "Podaci"
     Private Sub CitajPromene()
-        gSQL = "SELECT * FROM RobTros WHERE Firma =" & vlngSIFRA_FIRME & " AND Magacin =" & CInt(Val(T1.Text)) & " AND BrojDokumenta =" & CInt(Val(T2.Text)) & " ORDER BY RB"
-        CitajTabelu1(myTable1, gSQL, " ")
+        gSQL = "SELECT * FROM RobTros WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = ? ORDER BY RB"
+        myAdapter1 = CitajTabeluP(myTable1, gSQL, vlngSIFRA_FIRME, CInt(Val(T1.Text)), CInt(Val(T2.Text)))
+        BrojRedovaW1 = myTable1.Rows.Count
         BrojRedova = BrojRedovaW1
         TekuciRed = BrojRedova - 1
         If BrojRedova < 1 Then
@@ -509,8 +510,10 @@ Partial Public Class frmRobTros
 
     Private Sub Parametri()
         Dim Tabela As New DataTable
-        strSQL = "SELECT * FROM RobParametri WHERE Posao = '" & vTabela & "'"
-        CitajTabelu(Tabela, strSQL, " ")
+        strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
+        CitajTabeluP(Tabela, strSQL, vTabela)
+        BrojRedovaW = Tabela.Rows.Count
+        If BrojRedovaW > 0 Then RedW = Tabela.Rows(0)
         If BrojRedovaW > 0 Then
             T1.Text = Magacin
             T7.Text = RedW.Item("VP")

@@ -508,6 +508,30 @@ Public Class LedgerTests
     End Sub
 
     <Fact>
+    Public Sub NovaStavkaNalogaCuvaPodkontoKakoJeUneto()
+        TestDb.Prijavi()
+        TestDb.Upis("INSERT INTO MatKonto (Sifra, Naziv, IndAnal, DinDev) VALUES ('5130', 'TROSKOVI', 0, 0)")
+        Dim f = TestDb.Prikazi(New frmGkNalog)
+        TestDb.Unesi(f, "T1=1", "T2=8")
+        TestDb.Unesi(f, TestDb.Danas("T3", "T4", "T5"))
+        TestDb.Unesi(f, "T6=5130", "T7=100", "T8=TROSAK", "T9=150", "T10=0")
+        f.Close()
+        Assert.Equal("100", TestDb.Redovi("SELECT Pkonto FROM GkNalog WHERE Vd = 1 AND Nalog = 8").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub KarticaSaNalogaSamoZaPodkontoStavke()
+        TestDb.Prijavi()
+        For Each pk In {"100", "200"}
+            TestDb.Upis("INSERT INTO GKKartica (Firma, Vd, Nalog, RB, Konto, Pkonto, DatumNal, Dug, Pot) VALUES (1, 1, 1, ?, '5011', ?, ?, 50, 0)", CInt(pk), pk, New Date(TestDb.Godina, 1, 5))
+        Next
+        Dim f = TestDb.Prikazi(New frmGkNalog)
+        f.T6.Text = "5011" : f.T7.Text = "100"
+        TestDb.Modalno(Of frmGridKartica)(Sub() TestDb.Pozovi(f, "Button1_Click"), Sub(k) Assert.Equal(1, k.DataGridView1.Rows.Count))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub StampaNalogaAnalitike()
         TestDb.Prijavi()
         UravnotezenNalog("GkAnalitika")
