@@ -1015,8 +1015,6 @@ Partial Public Class frmMagOst
 
     Private Sub Parametri()
         Dim tblPomocna As New DataTable
-        ' Single quotes in the job name are doubled so the value cannot end the SQL string literal
-        ' early.
         strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
         CitajTabeluP(tblPomocna, strSQL, vTabela)
         BrojRedovaW = tblPomocna.Rows.Count

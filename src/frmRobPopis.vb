@@ -1000,7 +1000,6 @@ Partial Public Class frmRobPopis
     End Sub
     Private Sub Parametri()
         Dim mytabela1 As New DataTable
-        ' Quotes in vTabela are doubled so the value stays inside the SQL string literal.
         strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
         CitajTabeluP(mytabela1, strSQL, vTabela)
         BrojRedovaW = mytabela1.Rows.Count
