@@ -11,6 +11,12 @@ mkdir -p "$root/data"
 cd "$root/data"
 echo "$root/data" > EVRILIX2005.TXT
 export MONO_IOMAP=all
+# The calculator shells C:\Windows\system32\calc.exe: Mono looks for that name on the PATH, then
+# starts it with / for \, so both spellings in data/bin lead to the stand-in stubs/calc.exe.
+mkdir -p "bin/C:/Windows/system32"
+ln -sf "$root/stubs/calc.exe" "bin/C:/Windows/system32/calc.exe"
+ln -sf "$root/stubs/calc.exe" 'bin/C:\Windows\system32\calc.exe'
+export PATH="$root/data/bin:$PATH"
 # Mono raises a form's Activated (which the forms' keyboard entry rests on) through the window
 # manager, so a bare Xvfb display gets openbox first.
 if [ -n "$DISPLAY" ]; then exec mono "$exe"; fi

@@ -531,6 +531,9 @@ Public Class frmRobPazar
                 T1.Focus()
                 Exit Sub
             Else
+                TekuciRed = TekuciRed - 1
+                ' Steps back one row, never below 0, so the row lookup gets a valid index.
+                If TekuciRed < 0 Then TekuciRed = 0
                 Red1 = myTable1.Rows(TekuciRed)
                 KontoStari = Red1("Konto")
                 PrikaziZapis(0)
@@ -582,6 +585,7 @@ Public Class frmRobPazar
             c.Postoji = False
             c.Izlaz = .Item("Kolicina")
             c.Dug = 0
+            c.Pot = .Item("Iznos")
             c.NabCena = 0
             c.Bpos = 0     ' ne koristi se
             c.Imar = 0

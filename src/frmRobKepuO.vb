@@ -299,7 +299,7 @@ Public Class frmRobKepuO
 
             ProgressBar1.Value = 40
             ' Format collapses all receipts of one day into one row per company and object, and
-            ' DatumKnjizenja receives that formatted text. DateValue drops the time part, so
+            ' DatumKnjizenja stores that text as its date. DateValue drops the time part, so
             ' receipts later on the cutoff day still qualify. LAST depends on row order within the
             ' group. Grouping by the constant 60 does not split groups.
             vstrSQLSel = "INSERT INTO  RobKepuK(Firma, Magacin, DatumKnjizenja, BrojDokumenta, Opis, SifKomitenta, Vp, BrojDokumentaI, Razduzenje, DatumS, NazivTabele)" & _

@@ -497,7 +497,36 @@ Namespace Global.System.Data.OleDb
             Return CDate(v).ToString(If(nf.Length = 1, "%" & nf, nf), Inv)
         End Function
 
+        ''' <summary>
+        ''' Jet turns a text bound for a date column into a date ("12/12/26" as 12 Dec 2026): on
+        ''' each table with date columns, a temporary trigger stores such a text as the date it reads as.
+        ''' </summary>
+        Friend Shared Sub DatumskeKolone(ByVal c As SqliteConnection)
+            Dim kolone As New Dictionary(Of String, List(Of String))
+            Using cmd As SqliteCommand = c.CreateCommand()
+                cmd.CommandText = "SELECT m.name, p.name FROM sqlite_master m, pragma_table_info(m.name) p WHERE m.type = 'table' AND upper(p.type) IN ('DATETIME', 'DATE', 'TIME', 'TIMESTAMP')"
+                Using r As SqliteDataReader = cmd.ExecuteReader()
+                    While r.Read()
+                        If Not kolone.ContainsKey(r.GetString(0)) Then kolone(r.GetString(0)) = New List(Of String)
+                        kolone(r.GetString(0)).Add("[" & r.GetString(1) & "]")
+                    End While
+                End Using
+                Dim sb As New Text.StringBuilder()
+                For Each t As KeyValuePair(Of String, List(Of String)) In kolone
+                    Dim uslov As String = String.Join(" OR ", t.Value.Select(Function(k) "NEW." & k & " NOT GLOB '[0-9][0-9][0-9][0-9]-*'"))
+                    Dim skup As String = String.Join(", ", t.Value.Select(Function(k) k & " = JetDatum(" & k & ")"))
+                    For Each dogadjaj As String In {"INSERT", "UPDATE OF " & String.Join(", ", t.Value)}
+                        sb.Append("CREATE TEMP TRIGGER [jet_datum_" & t.Key & "_" & Left(dogadjaj, 6) & "] AFTER " & dogadjaj & " ON [" & t.Key &
+                                  "] WHEN " & uslov & " BEGIN UPDATE [" & t.Key & "] SET " & skup & " WHERE rowid = NEW.rowid; END;")
+                    Next
+                Next
+                cmd.CommandText = sb.ToString()
+                If sb.Length > 0 Then cmd.ExecuteNonQuery()
+            End Using
+        End Sub
+
         Friend Shared Sub Registruj(ByVal c As SqliteConnection)
+            c.CreateFunction("JetDatum", Function(v As Object) If(TypeOf v Is String AndAlso UDatum(v) IsNot Nothing, DatumTekst(CDate(UDatum(v))), v))
             c.CreateFunction("Val", Function(v As Object) If(Nema(v), CObj(DBNull.Value), Conversion.Val(CStr(v))))
             c.CreateFunction("CInt", Function(v As Object) If(Nema(v), CObj(DBNull.Value), CShort(v)))
             c.CreateFunction("CLng", Function(v As Object) If(Nema(v), CObj(DBNull.Value), CInt(v)))

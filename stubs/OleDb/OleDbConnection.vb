@@ -79,6 +79,7 @@ Namespace Global.System.Data.OleDb
                 Throw New OleDbException(ex)
             End Try
             JetSql.Registruj(c)
+            JetSql.DatumskeKolone(c)
             Baza = c
         End Sub
 

@@ -282,6 +282,29 @@ Public Class RetailTests
 
     <Fact>
     Public Sub PazarKomisionaSkidaRobuSaLagera()
+        PazarKomisiona()
+        Dim t = TestDb.Redovi("SELECT * FROM RobPazar WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal(300.0, CDbl(t.Rows(0)("Iznos")))
+        Assert.Equal(2.0, CDbl(TestDb.Lager("A1", Konto)("Izlaz")))
+        Assert.Equal(300.0, CDbl(TestDb.Lager("A1", Konto)("Pot")))
+        Assert.Equal(1.0, CDbl(TestDb.Lager("A2", Konto)("Izlaz")))
+    End Sub
+
+    ''' <summary>F6 then F11 deletes the last line, gives its stock back and shows the line before it.</summary>
+    <Fact>
+    Public Sub PazarKomisionaBriseZadnjuStavku()
+        PazarKomisiona(Sub(f)
+                           TestDb.Taster(f, "T1_KeyDown", f.T12, f.T12.Text, Keys.F6)
+                           TestDb.Taster(f, "T1_KeyDown", f.T12, f.T12.Text, Keys.F11)
+                           Assert.Equal("A1", f.T13.Text)
+                       End Sub)
+        Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobPazar WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        Assert.Equal(0.0, CDbl(TestDb.Lager("A2", Konto)("Izlaz")))
+    End Sub
+
+    ''' <summary>A commission takings of 2 A1 and 1 A2 at 150, each 10 in stock; then posle on the form.</summary>
+    Private Shared Sub PazarKomisiona(Optional ByVal posle As Action(Of frmRobPazar) = Nothing)
         Sifarnici(3)
         TestDb.Komitent("PARTNER DOO")
         For Each a In {"A1", "A2"}
@@ -297,12 +320,8 @@ Public Class RetailTests
                                                              Unesi(f, "T16=" & f.T16.Text)
                                                              Unesi(f, "T13=A2", "T14=1", "T15=150")
                                                              Unesi(f, "T16=" & f.T16.Text)
+                                                             If posle IsNot Nothing Then posle(f)
                                                          End Sub)
-        Dim t = TestDb.Redovi("SELECT * FROM RobPazar WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
-        Assert.Equal(2, t.Rows.Count)
-        Assert.Equal(300.0, CDbl(t.Rows(0)("Iznos")))
-        Assert.Equal(2.0, CDbl(TestDb.Lager("A1", Konto)("Izlaz")))
-        Assert.Equal(1.0, CDbl(TestDb.Lager("A2", Konto)("Izlaz")))
     End Sub
 
     <Fact>

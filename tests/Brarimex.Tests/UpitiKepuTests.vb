@@ -30,6 +30,17 @@ Public Class UpitiKepuTests
                      t.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray.Select(Function(v) v.ToString()))).ToArray())
     End Sub
 
+    ''' <summary>The cash register's day goes into the KEPU book under that day's date, which the book filters by.</summary>
+    <Fact>
+    Public Sub ObradaKepuKnjiziKasuPodDatumomDana()
+        TestDb.Prijavi(1)
+        TestDb.Upis("INSERT INTO KasaRacun (Firma, Objekat, DatumRacuna, BrojRacuna, BrojStavke, BrojFiskalnogIsecka, Konto, Cena) VALUES (?, ?, ?, 5, 2003, 9, '1340', 100)", vlngSIFRA_FIRME, vlngSIFRA_RAC, Now)
+        Dim f As frmRobKepuO = TestDb.Prikazi(New frmRobKepuO)
+        Pozovi(f, "cmdObradi_Click")
+        f.Close()
+        Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobKepuK WHERE Firma = ? AND DatumKnjizenja = ? AND Razduzenje = 100", vlngSIFRA_FIRME, Today).Rows.Count)
+    End Sub
+
     ''' <summary>
     ''' Shrinkage from wholesale costings: article A1 (rate 2 %) taken in twice within the dates
     ''' (10 for 500, 5 for 250) and once before them; the list holds 15 for 750 and shrinkage 15.
