@@ -131,6 +131,8 @@ Public Class frmRobFakGenObr
             Red1 = myTable1.NewRow
 
             strSifra_cit = Redc("SifArtikla")
+            ArtCit()
+            strSifra_cit = vintTb
             TbCit()
             Racun()
             With Red1
@@ -167,7 +169,7 @@ Public Class frmRobFakGenObr
                 .Item("ZavisniTrosakJM") = 0
                 .Item("ZavisniTrosakIznos") = 0
                 .Item("NetoVrednost") = CDec(NFV)
-                .Item("Tb") = 0
+                .Item("Tb") = vintTb
                 .Item("SifraPoreza1") = Val(po(1))
                 .Item("Por1") = Val(pp(1))
                 .Item("Por1Iznos") = IznosP1

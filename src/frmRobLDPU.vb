@@ -235,6 +235,7 @@ Public Class frmRobLDPU
                         ' Purchase value uses NabKol and MalCen captured on Enter in T13 and T16,
                         ' e.g. 5 × 120 = 600.
                         ProVreNab = NabKol * MalCen
+                        Racun()
                         UPISI()
 
                     Case Else

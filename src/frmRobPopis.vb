@@ -306,17 +306,13 @@ Partial Public Class frmRobPopis
                     Skok(StojiNaTB)
                 Case "T16"
                     Izgled(StojiNaTB.Name, 2)
-                    ' Amount = quantity × price, for example 3 × 12.50 = 37.50. Credit uses the
-                    ' quantity out, debit the quantity in.
+                    ' Credit = quantity out × price, for example 3 × 12.50 = 37.50. Debit is left
+                    ' empty: the counted quantity is in Ulaz, and processing puts a surplus in Dug.
                     T18.Text = Format(Val(T15.Text) * Val(T16.Text), "0.00")
-                    T17.Text = Format(Val(T14.Text) * Val(T16.Text), "0.00")
                     Skok(StojiNaTB)
                 Case "T17"
                     Izgled(StojiNaTB.Name, 2)
                     Skok(StojiNaTB)
-                    ' The price is worked back from the debit amount, and only when the quantity
-                    ' in is nonzero, to avoid dividing by zero.
-                    If Val(T14.Text) <> 0 Then T16.Text = Format(Val(T17.Text) / Val(T14.Text), "0.00")
                 Case "T18"
                     ' Likewise either a debit or a credit amount: a nonzero T17 blanks T18.
                     If Val(T17.Text) <> 0 Then T18.Text = ""

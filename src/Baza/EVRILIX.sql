@@ -811,13 +811,13 @@ CREATE TABLE MatParametri (
   P11 LONG DEFAULT 0,
   P12 LONG DEFAULT 0,
   P13 LONG DEFAULT 0,
-  P14 LONG DEFAULT 0,
-  P15 LONG DEFAULT 0,
-  P16 LONG DEFAULT 0,
-  P17 LONG DEFAULT 0,
-  P18 LONG DEFAULT 0,
-  P19 LONG DEFAULT 0,
-  P20 LONG DEFAULT 0,
+  P14 DOUBLE DEFAULT 0,
+  P15 DOUBLE DEFAULT 0,
+  P16 DOUBLE DEFAULT 0,
+  P17 DOUBLE DEFAULT 0,
+  P18 DOUBLE DEFAULT 0,
+  P19 DOUBLE DEFAULT 0,
+  P20 DOUBLE DEFAULT 0,
   T1 TEXT(50) COLLATE NOCASE,
   T2 TEXT(50) COLLATE NOCASE,
   T3 TEXT(50) COLLATE NOCASE,
@@ -3023,8 +3023,12 @@ CREATE VIEW GkKarticaAnalDospelo AS
   SELECT Firma, Konto, SifAnal, SifVal, BrDok, Min(DatumDok) AS DatumDok, Min(DatumVal) AS DatumVal,
     Sum(Dug) AS Dug, Sum(Pot) AS Pot, Sum(ValDug) AS ValDug, Sum(ValPot) AS ValPot,
     CASE WHEN Sum(Dug) >= Sum(Pot) THEN Sum(Dug) ELSE Sum(Pot) END AS Dospelo,
-    CASE WHEN Sum(Dug) >= Sum(Pot) THEN Sum(Pot) ELSE Sum(Dug) END AS DospeloANePlaceno
+    CASE WHEN Sum(Dug) >= Sum(Pot) THEN Sum(Pot) ELSE Sum(Dug) END AS DospeloANePlaceno,
+    CAST(julianday(date('now', 'localtime')) - julianday(date(Min(DatumVal))) AS INTEGER) AS Dana
   FROM GkKarticaAnal GROUP BY Firma, Konto, SifAnal, SifVal, BrDok;
+
+-- The income and expense book as its print reads it.
+CREATE VIEW RobKnjigaOPR AS SELECT * FROM RobKnjigaPR;
 
 -- First rows: only what the login, the main menu and the entry of a document need.
 INSERT INTO EVRILIXUser (Korisnik, Lozinka, Nivo, Napomena) VALUES ('admin', 'admin', 1, ' ');
@@ -3041,8 +3045,10 @@ INSERT INTO MatRac (Firma, Sifra, Naziv, Mesto, VRac, Ind1, Ind2, Tip, Indikator
 -- T1 lists the document tables that are not licensed; NULL is read as none.
 INSERT INTO RobTekst (RB, T1, T2, T3) VALUES (1, NULL, NULL, NULL);
 INSERT INTO MatVd (Sifra, Naziv, Indikator) VALUES (1, 'ROBNI DOKUMENTI', 0);
+INSERT INTO MatVd (Sifra, Naziv, Indikator) VALUES (20, 'FAKTURE', 0);
 INSERT INTO MatVp (Sifra, Naziv, KontoA) VALUES (1, 'NABAVKA', '4350');
 INSERT INTO MatVp (Sifra, Naziv, KontoA) VALUES (2, 'PRODAJA', '2040');
+INSERT INTO MatVp (Sifra, Naziv, KontoA) VALUES (70, 'PRODAJA IZ GENERATORA', '2040');
 INSERT INTO MatPoreza (Sifra, Naziv, StopaPoreza, ZiroRacunPoreza, RbObr1Poreza, RbObr2Poreza, KontoPoreza) VALUES (0, 'BEZ POREZA', 0, ' ', 0, 0, ' ');
 INSERT INTO MatPoreza (Sifra, Naziv, StopaPoreza, ZiroRacunPoreza, RbObr1Poreza, RbObr2Poreza, KontoPoreza) VALUES (1, 'PDV 20%', 20, ' ', 0, 0, ' ');
 INSERT INTO MatTb (Sifra, Naziv, Indikator, Por1, Por2, Por3, Por4) VALUES (1, 'OPSTA STOPA', 0, 1, 0, 0, 0);

@@ -468,6 +468,7 @@ Public Class LedgerTests
         Dim g = TestDb.Prikazi(New frmFaKontoDana)
         g.T1.Text = "2040" : g.T2.Text = "30"
         TestDb.Modalno(Of frmStampa)(Sub() g.cmdPrikazi.PerformClick(), Sub(s) Assert.Contains("{GkKarticaAnalDospelo.Dana} > 30", Izvestaj(s.CrystalReportViewer1).RecordSelectionFormula))
+        Assert.Equal((Today - New Date(TestDb.Godina, 1, 20)).Days, CInt(TestDb.Redovi("SELECT Dana FROM GkKarticaAnalDospelo WHERE BrDok = 'D-3'").Rows(0)(0)))
         g.Close()
     End Sub
 

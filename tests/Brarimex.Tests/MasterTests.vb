@@ -117,9 +117,11 @@ Public Class MasterTests
         TestDb.Prijavi()
         Dim f = TestDb.Prikazi(New frmMatParametri)
         f.T3.Text = "1"
+        f.T14.Text = "2.5"
         f.cmdUnesi.PerformClick()
         f.Close()
-        Assert.Equal(1.0, CDbl(TestDb.Redovi("SELECT P3 FROM MatParametri WHERE Firma = 1").Rows(0)(0)))
+        Dim p = TestDb.Redovi("SELECT P3, P14 FROM MatParametri WHERE Firma = 1").Rows(0)
+        Assert.Equal({1.0, 2.5}, {CDbl(p(0)), CDbl(p(1))})
     End Sub
 
     <Fact>

@@ -90,6 +90,7 @@ Public Class RetailTests
         Assert.Contains("{RobKnjigaPR.RB}>=0", l.CrystalReportViewer1.Report.RecordSelectionFormula)
         Dim k = KrozMeni(Of frmRobKnjigaK)("mnuKnjigaPIR", Sub(f) f.cmdPrikazi.PerformClick())
         Assert.IsType(Of rptRobKnjigaPR)(k.CrystalReportViewer1.Report)
+        Assert.Equal(21.0, CDbl(TestDb.Redovi("SELECT OstRas FROM RobKnjigaOPR WHERE Firma = ?", vlngSIFRA_FIRME).Rows(0)(0)))
     End Sub
 
     <Fact>
@@ -135,6 +136,7 @@ Public Class RetailTests
         Assert.Equal(3.0, CDbl(t.Rows(0)("UtroKolicina")))
         Assert.Equal(600.0, CDbl(t.Rows(0)("ProVrednostNab")))
         Assert.Equal(360.0, CDbl(t.Rows(0)("OstPrometPice")) + CDbl(t.Rows(0)("OstPrometHrana")))
+        Assert.Equal(0.24, CDbl(t.Rows(0)("PPor1Iznos")))
         KrozMeni(Of frmRobLDPo)("mnuPreuzimanje", Sub(f)
                                                       Unesi(f, "T1=" & broj)
                                                       Unesi(f, "T2=" & f.T2.Text, "T3=" & f.T3.Text, "T4=" & f.T4.Text)
@@ -545,6 +547,7 @@ Public Class RetailTests
                                                                          Unesi(f, "T2=1", "T3=1", "T4=A2", "T5=3", "T6=50", "T7=0", "T8=MESECNO")
                                                                      End Sub)
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobFakGen WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        Array.Clear(pp, 0, pp.Length) ' generated in a later session, with no tax rates read before
         KrozMeni(Of frmRobFakGenObr)("GenerisiToolStripMenuItem", Sub(f)
                                                                       Unesi(f, "T0=" & f.T0.Text)
                                                                       Unesi(f, "T1=" & f.T1.Text, "T2=" & Today.Month, "T3=" & (Today.Year - 2000), "T4=15")
@@ -553,6 +556,7 @@ Public Class RetailTests
         Dim t = TestDb.Redovi("SELECT * FROM RobFak WHERE Firma = ? AND Magacin = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(1, CInt(t.Rows(0)("SifKomitenta")))
+        Assert.Equal({1.0, 40.0, 240.0}, {CDbl(t.Rows(0)("Tb")), CDbl(t.Rows(0)("Por1Iznos")), CDbl(t.Rows(0)("BrutoVrednost"))})
         Assert.Equal(2.0, CDbl(TestDb.Lager("A1")("Izlaz")))
         Assert.Equal(3.0, CDbl(TestDb.Lager("A2")("Izlaz")))
     End Sub

@@ -262,4 +262,31 @@ Public Class SalesTests
         f.Close()
         Assert.Equal(0, TestDb.Redovi("SELECT * FROM RobFakKO").Rows.Count)
     End Sub
+
+    ''' <summary>Stock-take from the count entry: A1 counted 9 of 10 on book, A2 6 of 5; processed, then the surplus and shortage documents generated.</summary>
+    <Fact>
+    Public Sub PopisOdUnosaDoViskaIManjka()
+        Sifarnici()
+        For Each a In {New Object() {"A1", 10}, New Object() {"A2", 5}}
+            TestDb.Upis("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena) VALUES (?, ?, '1320', ?, ?, ?, 0, ?, 0, 100)", vlngSIFRA_FIRME, vlngSIFRA_RAC, a(0), vlngSifarnik, a(1), 100 * a(1))
+        Next
+        Dim f As frmRobPopis = TestDb.Prikazi(New frmRobPopis)
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
+        TestDb.Unesi(f, "T2=" & f.T2.Text, "T3=POPIS")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=1", "T8=1", "T9=1", "T10=0", "T11=0", "T12=1320")
+        For Each a In {New Object() {"A1", 9}, New Object() {"A2", 6}}
+            TestDb.Unesi(f, "T13=" & a(0), "T14=" & a(1), "T15=", "T16=100")
+            TestDb.Unesi(f, "T17=" & f.T17.Text, "T18=")
+        Next
+        f.Close()
+        Dim m As New frmRob
+        TestDb.Modalno(Of frmRobPopisO)(Sub() TestDb.Pozovi(m, "mnuPopisObrada_Click"), Sub(o) o.cmdObradi.PerformClick())
+        TestDb.Modalno(Of frmRobPopisGenVisakManjak)(Sub() TestDb.Pozovi(m, "mnuGenerisanjeViskovaManjkova_Click"), Sub(g) g.cmdObradi.PerformClick())
+        Dim visak = TestDb.Redovi("SELECT * FROM RobOst WHERE Firma = ? AND Magacin = ? AND Vp = 40", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(1, visak.Rows.Count)
+        Assert.Equal("A2", visak.Rows(0)("SifArtikla"))
+        Assert.Equal(1.0, CDbl(visak.Rows(0)("Ulaz")))
+        Assert.Equal(9.0, CDbl(TestDb.Lager("A1")("Ulaz")) - CDbl(TestDb.Lager("A1")("Izlaz")))
+    End Sub
 End Class
