@@ -22,7 +22,7 @@ Public Class frmEVRILIXPrijava
         ChangeSystemShortDateFormat()
         If Not IsDate("12/31/01") Then
             MsgBox("PODESITE FORMAT DATUMA NA  M/d/yyyy  a  Decimalni deo broja odvaja se . (tackom)!", MsgBoxStyle.Information, "Podesite Customize regional options")
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close)) ' closed from the program's loop, as in frmGridDok
         End If
         cmdOK.Enabled = False : NovGodina.Enabled = False : cmdKorisnik.Enabled = False
         PrikazBaza() : PrviPut = True
@@ -466,7 +466,7 @@ Public Class frmEVRILIXPrijava
         Dim tt As String
         Dim n1, i As Integer
         Dim Put2000 As String = Direk & "\EVRILIX2005.TXT"
-        If Not System.IO.File.Exists(Put2000) Then MsgBox("Ne posotoji PUTOKAZ DO BAZE ! " & Put2000, MsgBoxStyle.Information, "Obavestenje") : Me.Close() : Exit Sub
+        If Not System.IO.File.Exists(Put2000) Then MsgBox("Ne posotoji PUTOKAZ DO BAZE ! " & Put2000, MsgBoxStyle.Information, "Obavestenje") : Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close)) : Exit Sub
         Dim objReader As New System.IO.StreamReader(Put2000)
         strDIR = objReader.ReadLine
         Try
@@ -481,13 +481,13 @@ Public Class frmEVRILIXPrijava
         If Mid$(strDIR, 1, 2) = "\\" Then
             ServerIs = Replace(strDIR, "\\", "", )
             ServerIs = Mid(ServerIs, 1, InStr(ServerIs, "\") - 1) : Dim RezultatPing As Boolean = My.Computer.Network.Ping(ServerIs)
-            If Not RezultatPing Then MsgBox("Server nijena na vezi  " & ServerIs) : Me.Close() : Exit Sub
+            If Not RezultatPing Then MsgBox("Server nijena na vezi  " & ServerIs) : Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close)) : Exit Sub
         End If
         Dim SadrzajFolera() As String
         Try
             SadrzajFolera = System.IO.Directory.GetFileSystemEntries(strDIR)
         Catch EX As Exception
-            MsgBox("Ne posotoji FOLDER U PUTU DO BAZE ! " & strDIR, MsgBoxStyle.Information, "Obavestenje") : Me.Close() : Exit Sub
+            MsgBox("Ne posotoji FOLDER U PUTU DO BAZE ! " & strDIR, MsgBoxStyle.Information, "Obavestenje") : Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close)) : Exit Sub
         End Try
         Me.ListBox1.Items.Clear()
         Me.ListBox1.Sorted = True

@@ -16,8 +16,10 @@ Public Class frmGridDok
         If InStr(Pravo, vTabelaP) Then
             MessageBox.Show("Nemate licencu za ovaj program ", "PRAVA KORISCENJA", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' Closed from the dialog's own loop: under Mono a Close inside Load runs FormClosed (and
-            ' its Dispose) before ShowDialog has started that loop.
-            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+            ' its Dispose) before ShowDialog has started that loop. DialogResult closes the dialog
+            ' there as Close does, but Mono refuses a Close while the window manager still has the
+            ' form beneath (itself a dialog) active, as it has just after this one is shown.
+            Me.BeginInvoke(New MethodInvoker(Sub() Me.DialogResult = DialogResult.Cancel))
             Exit Sub
         End If
 

@@ -29,7 +29,7 @@ Public Class frmMatKomitentPom
         gSQL = "SELECT * FROM MatKomitent WHERE Sifra = " & Sifra & ""
         CitajTabeluC(myTableC, gSQL, " ")
         BrojRedova = BrojRedovaWc
-        If BrojRedova = 0 Then Close()
+        If BrojRedova = 0 Then Me.BeginInvoke(New MethodInvoker(Sub() Me.DialogResult = DialogResult.Cancel)) : Exit Sub ' closed from ShowDialog's loop, as in frmGridDok
 
 
         gSQL = "SELECT * FROM MatKomitentPom WHERE Sifra = " & Sifra & ""
@@ -50,7 +50,7 @@ Public Class frmMatKomitentPom
                 vbooZapisPostoji = True
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-                Close()
+                Me.BeginInvoke(New MethodInvoker(Sub() Me.DialogResult = DialogResult.Cancel)) ' closed from ShowDialog's loop, as in frmGridDok
             Finally
                 ' Puts the caret after the loaded note.
                 RTB1.Select(Len(RTB1.Text), Len(RTB1.Text))
@@ -85,8 +85,8 @@ Public Class frmMatKomitentPom
     End Sub
 
     Private Sub frmMatKomitentPom_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        ' Closing by any route saves the note.
-        UpisiZapis()
+        ' Closing by any route saves the note, for a partner that is saved.
+        If myTableC.Rows.Count > 0 Then UpisiZapis()
         CloseMinForma(Me)
         Dispose()
     End Sub

@@ -67,7 +67,7 @@ Public Class frmMatParametri
                 End With
             Catch exc As Exception
                 vIspravkaGrid = False
-                MessageBox.Show(exc.Message, "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3) : Me.Close()
+                MessageBox.Show(exc.Message, "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3) : Me.BeginInvoke(New MethodInvoker(Sub() Me.DialogResult = DialogResult.Cancel)) ' closed from ShowDialog's loop, as in frmGridDok
             Finally
             End Try
         End If

@@ -52,8 +52,8 @@ Partial Public Class frmRobAtest
                 MsgBox("Ne postoji forler Atest na adresi " & S, MsgBoxStyle.Information, " Kreirajte folder Atest")
 
                 ' Closed from the dialog's own loop: under Mono a Close inside Load disposes the form
-                ' before ShowDialog has started that loop.
-                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+                ' before ShowDialog has started that loop (DialogResult: see frmGridDok).
+                Me.BeginInvoke(New MethodInvoker(Sub() Me.DialogResult = DialogResult.Cancel))
                 Exit Sub
             End If
             S = IO.Path.Combine(S, vSifra & ".jpg")

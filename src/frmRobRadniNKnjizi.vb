@@ -18,7 +18,7 @@ Public Class frmRobRadniNKnjizi
         ' row is DBNull.
         If IsDBNull(RedWc.Item("BrojRN")) Then
             MsgBox("Nema ne proknjizenih radnih naloga ", MsgBoxStyle.Information, "Upozorenje")
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(Sub() Me.DialogResult = DialogResult.Cancel)) ' closed from ShowDialog's loop, as in frmGridDok
         Else
             ' Only the month number of the order date is kept, from 1 to 12, and it is passed on
             ' as P3.

@@ -3,7 +3,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' The F2 look-up, the account card, the MATICNI PODACI / FINANSIJSKO / RADNJE menus, the SQL
-''' commander, users and firms.
+''' commander, users and firms, and forms that close themselves as they load.
 ''' </summary>
 Public Class FormsATests
 
@@ -135,5 +135,49 @@ Public Class FormsATests
         Assert.Equal("NOVA FIRMA", f.T2.Text)
         Assert.Equal("NE", f.T5.Text)
         f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action; gives back the exceptions that the message loop caught meanwhile (each of which
+    ''' would end the program) and the name of any T still open two seconds on, which it closes.
+    ''' </summary>
+    Private Shared Function Ostaci(Of T As Form)(ByVal radnja As Action) As List(Of String)
+        Dim ostalo As New List(Of String)
+        Dim greska As Threading.ThreadExceptionEventHandler = Sub(s, e) ostalo.Add(e.Exception.ToString())
+        Dim sat As New Timer With {.Interval = 2000}
+        AddHandler sat.Tick, Sub(s, e)
+                                 For Each f In Application.OpenForms.OfType(Of T)().ToList()
+                                     ostalo.Add(f.Name) : f.Close()
+                                 Next
+                             End Sub
+        AddHandler Application.ThreadException, greska
+        sat.Start()
+        Try
+            radnja()
+        Finally
+            sat.Dispose()
+            RemoveHandler Application.ThreadException, greska
+        End Try
+        Return ostalo
+    End Function
+
+    <Fact>
+    Public Sub FormaKojaSeZatvaraUUcitavanjuJaviIVracaUMeni()
+        TestDb.Prijavi()
+        Dim meni = TestDb.Prikazi(New frmRob)
+        Assert.Empty(Ostaci(Of frmRobRadniNKnjizi)(Sub() meni.mnuPreuzimanjeUMaterijal.PerformClick()))
+        Assert.Contains("Upozorenje", TestDb.Poruke)
+        meni.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NapomenaSeNePiseZaNesacuvanogKomitenta()
+        TestDb.Prijavi()
+        ' The note form reads the partner code from the default instance, as F3 opens it there.
+        Dim forme = GetType(frmMat).Assembly.GetType("Brarimex.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim f = TestDb.Prikazi(CType(forme.GetType().GetProperty("frmMatKomitent").GetValue(forme), frmMatKomitent))
+        Assert.Empty(Ostaci(Of frmMatKomitentPom)(Sub() TestDb.Taster(f, "T1_KeyDown", f.T1, "92", Keys.F3)))
+        f.Close()
+        Assert.Equal(0, TestDb.Redovi("SELECT * FROM MatKomitentPom").Rows.Count)
     End Sub
 End Class
