@@ -16,6 +16,17 @@ Module CitajTabeluParametri
         Return Adapter
     End Function
     ''' <summary>
+    ''' The RobParametri row of a document kind (Posao) into BrojRedovaW and RedW, as CitajTabelu
+    ''' leaves them; RedW keeps its row when there is none.
+    ''' </summary>
+    Public Sub CitajRobParametre(ByVal Posao As String)
+        Dim Tabela As New DataTable
+        strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
+        CitajTabeluP(Tabela, strSQL, Posao)
+        BrojRedovaW = Tabela.Rows.Count
+        If BrojRedovaW > 0 Then RedW = Tabela.Rows(0)
+    End Sub
+    ''' <summary>
     ''' The name for a code, as the *Cit look-ups show it ("Ne postoji !!!" when there is none),
     ''' but without touching their globals (tax rates, account flags) that a document form behind
     ''' an F8 form still holds for the line being entered.

@@ -1014,11 +1014,7 @@ Partial Public Class frmMagOst
     End Sub
 
     Private Sub Parametri()
-        Dim tblPomocna As New DataTable
-        strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
-        CitajTabeluP(tblPomocna, strSQL, vTabela)
-        BrojRedovaW = tblPomocna.Rows.Count
-        If BrojRedovaW > 0 Then RedW = tblPomocna.Rows(0)
+        CitajRobParametre(vTabela)
         ' The fields are filled only when at least one parameter row was found; otherwise they
         ' keep what they held.
         If BrojRedovaW > 0 Then

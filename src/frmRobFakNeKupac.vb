@@ -1260,12 +1260,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
     End Sub
 
     Private Sub Parametri()
-        Dim Tabela As New DataTable
-        ' Single quotes in vTabela are doubled so the value stays inside the SQL string literal.
-        strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
-        CitajTabeluP(Tabela, strSQL, vTabela)
-        BrojRedovaW = Tabela.Rows.Count
-        If BrojRedovaW > 0 Then RedW = Tabela.Rows(0)
+        CitajRobParametre(vTabela)
         ' Defaults are copied only when the parameters query returns a row. Otherwise the fields
         ' keep their current text.
         If BrojRedovaW > 0 Then

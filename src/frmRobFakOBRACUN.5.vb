@@ -197,11 +197,7 @@ Partial Public Class frmRobFakOBRACUN
     End Sub
 
     Private Sub Parametri()
-        Dim Tabela As New DataTable
-        strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
-        CitajTabeluP(Tabela, strSQL, vTabela)
-        BrojRedovaW = Tabela.Rows.Count
-        If BrojRedovaW > 0 Then RedW = Tabela.Rows(0)
+        CitajRobParametre(vTabela)
         If BrojRedovaW > 0 Then
             T1.Text = Magacin
             T7.Text = RedW("VP")

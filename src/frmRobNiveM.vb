@@ -935,15 +935,11 @@ greska2gg:
 
     ''' <summary>
     ''' Runs only when the document has no lines. It takes the default VP and VD for this job from
-    ''' RobParametri, and the quotes in vTabela are doubled for the SQL text.
+    ''' RobParametri.
     ''' </summary>
     Private Sub Parametri()             ' KAD TEKUCI NEMA NIJEDAN RED TRAZIMO PARAMETRE
-        Dim RobParam As New DataTable
 
-        strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
-        CitajTabeluP(RobParam, strSQL, vTabela)
-        BrojRedovaW = RobParam.Rows.Count
-        If BrojRedovaW > 0 Then RedW = RobParam.Rows(0)
+        CitajRobParametre(vTabela)
 
         If BrojRedovaW > 0 Then
             T1.Text = Magacin

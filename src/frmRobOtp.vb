@@ -1252,12 +1252,8 @@ Partial Public Class frmRobOtp
     End Sub
 
     Private Sub Parametri()
-        Dim MyTab As New DataTable
         ' Doubling single quotes keeps a quote inside vTabela within the SQL string literal.
-        strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
-        CitajTabeluP(MyTab, strSQL, vTabela)
-        BrojRedovaW = MyTab.Rows.Count
-        If BrojRedovaW > 0 Then RedW = MyTab.Rows(0)
+        CitajRobParametre(vTabela)
         ' The header is filled only when BrojRedovaW is positive; otherwise T1, T7, T8 and T20
         ' keep their current text.
         If BrojRedovaW > 0 Then

@@ -995,11 +995,7 @@ Partial Public Class frmRobPopis
         T13.Focus()
     End Sub
     Private Sub Parametri()
-        Dim mytabela1 As New DataTable
-        strSQL = "SELECT * FROM RobParametri WHERE Posao = ?"
-        CitajTabeluP(mytabela1, strSQL, vTabela)
-        BrojRedovaW = mytabela1.Rows.Count
-        If BrojRedovaW > 0 Then RedW = mytabela1.Rows(0)
+        CitajRobParametre(vTabela)
         ' Defaults are filled only when a parameter row was found. Otherwise the fields keep their
         ' current text.
         If BrojRedovaW > 0 Then
