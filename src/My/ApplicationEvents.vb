@@ -3,7 +3,7 @@ Namespace My
     ' When a form closes, Windows activates the form beneath it again before ShowDialog returns, and
     ' every form sets NazivForme = Me (and refreshes itself) in its Activated. Mono leaves that to the
     ' window manager, which often does not do it; so here, when any form's window goes away, the
-    ' topmost form still shown runs its Activated at once (it may still be disabled by the dialog),
+    ' form beneath it runs its Activated at once (it may still be disabled by the dialog),
     ' and gets the keyboard back once the dialog is gone. Where Form has no Mono IsActive, the
     ' system does this itself.
     Partial Friend Class MyApplication
@@ -26,10 +26,14 @@ Namespace My
 
         Private Shared Sub AktivirajFormuIspod(ByVal sender As Object, ByVal e As EventArgs)
             If MonoIsActive Is Nothing OrElse CType(sender, Form).RecreatingHandle Then Exit Sub
-            Dim Ispod As Form = Nothing
-            For Each Forma As Form In System.Windows.Forms.Application.OpenForms
-                If Forma IsNot sender AndAlso Forma.Visible AndAlso Not Forma.IsDisposed Then Ispod = Forma
-            Next
+            ' The form that was active when a dialog opened (its Owner), else the topmost form still shown.
+            Dim Ispod As Form = CType(sender, Form).Owner
+            If Ispod IsNot Nothing AndAlso (Not Ispod.Visible OrElse Ispod.IsDisposed) Then Ispod = Nothing
+            If Ispod Is Nothing Then
+                For Each Forma As Form In System.Windows.Forms.Application.OpenForms
+                    If Forma IsNot sender AndAlso Forma.Visible AndAlso Not Forma.IsDisposed Then Ispod = Forma
+                Next
+            End If
             If Ispod Is Nothing Then Exit Sub
             MonoIsActive.SetValue(Ispod, False, Nothing)
             MonoIsActive.SetValue(Ispod, True, Nothing)
