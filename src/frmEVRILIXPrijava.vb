@@ -73,7 +73,7 @@ Public Class frmEVRILIXPrijava
                 Select Case ImePolja
                     Case "T0"
                         If StojiNaTB.Text = "" Or Len(StojiNaTB.Text) > 4 Then
-                            StojiNaTB.Focus()
+                            StojiNaTB.Focus() : Exit Sub
                         Else
                             If Godina <> 0 Then If Val(Me.T0.Text) <> Godina Then MsgBox("VEC STE PRIJAVILI GODINU !", MsgBoxStyle.Information, "Obavestenje") : Exit Sub
                             putD = strDIR & "\EVRILIX" & Val(Me.T0.Text) & ".mdb"

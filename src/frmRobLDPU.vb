@@ -548,10 +548,10 @@ Public Class frmRobLDPU
     Private Sub Racun()
         PVN = (100 + pp(1) + pp(2) + pp(3) + pp(4)) / 100
 
-        IznosP1 = Format(PVN * pp(1) / 100, "0.00")
-        IznosP2 = Format(PVN * pp(2) / 100, "0.00")
-        IznosP3 = Format(PVN * pp(3) / 100, "0.00")
-        IznosP4 = Format(PVN * pp(4) / 100, "0.00")
+        IznosP1 = Format(Val(T17.Text) / PVN * pp(1) / 100, "0.00")
+        IznosP2 = Format(Val(T17.Text) / PVN * pp(2) / 100, "0.00")
+        IznosP3 = Format(Val(T17.Text) / PVN * pp(3) / 100, "0.00")
+        IznosP4 = Format(Val(T17.Text) / PVN * pp(4) / 100, "0.00")
         If vstrPDV_KOMITENTA = "FL" Then IznosP1 = Format(NFV * 8 / 100, "0.00")
         If vstrPDV_FIRME = "DA" And vstrPDV_KOMITENTA = "NE" Then
             IznosP1 = 0

@@ -14,27 +14,55 @@ Namespace My
             AddHandler System.Windows.Forms.Application.Idle, AddressOf PratiForme
         End Sub
 
+        ' Open forms in the order they were last activated; a form newly shown counts as activated.
+        Private Shared ReadOnly Aktivirane As New List(Of Form)
+        ' The form given back when a window went away, until the next form is activated.
+        Private Shared Vracena As Form
+
         ''' <summary>
-        ''' Watches the window of every open form (a form shown again keeps one handler).
+        ''' Watches the window and the activation of every open form (a form shown again keeps one handler).
         ''' </summary>
         Friend Shared Sub PratiForme(ByVal sender As Object, ByVal e As EventArgs)
-            For Each Forma As Form In System.Windows.Forms.Application.OpenForms
+            Dim Otvorene As List(Of Form) = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
+            Aktivirane.RemoveAll(Function(Forma) Not Otvorene.Contains(Forma))
+            For Each Forma As Form In Otvorene
                 RemoveHandler Forma.HandleDestroyed, AddressOf AktivirajFormuIspod
                 AddHandler Forma.HandleDestroyed, AddressOf AktivirajFormuIspod
+                RemoveHandler Forma.Activated, AddressOf ZapamtiAktivnu
+                AddHandler Forma.Activated, AddressOf ZapamtiAktivnu
+                If Not Aktivirane.Contains(Forma) Then Aktivirane.Add(Forma)
             Next
+        End Sub
+
+        Private Shared Sub ZapamtiAktivnu(ByVal sender As Object, ByVal e As EventArgs)
+            Dim Forma As Form = CType(sender, Form), Ispod As Form = Vracena
+            Vracena = Nothing
+            ' Right after a window went away, the window manager may give the keyboard to a window
+            ' activated before the form beneath (a modeless KARTICA left open): it goes back.
+            If Ispod IsNot Nothing AndAlso Ispod.Visible AndAlso Not Ispod.IsDisposed AndAlso Aktivirane.IndexOf(Forma) >= 0 AndAlso Aktivirane.IndexOf(Forma) < Aktivirane.IndexOf(Ispod) Then
+                Vrati(Ispod)
+                Exit Sub
+            End If
+            Aktivirane.Remove(Forma)
+            Aktivirane.Add(Forma)
         End Sub
 
         Private Shared Sub AktivirajFormuIspod(ByVal sender As Object, ByVal e As EventArgs)
             If MonoIsActive Is Nothing OrElse CType(sender, Form).RecreatingHandle Then Exit Sub
-            ' The form that was active when a dialog opened (its Owner), else the topmost form still shown.
-            Dim Ispod As Form = CType(sender, Form).Owner
-            If Ispod IsNot Nothing AndAlso (Not Ispod.Visible OrElse Ispod.IsDisposed) Then Ispod = Nothing
-            If Ispod Is Nothing Then
-                For Each Forma As Form In System.Windows.Forms.Application.OpenForms
-                    If Forma IsNot sender AndAlso Forma.Visible AndAlso Not Forma.IsDisposed Then Ispod = Forma
-                Next
-            End If
+            ' The form that was active before this one took over: the one activated last that is still shown.
+            Dim Ispod As Form = Nothing
+            For Each Forma As Form In Aktivirane
+                If Forma IsNot sender AndAlso Forma.Visible AndAlso Not Forma.IsDisposed Then Ispod = Forma
+            Next
             If Ispod Is Nothing Then Exit Sub
+            Vrati(Ispod)
+            Vracena = Ispod
+        End Sub
+
+        ''' <summary>
+        ''' Runs the form's Activated now, and asks for the keyboard for it once the dialog is gone.
+        ''' </summary>
+        Private Shared Sub Vrati(ByVal Ispod As Form)
             MonoIsActive.SetValue(Ispod, False, Nothing)
             MonoIsActive.SetValue(Ispod, True, Nothing)
             Ispod.BeginInvoke(New MethodInvoker(AddressOf Ispod.Activate))

@@ -31,8 +31,13 @@ Public Class LoginTests
     End Sub
 
     <Fact>
-    Public Sub PogresnoImeIliLozinkaSeOdbijaju()
+    Public Sub PogresnaGodinaImeIliLozinkaSeOdbijaju()
         Dim f = TestDb.OtvoriPrijavu()
+        ' an empty or too long year keeps the cursor there, before any database is chosen
+        putD = Nothing
+        TestDb.Taster(f, "T0_KeyDown", f.T0, "")
+        TestDb.Taster(f, "T0_KeyDown", f.T0, "20266")
+        Assert.Null(putD)
         TestDb.Taster(f, "T0_KeyDown", f.T0, CStr(TestDb.Godina))
         frmForma = Nothing
         TestDb.Taster(f, "T0_KeyDown", f.T1, "nepostoji")
@@ -49,14 +54,24 @@ Public Class LoginTests
         TestDb.Prijavi()
         AddHandler Application.Idle, AddressOf Brarimex.My.MyApplication.PratiForme
         Dim meni = TestDb.Prikazi(New frmEVRILIX)
+        ' a window shown after the menu and left open (KARTICA) is not the form beneath the dialog,
+        ' nor does it keep the activation the window manager hands it when the dialog closes
+        Dim kartica As New Form
+        AddHandler kartica.Activated, Sub(s, e) NazivForme = kartica
+        TestDb.Prikazi(kartica)
+        Brarimex.My.MyApplication.PratiForme(Nothing, EventArgs.Empty)
+        TestDb.Aktiviraj(meni)
         Try
             Assert.Equal("frmGridF1", TestDb.Otvara(Sub() TRAZI1(EventArgs.Empty, "K", "2020")))
+            Assert.Same(meni, NazivForme)
+            TestDb.Aktiviraj(kartica)
             Assert.Same(meni, NazivForme)
             TestDb.Pozovi(meni, "Label1_MouseMove", meni.Label3, New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
             Assert.Equal(Color.Red, meni.Label3.ForeColor)
         Finally
             RemoveHandler Application.Idle, AddressOf Brarimex.My.MyApplication.PratiForme
             meni.Dispose()
+            kartica.Dispose()
         End Try
     End Sub
 End Class

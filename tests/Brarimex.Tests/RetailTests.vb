@@ -136,7 +136,7 @@ Public Class RetailTests
         Assert.Equal(3.0, CDbl(t.Rows(0)("UtroKolicina")))
         Assert.Equal(600.0, CDbl(t.Rows(0)("ProVrednostNab")))
         Assert.Equal(360.0, CDbl(t.Rows(0)("OstPrometPice")) + CDbl(t.Rows(0)("OstPrometHrana")))
-        Assert.Equal(0.24, CDbl(t.Rows(0)("PPor1Iznos")))
+        Assert.Equal(60.0, CDbl(t.Rows(0)("PPor1Iznos")))
         KrozMeni(Of frmRobLDPo)("mnuPreuzimanje", Sub(f)
                                                       Unesi(f, "T1=" & broj)
                                                       Unesi(f, "T2=" & f.T2.Text, "T3=" & f.T3.Text, "T4=" & f.T4.Text)
