@@ -1252,7 +1252,6 @@ Partial Public Class frmRobOtp
     End Sub
 
     Private Sub Parametri()
-        ' Doubling single quotes keeps a quote inside vTabela within the SQL string literal.
         CitajRobParametre(vTabela)
         ' The header is filled only when BrojRedovaW is positive; otherwise T1, T7, T8 and T20
         ' keep their current text.

@@ -20,26 +20,27 @@ Namespace My
         Private Shared Vracena As Form
 
         ''' <summary>
-        ''' Watches the window and the activation of every open form (a form shown again keeps one handler).
+        ''' Watches the window and the activation of every form newly open (a form shown again keeps one handler).
         ''' </summary>
         Friend Shared Sub PratiForme(ByVal sender As Object, ByVal e As EventArgs)
             Dim Otvorene As List(Of Form) = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
             Aktivirane.RemoveAll(Function(Forma) Not Otvorene.Contains(Forma))
             For Each Forma As Form In Otvorene
+                If Aktivirane.Contains(Forma) Then Continue For
                 RemoveHandler Forma.HandleDestroyed, AddressOf AktivirajFormuIspod
                 AddHandler Forma.HandleDestroyed, AddressOf AktivirajFormuIspod
                 RemoveHandler Forma.Activated, AddressOf ZapamtiAktivnu
                 AddHandler Forma.Activated, AddressOf ZapamtiAktivnu
-                If Not Aktivirane.Contains(Forma) Then Aktivirane.Add(Forma)
+                Aktivirane.Add(Forma)
             Next
         End Sub
 
         Private Shared Sub ZapamtiAktivnu(ByVal sender As Object, ByVal e As EventArgs)
-            Dim Forma As Form = CType(sender, Form), Ispod As Form = Vracena
+            Dim Forma As Form = CType(sender, Form), Ispod As Form = Vracena, Mesto As Integer = Aktivirane.IndexOf(Forma)
             Vracena = Nothing
             ' Right after a window went away, the window manager may give the keyboard to a window
             ' activated before the form beneath (a modeless KARTICA left open): it goes back.
-            If Ispod IsNot Nothing AndAlso Ispod.Visible AndAlso Not Ispod.IsDisposed AndAlso Aktivirane.IndexOf(Forma) >= 0 AndAlso Aktivirane.IndexOf(Forma) < Aktivirane.IndexOf(Ispod) Then
+            If Ispod IsNot Nothing AndAlso Ispod.Visible AndAlso Not Ispod.IsDisposed AndAlso Mesto >= 0 AndAlso Mesto < Aktivirane.IndexOf(Ispod) Then
                 Vrati(Ispod)
                 Exit Sub
             End If

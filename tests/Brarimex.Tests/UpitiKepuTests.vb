@@ -8,6 +8,14 @@ Public Class UpitiKepuTests
         f.GetType().GetMethod(metod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, New Object() {f, EventArgs.Empty})
     End Sub
 
+    ''' <summary>Runs KEPU processing from its form; "da" in <paramref name="pdv"/> turns VAT on.</summary>
+    Private Shared Sub ObradiKepu(Optional ByVal pdv As String = "")
+        Dim f As frmRobKepuO = TestDb.Prikazi(New frmRobKepuO)
+        If pdv <> "" Then f.T4.Text = pdv
+        Pozovi(f, "cmdObradi_Click")
+        f.Close()
+    End Sub
+
     ''' <summary>
     ''' A shop's daily report (cash 100, card 50, 100 deposited) and two register invoices of the
     ''' wholesale object (domestic 200 + VAT 40, export 300) go into the KEPU book with VAT on.
@@ -20,10 +28,7 @@ Public Class UpitiKepuTests
         TestDb.Upis(kir, vlngSIFRA_FIRME, 1, Today, "81", 70, 200, 40, 240)
         TestDb.Upis(kir, vlngSIFRA_FIRME, 2, Today, "82", 71, 300, 0, 300)
 
-        Dim f As frmRobKepuO = TestDb.Prikazi(New frmRobKepuO)
-        f.T4.Text = "da"
-        Pozovi(f, "cmdObradi_Click")
-        f.Close()
+        ObradiKepu("da")
 
         Dim t = TestDb.Redovi("SELECT Magacin, BrojDokumenta, Opis, BrojDokumentaI, Razduzenje, Uplata, Konto FROM RobKepuK WHERE Firma = ? ORDER BY Magacin, BrojDokumenta, Opis", vlngSIFRA_FIRME)
         Assert.Equal({"100 1  81 240 0 2040", "100 2 Izvoz 82 300 0 2040", "200 4 Gotovina 17 100 0 1340", "200 4 Kartica 17 50 0 1340", "200 4 Uplata na TR 17 0 100 1340"},
@@ -35,9 +40,7 @@ Public Class UpitiKepuTests
     Public Sub ObradaKepuKnjiziKasuPodDatumomDana()
         TestDb.Prijavi(1)
         TestDb.Upis("INSERT INTO KasaRacun (Firma, Objekat, DatumRacuna, BrojRacuna, BrojStavke, BrojFiskalnogIsecka, Konto, Cena) VALUES (?, ?, ?, 5, 2003, 9, '1340', 100)", vlngSIFRA_FIRME, vlngSIFRA_RAC, Now)
-        Dim f As frmRobKepuO = TestDb.Prikazi(New frmRobKepuO)
-        Pozovi(f, "cmdObradi_Click")
-        f.Close()
+        ObradiKepu()
         Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobKepuK WHERE Firma = ? AND DatumKnjizenja = ? AND Razduzenje = 100", vlngSIFRA_FIRME, Today).Rows.Count)
     End Sub
 
@@ -143,9 +146,7 @@ Public Class UpitiKepuTests
     Public Sub StampaKnjigeKepuBiraObjekatFirme()
         TestDb.Prijavi(1)
         TestDb.Upis("INSERT INTO RobPazarProd (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Vp, BrojFiskIsecka, Gotovina, NazivTabele) VALUES (?, ?, 4, 1, ?, '1340', 60, '17', 100, 'RobPazarProd')", vlngSIFRA_FIRME, vlngSIFRA_RAC, Today)
-        Dim o As frmRobKepuO = TestDb.Prikazi(New frmRobKepuO)
-        Pozovi(o, "cmdObradi_Click")
-        o.Close()
+        ObradiKepu()
         Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobKepuK WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
 
         Dim f As frmRobKepuK = TestDb.Prikazi(New frmRobKepuK)
