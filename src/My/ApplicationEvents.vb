@@ -35,7 +35,7 @@ Namespace My
             Next
         End Sub
 
-        Private Shared Sub ZapamtiAktivnu(ByVal sender As Object, ByVal e As EventArgs)
+        Friend Shared Sub ZapamtiAktivnu(ByVal sender As Object, ByVal e As EventArgs)
             Dim Forma As Form = CType(sender, Form), Ispod As Form = Vracena, Mesto As Integer = Aktivirane.IndexOf(Forma)
             Vracena = Nothing
             ' Right after a window went away, the window manager may give the keyboard to a window
@@ -48,7 +48,7 @@ Namespace My
             Aktivirane.Add(Forma)
         End Sub
 
-        Private Shared Sub AktivirajFormuIspod(ByVal sender As Object, ByVal e As EventArgs)
+        Friend Shared Sub AktivirajFormuIspod(ByVal sender As Object, ByVal e As EventArgs)
             If MonoIsActive Is Nothing OrElse CType(sender, Form).RecreatingHandle Then Exit Sub
             ' The form that was active before this one took over: the one activated last that is still shown.
             Dim Ispod As Form = Nothing
@@ -61,12 +61,13 @@ Namespace My
         End Sub
 
         ''' <summary>
-        ''' Runs the form's Activated now, and asks for the keyboard for it once the dialog is gone.
+        ''' Runs the form's Activated now, and asks for the keyboard for it once the dialog is gone
+        ''' (unless it closed itself in its Activated).
         ''' </summary>
         Private Shared Sub Vrati(ByVal Ispod As Form)
             MonoIsActive.SetValue(Ispod, False, Nothing)
             MonoIsActive.SetValue(Ispod, True, Nothing)
-            Ispod.BeginInvoke(New MethodInvoker(AddressOf Ispod.Activate))
+            If Ispod.IsHandleCreated Then Ispod.BeginInvoke(New MethodInvoker(AddressOf Ispod.Activate))
         End Sub
     End Class
 End Namespace

@@ -70,6 +70,11 @@ Public Class LoginTests
             Assert.Equal(Color.Red, meni.Label3.ForeColor)
         Finally
             RemoveHandler Application.Idle, AddressOf Brarimex.My.MyApplication.PratiForme
+            ' the hook leaves the forms of other tests, so their Activated is not run when these close
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                RemoveHandler f.HandleDestroyed, AddressOf Brarimex.My.MyApplication.AktivirajFormuIspod
+                RemoveHandler f.Activated, AddressOf Brarimex.My.MyApplication.ZapamtiAktivnu
+            Next
             meni.Dispose()
             kartica.Dispose()
         End Try
