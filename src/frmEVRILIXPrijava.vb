@@ -37,7 +37,9 @@ Public Class frmEVRILIXPrijava
 
     Private Sub frmEVRILIXPrijava_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         If XX = 9 Then
-            Me.Close()
+            ' raised while the closing main menu's dialog still holds the login, where Mono drops the
+            ' close and could not end the program: closed from the program's loop, as in Load
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
             Exit Sub
         End If
         NazivForme = Me : PosTex = "T4"

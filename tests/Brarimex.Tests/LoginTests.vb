@@ -50,6 +50,26 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub IzlazIzGlavnogMenijaZatvaraPrijavuAPrijavaJeVraca()
+        Dim f = TestDb.OtvoriPrijavu()
+        TestDb.Taster(f, "T0_KeyDown", f.T0, CStr(TestDb.Godina))
+        TestDb.Taster(f, "T0_KeyDown", f.T1, "admin")
+        TestDb.Taster(f, "T0_KeyDown", f.T2, "admin")
+        TestDb.Taster(f, "T0_KeyDown", f.T3, "1")
+        TestDb.Taster(f, "T0_KeyDown", f.T4, "100")
+        ' the login is activated again when the menu closes: P R I J A V A keeps it for a new login,
+        ' the exit tile closes it, which ends the program
+        TestDb.Kad("frmEVRILIX", Sub(m) TestDb.Pozovi(m, "Label1_Click", CType(m, frmEVRILIX).Label1))
+        TestDb.Pokreni(AddressOf f.cmdOK.PerformClick)
+        Application.DoEvents()
+        Assert.False(f.IsDisposed)
+        TestDb.Kad("frmEVRILIX", Sub(m) TestDb.Pozovi(m, "PB1_Click", CType(m, frmEVRILIX).PB12))
+        TestDb.Pokreni(AddressOf f.cmdOK.PerformClick)
+        Application.DoEvents()
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub ZatvorenDijalogPonovoAktiviraGlavniMeni()
         TestDb.Prijavi()
         AddHandler Application.Idle, AddressOf Brarimex.My.MyApplication.PratiForme
