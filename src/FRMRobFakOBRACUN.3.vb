@@ -26,9 +26,9 @@ Partial Public Class frmRobFakOBRACUN
                         End If
                         ' Runs whether or not the warehouse was found.
                         Najveca(vTabela, Magacin)
-                        ' This renames the current box itself to "T2", so later name-based
-                        ' dispatch on this box sees it as T2.
-                        StojiNaTB.Name = "T2"
+                        ' This points StojiNaTB at the T2 box, so the enter handling below
+                        ' works on the document-number field.
+                        StojiNaTB = T2
                         T1_Enter(StojiNaTB, e)
 
                     Case "T2"        'BRDOK
