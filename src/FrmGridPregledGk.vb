@@ -10,6 +10,7 @@ Public Class frmGridPregledGk
     Dim Dodatak As String
     Dim vstrChar As String
     Dim Prvi As Boolean
+    Dim RedPreEntera As Integer = -1
     
     Private Sub frmGridPregledIzvestaji_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim myTable5 As New DataTable
@@ -50,6 +51,7 @@ Public Class frmGridPregledGk
                 DataGridView1.Enabled = False
 
                 IzabranaSifraKonto = ""
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             DataGridView1.RowHeadersVisible = False
@@ -104,12 +106,19 @@ Public Class frmGridPregledGk
     End Sub
 
 
+    Private Sub DataGridView1_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles DataGridView1.PreviewKeyDown
+        If e.KeyCode = Keys.Enter AndAlso DataGridView1.CurrentCell IsNot Nothing Then
+            RedPreEntera = DataGridView1.CurrentCell.RowIndex
+        End If
+    End Sub
+
     Private Sub DataGridView1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyUp
         If e.KeyCode = Keys.Enter Then
             inde = 0
-            ' By key-up, Enter has already moved the current cell one row down, so the row above
-            ' is the one confirmed.
-            inde = Ee.RowIndex - 1
+            ' The confirmed row is noted before Enter moves the current cell down, which it does
+            ' not do on the last row; without it, the row above the current cell is taken.
+            If RedPreEntera >= 0 Then inde = RedPreEntera Else inde = Ee.RowIndex - 1
+            RedPreEntera = -1
             If inde < 0 Then
                 Exit Sub
             End If
