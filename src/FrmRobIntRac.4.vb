@@ -167,6 +167,7 @@ Partial Public Class frmRobIntRac
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         ' Marks the document as existing, so later lines skip the Najveca step.
@@ -210,9 +211,13 @@ Partial Public Class frmRobIntRac
                 c = c_Stari
                 IzmenaLagera("+")
                 If Ispravno = False Then Me.Close()
+                c = c_Stari1
+                IzmenaLagera("+")
+                If Ispravno = False Then Me.Close()
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
 
             BrojRedova = BrojRedova - 1
