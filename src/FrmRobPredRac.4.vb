@@ -42,7 +42,7 @@ Partial Public Class frmRobPredRac
                 lbKontoA.Text = strIndikator_cit
 
                 T10.Text = Red1("SifKomitenta")
-                strSifra_cit = T9.Text
+                strSifra_cit = T10.Text
                 KomitentCit()
                 lb5.Text = strNaziv_cit
                 'pocinjemo otpremu:
@@ -225,7 +225,7 @@ Partial Public Class frmRobPredRac
 
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Stari = c
 
         End If
@@ -275,8 +275,8 @@ Partial Public Class frmRobPredRac
         myRowTabela1.Item("IndPor") = Val(T19.Text)
         myRowTabela1.Item("Sifarnik") = vlngSifarnik
         myRowTabela1.Item("SifArtikla") = T21.Text
-        myRowTabela1.Item("Kolicina") = CDec(T22.Text)
-        myRowTabela1.Item("Cena") = CDec(T23.Text)
+        myRowTabela1.Item("Kolicina") = CDec(Val(T22.Text))
+        myRowTabela1.Item("Cena") = CDec(Val(T23.Text))
         myRowTabela1.Item("VPVrednost") = BFV
         myRowTabela1.Item("Rabat") = CDec(Val(T24.Text))
         myRowTabela1.Item("Danap") = Val(T25.Text)
@@ -368,9 +368,7 @@ Partial Public Class frmRobPredRac
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
-            MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-            Ispravno = False
-            Me.Close()
+            Exit Sub
 
         End If
         LabelRK.Text = BrojRedova
@@ -407,9 +405,11 @@ Partial Public Class frmRobPredRac
                 c = c_Stari
                 IzmenaLagera("+")
                 If Ispravno = False Then Me.Close()
+                Red1.RejectChanges()
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
 
             End If
 
