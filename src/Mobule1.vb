@@ -958,15 +958,15 @@ Module Mobule1
                 myAdapterC.Update(myTableC)
             Catch ex As Exception
                 ' Only error number 5 sets Greska, which makes IzmenaLagera read the row again and
-                ' retry. Any other error is shown and leaves Greska False, so the loop ends after
-                ' this pass without a write.
+                ' retry. Any other error is shown, sets Ispravno False and leaves Greska False, so
+                ' the loop ends after this pass without a write.
                 If Err.Number = 5 Then
                     Greska = True
                     MessageBox.Show("Neko u istom momentu azurira ovaj artikal kliknite na OK", "Obavestenje", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button3)
                 Else
                     MessageBox.Show(ex.Message, "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error,
                     MessageBoxDefaultButton.Button3)
-
+                    Ispravno = False
                     Exit Sub
                 End If
             Finally
@@ -1499,12 +1499,12 @@ Module Mobule1
     ''' For every row of NazivTabeleP in the current firm, the first three characters of column
     ''' IndexPoljaP are looked up in GkPrekont (with Pkonto '0') and replaced by KontoN. Example:
     ''' "2041" with a mapping from "204" to "301" becomes "3011". If any row changed, all rows of
-    ''' the firm are deleted from NazivTabeleP, and every row, changed or not, is inserted into
-    ''' GKKartica whatever NazivTabeleP is. The delete and the inserts are separate commands with no
+    ''' the firm are deleted from NazivTabeleP, and every row, changed or not, is inserted back into
+    ''' NazivTabeleP. The delete and the inserts are separate commands with no
     ''' transaction, so between them the rows exist only in myTableC. This uses myTableC and
     ''' myTableCm, so rstC and rstCm from CitajCenu or CitajCenuM no longer apply afterwards.
     ''' </summary>
-    Public Sub Preknjizavanje(ByVal IndexPoljaP As Integer, ByVal NazivTabeleP As String, ByVal BrojPromenjenihP As Integer)
+    Public Sub Preknjizavanje(ByVal IndexPoljaP As Integer, ByVal NazivTabeleP As String, ByRef BrojPromenjenihP As Integer)
         Dim strSQLC As String
         Dim a1 As String
         Dim b1, a, XX, YY As Integer
@@ -1536,9 +1536,9 @@ Module Mobule1
                 Razno = mySelectComand.ExecuteNonQuery()
                 For YY = 0 To BrojRedovaWc - 1
                 RedWc = myTableC.Rows(YY)
-                a1 = "INSERT INTO GKKartica VALUES ("
-                ' The INSERT fills all 22 columns by position, so GKKartica and NazivTabeleP must
-                ' have the same column order. Columns 4, 5, 6, 12, 13 and 21 go in as text with
+                a1 = "INSERT INTO " & NazivTabeleP & " VALUES ("
+                ' The INSERT fills all 22 columns by position, in the column order of NazivTabeleP.
+                ' Columns 4, 5, 6, 12, 13 and 21 go in as text with
                 ' quotes doubled, and NULL becomes ''. Columns 7, 11, 14 and 20 go in as dates,
                 ' and NULL becomes a fixed default. All other columns go in as numbers, and NULL
                 ' becomes 0.
@@ -1689,7 +1689,7 @@ Module Mobule1
                 StariFormatDatuma = GetUserLocaleInfo
             End If
         End If
-        Return nStrLen
+        Return GetUserLocaleInfo
     End Function
     ''' <summary>
     ''' Minimizing one form hides every other open form, and restoring it to Normal shows them all
