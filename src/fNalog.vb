@@ -243,6 +243,7 @@ Public Class fNalog
 
             ' The report is shown only after all twelve parameters are set, so the viewer does not
             ' need to prompt for any of them.
+            ZatvoriIzvestaj()
             CrystalReportViewer1.ReportSource = Form1
             Form1.RecordSelectionFormula = ""
             CrystalReportViewer1.DisplayGroupTree = False
@@ -251,7 +252,17 @@ Public Class fNalog
         End If
     End Sub
 
+    Private Sub ZatvoriIzvestaj()
+        Dim izvestaj As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        If izvestaj IsNot Nothing Then
+            CrystalReportViewer1.ReportSource = Nothing
+            izvestaj.Close()
+            izvestaj.Dispose()
+        End If
+    End Sub
+
     Private Sub fNalog_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ZatvoriIzvestaj()
         Close()
         Dispose()
 

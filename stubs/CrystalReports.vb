@@ -261,6 +261,11 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             izvor = dataTable
         End Sub
 
+        ''' <summary>Unloads the report: it lets go of the rows handed to it.</summary>
+        Public Sub Close()
+            izvor = Nothing
+        End Sub
+
         Public Sub SetDataSource(ByVal dataSet As DataSet)
             izvor = dataSet
         End Sub
