@@ -94,6 +94,9 @@ Public Class frmEVRILIX
             Case "Label7"
                 frmIzvestaji.ShowDialog()
 
+            Case "Label8"
+                frmRobFakInos.ShowDialog()
+
             Case "Label9"
                 frmRadnje.ShowDialog()
 
