@@ -1,6 +1,6 @@
 Public Class frmEVRILIXPrijava
     Private Declare Function LoadKeyboardLayout Lib "user32" Alias _
-        "LoadKeyboardLayoutA" (ByVal pwszKLID As String, ByVal flags As Long) _
+        "LoadKeyboardLayoutA" (ByVal pwszKLID As String, ByVal flags As Integer) _
         As Long
     Dim myTable1 As New DataTable
     Dim myTable1c As New DataTable
@@ -337,7 +337,7 @@ Public Class frmEVRILIXPrijava
         Me.Cursor = Cursors.WaitCursor
         Me.T0.Text = Val(Me.T0.Text) + 1
         putDn = strDIR & "\EVRILIX" & Val(T0.Text) & ".mdb"
-        If System.IO.File.Exists(putDn) Then MsgBox("GODINA koju zelite da otvorite VEC POSTOJI !", MsgBoxStyle.Information, "Obavestenje") : Exit Sub
+        If System.IO.File.Exists(putDn) Then Me.T0.Text = Val(Me.T0.Text) - 1 : Me.Cursor = Cursors.Default : MsgBox("GODINA koju zelite da otvorite VEC POSTOJI !", MsgBoxStyle.Information, "Obavestenje") : Exit Sub
         System.IO.File.Copy(putD, putDn)
         cnADONet1.Close() : cnADONet1.Dispose()
         putD = putDn : OtvoriBazu()
@@ -476,6 +476,7 @@ Public Class frmEVRILIXPrijava
         Catch ex As Exception
             DrugiRedEVRILIX2005 = ""
         End Try
+        objReader.Close()
         TSPut.Text = strDIR
         Dim st1 As String = ".mdb"
         Dim st As String = "evrilix20"
@@ -513,7 +514,7 @@ Public Class frmEVRILIXPrijava
             ListBox1.Items.Item(PoslednjiIndeks - i) = ListBox1.Items.Item(i)
             ListBox1.Items.Item(i) = tt
         Next
-        T0.Text = ListBox1.Items.Item(0)
+        If ListBox1.Items.Count > 0 Then T0.Text = ListBox1.Items.Item(0)
 
     End Sub
 
@@ -525,7 +526,7 @@ Public Class frmEVRILIXPrijava
         System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US", True)
         ' Set decimal separator
         My.Application.Culture.NumberFormat.NumberDecimalSeparator = "."
-        System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.CurrencySymbol = "."
+        System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.CurrencyDecimalSeparator = "."
         ' Set US keyboard.
         Dim KL As String = "00000409"
         LoadKeyboardLayout(KL, KLF_ACTIVATE)
