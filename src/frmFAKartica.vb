@@ -1,5 +1,6 @@
 Public Class frmFAKartica
     Dim NovaStrana As Integer
+    Dim mojReport As CrystalDecisions.CrystalReports.Engine.ReportDocument
 
     Private Sub frmFAKartica_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' An empty account field defaults to 2040, the first entry in the account tooltip.
@@ -86,7 +87,9 @@ Public Class frmFAKartica
             vTabelaP = "FaStanje"
             strUslov = "{" & vTabelaP & ".Firma}=" & vlngSIFRA_FIRME
             Dim r4 As New rptFAStanjeKd
-            ' reportG holds the last report shown so FormClosed can dispose it.
+            ' mojReport holds the last report shown so FormClosed can dispose it.
+            If mojReport IsNot Nothing AndAlso mojReport IsNot r4 Then mojReport.Dispose()
+            mojReport = r4
             reportG = r4
             pv1 = New CrystalDecisions.Shared.ParameterValues
             dpv1 = New CrystalDecisions.Shared.ParameterDiscreteValue
@@ -107,6 +110,8 @@ Public Class frmFAKartica
     End Sub
 
     Private Sub Stampa(ByVal report1 As CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        If mojReport IsNot Nothing AndAlso mojReport IsNot report1 Then mojReport.Dispose()
+        mojReport = report1
         reportG = report1
 
         Dim pv1 As CrystalDecisions.Shared.ParameterValues
@@ -139,6 +144,7 @@ Public Class frmFAKartica
 
         Select Case e.KeyCode
             Case Keys.F1
+                IzabranaSifra = ""
                 Select Case ImePolja
                     Case "T2"
                         vintIndexTB = StojiNaTB
@@ -183,7 +189,7 @@ Public Class frmFAKartica
                 FirmaDod = ""
                 strSQL = "SELECT Sifra, Naziv, Mesto FROM MatKomitent"
                 frmGridF2.ShowDialog()
-                If IzabranaSifra <> 0 Then
+                If Val(IzabranaSifra) <> 0 Then
                     T2.Text = CInt(Val(IzabranaSifra))
                     strSifra_cit = StojiNaTB.Text
                     Call KomitentCit()
@@ -200,7 +206,7 @@ Public Class frmFAKartica
     Private Sub frmFAKartica_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         Me.Close()
-        reportG.Dispose()
+        If mojReport IsNot Nothing Then mojReport.Dispose()
         Me.Dispose()
         Call CloseMinForma(Me)
     End Sub
