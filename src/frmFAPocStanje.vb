@@ -27,6 +27,11 @@ Public Class frmFAPocStanje
         Dim i As Integer
 
 
+        If Not System.IO.File.Exists(strDIR & "\EVRILIX" & (Godina - 1) & ".mdb") Then
+            VB.MsgBox("Ne posotoji baza podataka za PRETHODNU godinu !", MsgBoxStyle.Information, "Obavestenje")
+            Exit Sub
+        End If
+
         If BrojRedovaW1 > 0 Then
             If VB.MsgBox("Pocetno stanje je vec jednom preuzeto, ZALITE LI PONOVNO PREUZIMANJE ? ", MsgBoxStyle.YesNo, "UPOZORENJE !") = vbNo Then
                 ' Declining leaves the existing opening balances untouched and shows the error
