@@ -5,6 +5,7 @@ Public Class frmFASintetika
     Private TimTick As Integer
 
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
+        Dim prethodniReport As IDisposable = reportG
         If StanjeK = 1 Then
             vTabelaP = "FaStanje"
             ' Firma is compared as a number, while Konto is a quoted literal. Doubling single
@@ -94,6 +95,7 @@ Public Class frmFASintetika
 
         End If
         CrystalReportViewer1.DisplayGroupTree = False
+        If prethodniReport IsNot Nothing AndAlso prethodniReport IsNot reportG Then prethodniReport.Dispose()
     End Sub
 
     Private Sub cmdSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
