@@ -14,9 +14,9 @@ Public Class frmFaKontoDana
         Dim crParameterValues As New CrystalDecisions.Shared.ParameterValues
         Dim crParameterDiscreteValue As New CrystalDecisions.Shared.ParameterDiscreteValue
 
-        ' The raw text, not Val's result, goes to the Dana parameter, so the report can show a
-        ' number other than the one filtered on.
-        crParameterDiscreteValue.Value = T2.Text.ToString
+        ' Val's result, as text, goes to the Dana parameter, so the report shows the same
+        ' number that is filtered on.
+        crParameterDiscreteValue.Value = Val(T2.Text).ToString
         crParameterValues.Add(crParameterDiscreteValue)
 
         CReport.SetParameterValue("Dana", crParameterValues)
