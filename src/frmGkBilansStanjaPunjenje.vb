@@ -9,6 +9,7 @@ Public Class frmGkBilansStanjaPunjenje
     Dim AOPU As Integer
     Dim Stanje As Decimal
     Dim StatusKonta As Integer
+    Dim DatumPostavljen As Boolean
 
     Private Sub frmGkBilansStanjaPunjenje_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         vintIndexTB = T1
@@ -18,7 +19,7 @@ Public Class frmGkBilansStanjaPunjenje
     Private Sub frmGkBilansStanjaPunjenje_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Dim vlng As Integer
 
-        ' PGp is added when missing. A failure is ignored and the form carries on.
+        ' PGp is added when missing. A failure is shown in the title and processing stays disabled.
         vlng = DuzinaPoljaTabele("GkBilansStanja", "PGp")
 
         If vlng = 0 Then
@@ -27,14 +28,19 @@ Public Class frmGkBilansStanjaPunjenje
                 mySelectComand.CommandText = gSQL
                 mySelectComand.Connection = cnADONet1
                 Razno = mySelectComand.ExecuteNonQuery()
+                cmdObradi.Enabled = True
             Catch ex As Exception
-
+                cmdObradi.Enabled = False
+                Me.Text = ex.Message
             End Try
         End If
 
-        T1.Text = 31
-        T2.Text = 12
-        T3.Text = vlngGODINA
+        If Not DatumPostavljen Then
+            T1.Text = 31
+            T2.Text = 12
+            T3.Text = vlngGODINA
+            DatumPostavljen = True
+        End If
         ' The date is built as month/day/year because the queries place it inside # delimiters.
         DatKal1 = T2.Text & "/" & T1.Text & "/" & T3.Text
 
@@ -160,7 +166,7 @@ Public Class frmGkBilansStanjaPunjenje
                     ZnakMinus = False
                     If Mid(vstrAOPu, 1, 1) = "-" Then
                         ZnakMinus = True
-                        vstrAOPu = Val(Mid(vstrAOPu, 2, 3)).ToString
+                        vstrAOPu = Mid(vstrAOPu, 2, 3)
                     End If
 
                     If vstrAOPu <> "" Then
