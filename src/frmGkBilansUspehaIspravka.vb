@@ -144,7 +144,6 @@ Public Class frmGkBilansUspehaIspravka
         BrojRedova = BrojRedovaW1
         If BrojRedova = 0 Then
             MsgBox("NEMA AOP", MsgBoxStyle.OkOnly, "OBAVESTENJE")
-            vbooZapisPostoji = False
         Else
             Red = RedW1
             Try
