@@ -19,6 +19,9 @@ Public Class frmGkBilansUspehaPunjenje
     End Sub
 
     Private Sub GkBinansUspeha_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+        Static Postavljeno As Boolean
+        If Postavljeno Then Exit Sub
+        Postavljeno = True
         T1.Text = 31
         T2.Text = 12
         T3.Text = vlngGODINA
