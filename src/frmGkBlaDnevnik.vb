@@ -7,17 +7,21 @@ Public Class frmGkBlaDnevnik
     Dim gSQL As String
     Dim PoslednjiDatum As Date
     Dim Saldo As Double
+    Dim Ucitano As Boolean
 
     ''' <summary>
-    ''' Every activation resets T1 to vSifBlag. Its TextChanged handler then reloads the default
-    ''' date, overwriting any date already typed.
+    ''' The first activation sets T1 to vSifBlag. Its TextChanged handler then loads the default
+    ''' date; later activations keep what was typed.
     ''' </summary>
     Private Sub frmGkBlaDnevnik_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         NazivForme = Me
         vTabelaP = "GkBlagajna"
-        T1.Text = vSifBlag
-        T1_Enter(T1, e)
-        MaxDat()
+        If Not Ucitano Then
+            Ucitano = True
+            T1.Text = vSifBlag
+            T1_Enter(T1, e)
+            MaxDat()
+        End If
     End Sub
 
     Private Sub T1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles T1.KeyDown, T2.KeyDown, _
