@@ -3,6 +3,7 @@ Public Class frmGkBlaLista
     Dim myTable10 As New DataTable
     Dim Tip1 As New ToolTip
     Dim vDatum As Date
+    Dim RedEnter As Integer = -1
 
     ''' <summary>
     ''' Activated fires each time the form regains focus, so the list is reloaded on every return to
@@ -37,13 +38,20 @@ Public Class frmGkBlaLista
         IzabranaSifra = SadrzajCelije
     End Sub
 
+    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
+        If e.KeyCode = Keys.Enter AndAlso DataGridView1.CurrentCell IsNot Nothing Then
+            RedEnter = DataGridView1.CurrentCell.RowIndex
+        End If
+    End Sub
+
     Private Sub DataGridView1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyUp
         If e.KeyCode = Keys.Enter Then
             inde = 0
 
-            ' By KeyUp the Enter key has already moved the current cell down a row, so minus one
-            ' targets the row where Enter was pressed.
-            inde = Ee.RowIndex - 1
+            ' By KeyUp the Enter key may have moved the current cell down a row, so the row
+            ' recorded at KeyDown is the row where Enter was pressed.
+            inde = RedEnter
+            RedEnter = -1
             If inde < 0 Then
                 Exit Sub
             End If
