@@ -2,6 +2,7 @@ Public Class frmGkBlaNalog
 
     Private Sub cmdPrikazi_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPrikazi.Click
         Dim opt1 As New rptGkBlaNalog
+        If reportG IsNot Nothing AndAlso reportG Is CrystalReportViewer1.ReportSource Then reportG.Dispose()
         ' Kept in reportG so FormClosed can dispose it.
         reportG = opt1
 
@@ -9,9 +10,9 @@ Public Class frmGkBlaNalog
         opt1.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
 
 
-        ' Narrows the report to one voucher, e.g. desk 3, type 1, number 25. T2 and T3 go in
-        ' unconverted, so they must hold numbers.
-        strUslov = "{GkBlagajna.Firma}=" & vlngSIFRA_FIRME & " and {GkBlagajna.Sifra}= " & Val(T1.Text) & "  and {GkBlagajna.NaplataIsplata}= " & T2.Text & " and {GkBlagajna.BrojDokumenta}= " & T3.Text & ""
+        ' Narrows the report to one voucher, e.g. desk 3, type 1, number 25. T1, T2 and T3 are
+        ' read as numbers.
+        strUslov = "{GkBlagajna.Firma}=" & vlngSIFRA_FIRME & " and {GkBlagajna.Sifra}= " & Val(T1.Text) & "  and {GkBlagajna.NaplataIsplata}= " & Val(T2.Text) & " and {GkBlagajna.BrojDokumenta}= " & Val(T3.Text) & ""
 
 
         opt1.RecordSelectionFormula = strUslov
