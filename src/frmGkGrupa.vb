@@ -76,6 +76,7 @@ Public Class frmGkGrupa
                     Case "T2", "T3", "T4"
                         If vbooZapisPostoji Then
                             BrisiZapis()
+                            If vbooZapisPostoji Then Exit Sub
                             BrisiFormu(0) 'Brise sve i oslobada polja da ce se uneti novi racunopolagac
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
@@ -193,7 +194,7 @@ Public Class frmGkGrupa
 
     End Sub
     Private Sub NajvecaSifra()
-        strSQL = "SELECT MAX(Sifra) AS [NajvecaSifra] FROM MatGrupa WHERE FIRMA = " & vlngSIFRA_FIRME
+        strSQL = "SELECT MAX(Sifra) AS [NajvecaSifra] FROM GkGrupa WHERE FIRMA = " & vlngSIFRA_FIRME
         CitajTabelu(myTable1, strSQL, " ")
         BrojRedova = BrojRedovaW
         Red1 = RedW
@@ -219,7 +220,7 @@ Public Class frmGkGrupa
                 IzabranaSifra = ""
                 strRedosled = "Naziv"
                 FirmaDod = vlngSIFRA_FIRME
-                strSQL = "SELECT Sifra, Naziv, Ind FROM MatGrupa "
+                strSQL = "SELECT Sifra, Naziv, Ind FROM GkGrupa "
                 My.Forms.frmGridF2.ShowDialog()
                 PrikaziZapis(CInt(Val(IzabranaSifra)))
                 ' Re-selects and highlights T1 after the modal dialog returns.
