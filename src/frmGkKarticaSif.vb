@@ -22,6 +22,7 @@ Public Class frmGkKarticaSif
 	
 	Private customersByCityReport As ReportDocument
 	Private rptKonto_st As ReportDocument
+	Private prikazaniReport As ReportDocument
     Private Const PARAMETER_FIELD_NAME As String = "DO"
 	
     Dim myTable1 As New DataTable
@@ -158,6 +159,10 @@ Public Class frmGkKarticaSif
 
         If Not IsDate(DatKal1) Then T3.Focus()
         If Not IsDate(DatKal2) Then T6.Focus()
+        If Not IsDate(DatKal1) Or Not IsDate(DatKal2) Then
+            OslobodiNeprikazane(rptKartica, rptKonto_st, rptGkZakljucniList, rptGkPdv)
+            Exit Sub
+        End If
 
         ' The report parameters take day/month/year, unlike the #...# literals, which take
         ' month/day/year.
@@ -304,6 +309,7 @@ Public Class frmGkKarticaSif
             Loop
             If BrojRedovaW = 0 Then
                 MsgBox("Nema podataka", MsgBoxStyle.OkOnly, "Obavestenje")
+                OslobodiNeprikazane(rptKartica, rptKonto_st, rptGkZakljucniList, rptGkPdv)
                 Exit Sub
             End If
         End If
@@ -377,8 +383,21 @@ Public Class frmGkKarticaSif
 
         CrystalReportViewer1.DisplayGroupTree = False
 
+        OslobodiNeprikazane(rptKartica, rptKonto_st, rptGkZakljucniList, rptGkPdv)
+
         T1.Enabled = True
         T1.Focus()
+    End Sub
+
+    Private Sub OslobodiNeprikazane(ByVal ParamArray reporti() As ReportDocument)
+        For Each r As ReportDocument In reporti
+            If r Is reportG Then
+                If prikazaniReport IsNot Nothing AndAlso prikazaniReport IsNot r Then prikazaniReport.Dispose()
+                prikazaniReport = r
+            Else
+                r.Dispose()
+            End If
+        Next
     End Sub
 
     ''' <summary>
