@@ -102,6 +102,10 @@ Public Class frmGkKnjizenje
 
         ' The journal rows for this company are copied to GKKartica before the delete below.
         ' Reversing the two steps would clear the journal without posting it.
+        ' Both steps run in one transaction, so the delete removes only the rows that were copied.
+        Dim tran As System.Data.Common.DbTransaction = cnADONet1.BeginTransaction(IsolationLevel.Serializable)
+        mySelectComand.Transaction = tran
+        Try
         vstrSQLSel = "INSERT INTO GKKartica " & " SELECT Firma, Vd, Nalog, RB, Konto, Pkonto, Opis, DatumNal, Dug, Pot , SifAnal, DatumDok, BrDok, ProtuStav, DatumVal, SifVal, ValDug, ValPot, Kurs, Indikator, Datum, Korisnik FROM GKNalog WHERE Firma = " & vlngSIFRA_FIRME & " ORDER BY Firma, VD, Nalog, RB"
         mySelectComand.CommandType = CommandType.Text
         mySelectComand.CommandText = vstrSQLSel
@@ -116,6 +120,13 @@ Public Class frmGkKnjizenje
         mySelectComand.CommandText = vstrSQLSel
         mySelectComand.Connection = cnADONet1
         Razno = mySelectComand.ExecuteNonQuery()
+            tran.Commit()
+        Catch
+            tran.Rollback()
+            Throw
+        Finally
+            mySelectComand.Transaction = Nothing
+        End Try
 
 
         ProgressBar1.Value = 87

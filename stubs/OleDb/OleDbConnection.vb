@@ -1,7 +1,7 @@
 ' Stand-in for System.Data.OleDb.OleDbConnection with the Jet 4.0 provider (Mono has no OleDb,
 ' and there is no Jet engine here). It opens the file named by "Data Source=" in the connection
 ' string as a SQLite database through Microsoft.Data.Sqlite; the provider name is not used.
-' Also OleDbException, OleDbError and OleDbErrorCollection.
+' Also OleDbTransaction, OleDbException, OleDbError and OleDbErrorCollection.
 Imports System.Data.Common
 Imports Microsoft.Data.Sqlite
 
@@ -100,8 +100,20 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Protected Overrides Function BeginDbTransaction(ByVal isolationLevel As IsolationLevel) As DbTransaction
-            Throw New NotSupportedException()
+            Return New OleDbTransaction(Me, isolationLevel)
         End Function
+
+        ''' <summary>Runs one statement of SQLite's own, such as BEGIN or COMMIT.</summary>
+        Friend Sub Izvrsi(ByVal sql As String)
+            Using cmd As SqliteCommand = Otvorena().CreateCommand()
+                cmd.CommandText = sql
+                Try
+                    cmd.ExecuteNonQuery()
+                Catch ex As SqliteException
+                    Throw New OleDbException(ex)
+                End Try
+            End Using
+        End Sub
 
         Public Shadows Function CreateCommand() As OleDbCommand
             Return New OleDbCommand("", Me)
@@ -180,6 +192,55 @@ Namespace Global.System.Data.OleDb
             Throw New OleDbException("The Microsoft Jet database engine cannot find the input table or query '" & ime & "'.  Make sure it exists and that its name is spelled correctly.", -1305346757)
         End Function
 
+    End Class
+
+    ''' <summary>
+    ''' A local transaction: BEGIN IMMEDIATE, so no other writer comes between its statements, then
+    ''' COMMIT or ROLLBACK; disposed while open, it rolls back.
+    ''' </summary>
+    Public NotInheritable Class OleDbTransaction
+        Inherits DbTransaction
+
+        Private _veza As OleDbConnection
+        Private ReadOnly _nivo As IsolationLevel
+
+        Friend Sub New(ByVal veza As OleDbConnection, ByVal nivo As IsolationLevel)
+            veza.Izvrsi("BEGIN IMMEDIATE")
+            _veza = veza
+            _nivo = nivo
+        End Sub
+
+        Protected Overrides ReadOnly Property DbConnection As DbConnection
+            Get
+                Return _veza
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property IsolationLevel As IsolationLevel
+            Get
+                Return _nivo
+            End Get
+        End Property
+
+        Public Overrides Sub Commit()
+            Zavrsi("COMMIT")
+        End Sub
+
+        Public Overrides Sub Rollback()
+            Zavrsi("ROLLBACK")
+        End Sub
+
+        Private Sub Zavrsi(ByVal sql As String)
+            If _veza Is Nothing Then Throw New InvalidOperationException("This OleDbTransaction has completed; it is no longer usable.")
+            Dim veza As OleDbConnection = _veza
+            _veza = Nothing
+            veza.Izvrsi(sql)
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso _veza IsNot Nothing Then Rollback()
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     ''' <summary>One error of an OleDbException.</summary>
