@@ -316,6 +316,7 @@ Partial Public Class frmGkKontiranje
         mySelectComand.Connection = cnADONet1
         mySelectComand.CommandText = "DELETE * FROM GkKontiranje"
         mySelectComand.CommandType = CommandType.Text
+        Razno = mySelectComand.ExecuteNonQuery()
 
         ' Exactly one builder runs for an Izbor from 1 to 16. Any other value writes nothing.
         If Izbor = 1 Then RobKalv()
