@@ -8,11 +8,10 @@ Partial Public Class frmGkKontiranje
 
         Dim strSQLN1 As String
         If NijeKontiranDokument Then
-            ' Only an advance row clears the flag, so a skipped non-advance document keeps the
-            ' flag set for later calls.
+            ' Both branches clear the flag, so a skipped document does not affect later calls.
             If AvansnaSw = 0 Then
                 AvansnaStav = ""
-                NijeKontiranDokument = True
+                NijeKontiranDokument = False
             Else
                 AvansnaStav = " avansna stavka "
                 NijeKontiranDokument = False
@@ -172,9 +171,9 @@ Partial Public Class frmGkKontiranje
                     End If
                     BrDokN = Red.Item("BrojDokumenta")
                     BrDokNOrginal = Red.Item("BrojFakture")
-                    ' Cleared on every row, so the flush test on the next document change sees
-                    ' only what the previous row set.
-                    BiloStavki = False
+                    ' Cleared on the first row; after that PrenesiUNalog clears it, so the flush
+                    ' test on the next document change sees every row of the previous document.
+                    If I = 0 Then BiloStavki = False
 
                     ProgressBar1.Value = I
 
@@ -253,8 +252,8 @@ Partial Public Class frmGkKontiranje
                             End If
                             If K = 1 Then
                                 IznosN = Red.Item("IznosPOR0")
-                                ' Svega is reset only when a document is flushed, so it adds up
-                                ' over all rows of one document.
+                                ' Svega is reset when a document is flushed and realigned after a
+                                ' gap is booked, so it adds up over the rows of one document.
                                 Svega = Svega + IznosN
                             End If
                             If K = 2 Then
@@ -301,6 +300,7 @@ Partial Public Class frmGkKontiranje
                                     If Svega <> IznosFakture Then
                                         IznosN = Svega - IznosFakture
                                         NapraviStavku(4)
+                                        Svega = IznosFakture
                                     End If
                                 End If
                             End If
