@@ -108,13 +108,14 @@ Partial Public Class frmGkKontiranje
                 If BrDokN <> Red.Item("BrojDokumenta") Then
                     If BiloStavki = True Then
                         PrenesiUNalog()
+                        BiloStavki = False
                     End If
                 End If
             End If
             BrDokN = Red.Item("BrojDokumenta")
             BrDokNOrginal = Red.Item("BrojDokumenta")
 
-            BiloStavki = False
+            If I = 0 Then BiloStavki = False
 
             ProgressBar1.Value = I
             Svega = 0
@@ -307,13 +308,14 @@ Partial Public Class frmGkKontiranje
                 If BrDokN <> Red.Item("BrojDokumenta") Then
                     If BiloStavki = True Then
                         PrenesiUNalog()
+                        BiloStavki = False
                     End If
                 End If
             End If
             BrDokN = Red.Item("BrojDokumenta")
             BrDokNOrginal = Red.Item("BrojDokumenta")
 
-            BiloStavki = False
+            If I = 0 Then BiloStavki = False
 
             ProgressBar1.Value = I
             Svega = 0
