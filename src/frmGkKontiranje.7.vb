@@ -107,9 +107,11 @@ Partial Public Class frmGkKontiranje
                             End If
                         End If
                     End If
+                    If BrDokN <> Red.Item("BrojDokumenta") Then
+                        BiloStavki = False
+                    End If
                     BrDokN = Red.Item("BrojDokumenta")
                     BrDokNOrginal = Red.Item("BrojDokumenta")
-                    BiloStavki = False
                     ProgressBar1.Value = I
 
                     VPw = Red.Item("Vp")
@@ -336,9 +338,11 @@ Partial Public Class frmGkKontiranje
                             End If
                         End If
                     End If
+                    If BrDokN <> Red.Item("BrojDokumenta") Then
+                        BiloStavki = False
+                    End If
                     BrDokN = Red.Item("BrojDokumenta")
                     BrDokNOrginal = Red.Item("BrojDokumenta")
-                    BiloStavki = False
                     ProgressBar1.Value = I
 
                     VPw = Red.Item("Vp")
