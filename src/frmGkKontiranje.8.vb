@@ -125,6 +125,7 @@ Partial Public Class frmGkKontiranje
                     If BiloStavki = True Then
                         PrenesiUNalog()
                     End If
+                    BiloStavki = False
                 End If
             End If
 
@@ -133,7 +134,7 @@ Partial Public Class frmGkKontiranje
             BrDokNOrginal = Red.Item("BrojDokumenta")
 
 
-            BiloStavki = False
+            If I = 0 Then BiloStavki = False
 
 
             Me.ProgressBar1.Value = I
@@ -360,6 +361,7 @@ Partial Public Class frmGkKontiranje
                     If BiloStavki = True Then
                         PrenesiUNalog()
                     End If
+                    BiloStavki = False
                 End If
             End If
 
@@ -368,7 +370,7 @@ Partial Public Class frmGkKontiranje
             ' Here the original number comes from BrojFakture, not BrojDokumenta.
             BrDokNOrginal = Red.Item("BrojFakture")
 
-            BiloStavki = False
+            If I = 0 Then BiloStavki = False
 
 
             Me.ProgressBar1.Value = I
