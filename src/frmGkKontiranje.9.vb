@@ -98,9 +98,9 @@ Partial Public Class frmGkKontiranje
                     If BiloStavki Then PrenesiUNalog()
                 End If
             End If
+            If I = 0 OrElse BrDokN <> Red.Item("BrojDokumenta") Then BiloStavki = False
             BrDokN = Red.Item("BrojDokumenta")
             BrDokNOrginal = Red.Item("BrojFakture")
-            BiloStavki = False
             ProgressBar1.Value = I
             VPw = Red.Item("Vp")
             ' Rows are sorted by document, advance flag and account, so the account data is read
