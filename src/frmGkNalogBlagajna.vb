@@ -128,8 +128,8 @@ Public Class frmGkNalogBlagajna
                     Case "T7"
                         If Len(StojiNaTB.Text) <> 0 Then Skok(StojiNaTB)
                     Case "T8"
-                        ' An amount of zero or less skips the balance check and goes on to the
-                        ' next field.
+                        ' An amount of zero or less is refused and focus stays on the field.
+                        If Val(StojiNaTB.Text) <= 0 Then Exit Sub
                         If Val(StojiNaTB.Text) > 0 Then
                             Izgled(StojiNaTB.Name, 2)
                             Duguje = 0
