@@ -4,12 +4,13 @@ Public Class frmGkRazUCeni
     '  UZ POMOC OVE FORME KONTIRAJU SE 4 KONTA ( NA OSNOVU STANJA - - VIDI PONUDA - )
 
     Dim DatKal1 As String
-    Dim Dug As Single, Pot As Single
+    Dim Dug As Double, Pot As Double
     Dim KontoW As String, KontoP As String
     Dim myTable1 As New DataTable
     Dim Red1 As DataRow
     Dim gSQL As String
-    Dim Razlika As Single
+    Dim Razlika As Double
+    Private UpisOk As Boolean
 
     Private PrviPut As Boolean
 
@@ -240,7 +241,7 @@ Public Class frmGkRazUCeni
         Proc = Val(LPR.Text) * 100 / (Val(LDZ.Text) - Val(LPP.Text))
         ' Margin amount is (cost debit + margin debit) times the percentage, less the margin debit
         ' already booked. Example: LDT 500, LDR 50, Proc 20 gives 550*0.2 - 50 = 60. The value is
-        ' rounded to two decimals through Format before being stored in a Single.
+        ' rounded to two decimals through Format before being stored in a Double.
         Razlika = Format(((Val(LDT.Text) + Val(LDR.Text)) * Proc / 100) - (Val(LDR.Text) - 0), "0.00")
         LProc.Text = Proc : LRaz.Text = Razlika
         If Razlika = 0 Then
@@ -264,12 +265,14 @@ Public Class frmGkRazUCeni
         ' call. The first line debits the margin account.
         KontoW = T8.Text : KontoP = T9.Text
         Upisi()
+        If Not UpisOk Then Exit Sub
 
         ' The second line puts the same amount into Dug with the sign reversed on the cost
         ' account, so the two lines sum to zero.
         Razlika = -Razlika
         KontoW = T10.Text : KontoP = T11.Text
         Upisi()
+        If Not UpisOk Then Exit Sub
 
         MsgBox("ZAVRSEN OBRACUN", MsgBoxStyle.OkOnly, " DOBRO JE") : Button4.Focus()
     End Sub
@@ -279,6 +282,7 @@ Public Class frmGkRazUCeni
     ''' cmdKontiraj. Any error shows a message and closes the form.
     ''' </summary>
     Private Sub Upisi()
+        UpisOk = False
         Red1 = myTable1.NewRow
         Try
             With Red1
@@ -310,6 +314,7 @@ Public Class frmGkRazUCeni
             End With
             myTable1.Rows.Add(Red1)
             myAdapter1.Update(myTable1)
+            UpisOk = True
 
         Catch EX As Exception
             vIspravkaGrid = False
