@@ -155,6 +155,7 @@ Partial Public Class frmGkSablon
             If vbooZapisPostoji = False Then
 
                 myTable1.Rows.Add(Red1)
+                vbooZapisPostoji = True
 
             End If
             ' Update writes every changed row of myTable1, not only Red1.
@@ -320,10 +321,10 @@ Partial Public Class frmGkSablon
 
         strUslov = "{GkSablon.Vp} > 0"
 
-        ' Both values pass through Val, so T1 = "5" and T2 = "0120" give {GkSablon.Vp}=5 AND
-        ' {GkSablon.Konto}= '120'.
+        ' Vp passes through Val and Konto is taken as entered, so T1 = "5" and T2 = "0120" give
+        ' {GkSablon.Vp}=5 AND {GkSablon.Konto}= '0120'.
         If Val(T1.Text) <> 0 Then
-            strUslov = "{GkSablon.Vp}=" & Val(T1.Text) & " AND " & "{GkSablon.Konto}= '" & Val(T2.Text) & "' "
+            strUslov = "{GkSablon.Vp}=" & Val(T1.Text) & " AND " & "{GkSablon.Konto}= '" & T2.Text & "' "
 
         End If
 
