@@ -11,6 +11,7 @@ Partial Public Class frmGkStampaDnevnika
 
         ' Builds a new report on each click. putD is used as both server and database, and False
         ' turns off integrated security.
+        If reportG IsNot Nothing Then reportG.Dispose()
         reportG = New rptGkNalogDnev
 
         With reportG
