@@ -31,6 +31,7 @@ Public Class frmGkVeze
                         T4.Enabled = False : T1.Enabled = True : T1.Focus()
                         UpisiZapis()
                         BrisiFormu(0)
+                        vbooZapisPostoji = False
                     Case Else
                         Skok(StojiNaTB)
                 End Select
