@@ -231,5 +231,7 @@ Public Class frmGkVezeO
 
         frmStampa.CrystalReportViewer1.ReportSource = rpt
         frmStampa.ShowDialog()
+        rpt.Close()
+        rpt.Dispose()
     End Sub
 End Class
