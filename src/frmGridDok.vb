@@ -10,6 +10,7 @@ Public Class frmGridDok
     Dim Tip1 As New ToolTip
     Dim NazForme As String
     Dim strSql As String
+    Dim RedEnter As Integer = -1
     Private Sub frmGridDok_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form closes when the table name occurs anywhere within the rights string Pravo,
         ' because InStr returns a nonzero position for any match.
@@ -246,6 +247,9 @@ Public Class frmGridDok
 
 
     End Sub
+    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
+        If e.KeyCode = Keys.Enter AndAlso DataGridView1.CurrentCell IsNot Nothing Then RedEnter = DataGridView1.CurrentCell.RowIndex
+    End Sub
     Private Sub DataGridView1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyUp
 
 
@@ -253,10 +257,10 @@ Public Class frmGridDok
 
 
             inde = 0
-            ' On Enter the grid has already moved to the next row, and CellEnter has already
-            ' stored that row in Ee, so one is subtracted to get the row the user pressed Enter
-            ' on.
-            inde = Ee.RowIndex - 1
+            ' On Enter the grid may already have moved to the next row, so the row stored in
+            ' KeyDown, before the move, is the row the user pressed Enter on.
+            inde = RedEnter
+            RedEnter = -1
 
 
             If inde < 0 Then Exit Sub
@@ -371,8 +375,9 @@ Public Class frmGridDok
         End If
         If NazivFormeGrid.Name = "frmKompenzacija" Then
             vIspravkaGrid = True
-            ' Reads the row held in inde, which was set by the last click, Enter or open. No
-            ' current-row check is made here.
+            ' Reads the grid's current row, so the printed document is the one shown as selected.
+            If Me.DataGridView1.CurrentRow Is Nothing Then Exit Sub
+            inde = Me.DataGridView1.CurrentRow.Index
             vBrojDokumenta = Me.DataGridView1.Rows(inde).Cells(0).Value
             My.Forms.frmKompenzacijaStampa.ShowDialog()
         End If
