@@ -9,6 +9,7 @@ Public Class frmGridPregledIzvestaji
     Dim Dodatak As String
     Dim vstrChar As String
     Dim Prvi As Boolean
+    Dim RedKonto As Integer
 
 
     Private Sub frmGridPregledIzvestaji_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -72,6 +73,10 @@ Public Class frmGridPregledIzvestaji
             cmdKartica.Enabled = True
             cmdStanje.Enabled = True
             cmdDospece.Enabled = True
+        Else
+            cmdKartica.Enabled = False
+            cmdStanje.Enabled = False
+            cmdDospece.Enabled = False
         End If
         Me.DataGridView2.RowHeadersVisible = False
         Me.DataGridView2.AllowUserToAddRows = False
@@ -93,7 +98,7 @@ Public Class frmGridPregledIzvestaji
         Me.DataGridView2.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomRight
         Me.DataGridView2.Columns(5).DefaultCellStyle.Format = "#,##0.00"
         Me.DataGridView2.Columns(6).DefaultCellStyle.Format = "dd/MM/yyyy"
-        If BrojRedova > 0 Then
+        If BrojRedova1 > 0 Then
             Me.DataGridView2.Enabled = True
         Else
             Me.DataGridView2.Enabled = False
@@ -115,16 +120,21 @@ Public Class frmGridPregledIzvestaji
         ' ************************       
         SadrzajCelije = Me.DataGridView1.Rows(inde).Cells(0).Value
         IzabranaSifraKonto = SadrzajCelije
+        IzabranaSifraIzvestaj = ""
         GridIzvestaj()
 
+    End Sub
+    Private Sub DataGridView1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            RedKonto = Me.DataGridView1.CurrentCellAddress.Y
+        End If
     End Sub
     Private Sub DataGridView1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyUp
         If e.KeyCode = Keys.Enter Then
             inde = 0
-            ' Pressing Enter moves the current cell one row down before KeyUp fires, and CellEnter
-            ' has already stored that new row in Ee, so 1 is subtracted to get the row where Enter
-            ' was pressed.
-            inde = Ee.RowIndex - 1
+            ' Pressing Enter may move the current cell one row down before KeyUp fires, so the row
+            ' where Enter was pressed is the one stored in KeyDown.
+            inde = RedKonto
             If inde < 0 Then
                 Exit Sub
             End If
@@ -132,6 +142,7 @@ Public Class frmGridPregledIzvestaji
 
             SadrzajCelije = Me.DataGridView1.Rows(inde).Cells(0).Value
             IzabranaSifraKonto = SadrzajCelije
+            IzabranaSifraIzvestaj = ""
             GridIzvestaj()
         End If
     End Sub
@@ -140,7 +151,7 @@ Public Class frmGridPregledIzvestaji
     End Sub
 
     Private Sub DataGridView2_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles DataGridView2.KeyUp
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso IzabranaSifraIzvestaj = "" Then
             inde = 0
             inde = Ee.RowIndex
 
@@ -213,14 +224,14 @@ Public Class frmGridPregledIzvestaji
 
 
     ''' <summary>
-    ''' Fills the partner code from the row last entered when none was picked since activation. Any
-    ''' exception leaves it empty.
+    ''' Fills the partner code from the partner grid's current row when none was picked since
+    ''' activation or since the account changed. Any exception leaves it empty.
     ''' </summary>
     Private Sub UzmiPrvi()
         Try
             If IzabranaSifraIzvestaj = "" Then
                 inde = 0
-                inde = Ee.RowIndex
+                inde = Me.DataGridView2.CurrentCellAddress.Y
 
                 If inde < 0 Then
 
