@@ -13,6 +13,7 @@ Public Class frmGridPregledRobnoMat
     Dim Dodatak As String
     Private vstrChar As String
     Dim Prvi As Boolean
+    Private RedPreEntera As Integer = -1
 
 
     Private Sub frmGridPregledRobnoMat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -160,12 +161,23 @@ Public Class frmGridPregledRobnoMat
     End Sub
 
 
+    Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            RedPreEntera = DataGridView1.CurrentCellAddress.Y
+        End If
+    End Sub
+
     Private Sub DataGridView1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyUp
         If e.KeyCode = Keys.Enter Then
             inde = 0
-            ' Enter moves the grid to the next row before KeyUp, so Ee already points one row
-            ' below the row where Enter was pressed.
-            inde = Ee.RowIndex - 1
+            ' The row where Enter was pressed is taken in KeyDown, before the grid moves. When
+            ' KeyDown did not reach the grid, Ee already points one row below that row.
+            If RedPreEntera >= 0 Then
+                inde = RedPreEntera
+            Else
+                inde = Ee.RowIndex - 1
+            End If
+            RedPreEntera = -1
             If inde < 0 Then
                 Exit Sub
             End If
