@@ -72,6 +72,8 @@ Public Class frmIzmenaBaze
                     While myReader2.Read
                         Razno = CInt(myReader2("BROJ"))
                     End While
+                    myReader2.Close()
+                    myCommand2.Dispose()
                     ' Other handlers parse this exact " Redova=" format back into the table name.
                     ComboBox1.Items.Add(prev(2) & " Redova=" & Razno)
                 End If
@@ -182,7 +184,11 @@ Public Class frmIzmenaBaze
         ' Reset clears the columns left from the previous table.
         MyTable100.Reset()
         Call CitajTabelu(MyTable100, strSQL, " ")
-        If BrojRedovaW < 1 Then Exit Sub
+        If BrojRedovaW < 1 Then
+            myReader.Close()
+            myCommand.Dispose()
+            Exit Sub
+        End If
         g = MyTable100.Columns.Count
         i = 0
         For r = 0 To BrojRedovaW - 1
