@@ -84,7 +84,8 @@ Public Class frmKompenzacijaStampa
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
 
         Dim R As New rptKompenzacija
-        ' Kept in reportG so FormClosed can dispose the report.
+        ' Kept in reportG so FormClosed can dispose the report; the previous one shown here is disposed first.
+        If reportG IsNot Nothing AndAlso CrystalReportViewer1.ReportSource Is reportG Then reportG.Dispose()
         reportG = R
 
         R.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
