@@ -61,6 +61,7 @@ Public Class frmKurs
                         Skok(StojiNaTB)
                     Case "T8"
                         If StojiNaTB.Text = "" Then StojiNaTB.Focus() : Exit Sub
+                        If Not (IsNumeric(T6.Text) And IsNumeric(T7.Text) And IsNumeric(T8.Text)) Then StojiNaTB.Focus() : Exit Sub
                         ' T8 is disabled and T1 re-enabled before saving, so the next entry starts
                         ' from the day field.
                         T8.Enabled = False : T1.Enabled = True : T1.Focus()
@@ -98,8 +99,11 @@ Public Class frmKurs
                 Select Case ImePolja
                     Case "T2", "T3", "T4", "T5"
                         If vbooZapisPostoji Then
-                            BrisiZapis() : BrisiFormu(0) : lblNaziv.Text = "" : lblVaziZa.Text = ""
-                            StojiNaTB.Enabled = False : T1.Enabled = True : T1.Focus()
+                            BrisiZapis()
+                            If Not vbooZapisPostoji Then
+                                BrisiFormu(0) : lblNaziv.Text = "" : lblVaziZa.Text = ""
+                                StojiNaTB.Enabled = False : T1.Enabled = True : T1.Focus()
+                            End If
                         Else
                             MsgBox("Kurs ne postoji!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Brisanje kursa")
                         End If
@@ -149,7 +153,7 @@ Public Class frmKurs
         With Red1
             .Item("Kb") = Val(T5.Text)
             ' CDec follows the current culture's decimal separator and throws on text that is not
-            ' a number. Entry only checked for non-empty.
+            ' a number. Entry checks all three with IsNumeric before saving.
             .Item("Kurs") = CDec(T6.Text)
             .Item("KursN") = CDec(T7.Text)
             .Item("KursP") = CDec(T8.Text)
@@ -158,6 +162,7 @@ Public Class frmKurs
         ' NajvecaSifra reuses myTable1 for its MAX query, so it must run only after Update has
         ' sent this row.
         myAdapter.Update(myTable1) : NajvecaSifra()
+        vbooZapisPostoji = False
     End Sub
     Private Sub BrisiZapis()
         Dim ODG As Int16
