@@ -7,6 +7,7 @@ Public Class frmMagKartica
     Dim DatKal1 As String
     Dim DatKal2 As String
     Dim gSQL As String
+    Dim PoljaPopunjena As Boolean
     Private Sub frmMagKartica_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' Leave keeps vintIndexTB updated, so on reactivation focus returns to the last field
         ' left.
@@ -14,6 +15,8 @@ Public Class frmMagKartica
     End Sub
     Private Sub frmMagKartica_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         NazivForme = Me
+        If Not PoljaPopunjena Then
+        PoljaPopunjena = True
         T0.Text = vlngSIFRA_RAC
         T1.Text = Konto
         T2.Text = 1
@@ -29,6 +32,7 @@ Public Class frmMagKartica
         ' would blank T9 again.
         T8.Text = ""
         T9.Text = "ZZZZZ"
+        End If
         vintIndexTB.Focus()
         T1_Enter(StojiNaTB, eventArgs)
     End Sub
@@ -217,7 +221,9 @@ Public Class frmMagKartica
 
         reportT.RecordSelectionFormula = strUslov
         CrystalReportViewer1.DisplayGroupTree = False
+        Dim staraT As Object = CrystalReportViewer1.ReportSource
         CrystalReportViewer1.ReportSource = reportT
+        If TypeOf staraT Is rptMagKartica Then CType(staraT, rptMagKartica).Dispose()
 
 
     End Sub
