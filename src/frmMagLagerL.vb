@@ -37,6 +37,7 @@ Public Class frmMagLagerL
         reportZ.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
 
         ' FormClosed disposes reportG, so it must hold the report last shown.
+        If reportG IsNot Nothing Then reportG.Dispose()
         reportG = reportZ
         ' Quotes are doubled so typed text stays inside the Crystal string literal.
         strUslov = "{MagCene.Firma}=" & vlngSIFRA_FIRME & " and {MagCene.Magacin}=" & vlngSIFRA_RAC _
