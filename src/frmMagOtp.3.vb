@@ -3,7 +3,7 @@ Partial Public Class frmMagOtp
 
     ''' <summary>
     ''' Shared Enter/Escape/navigation handler for every text box; the sender's Name picks the
-    ''' branch, so renaming a control changes which branch runs.
+    ''' branch.
     ''' </summary>
     Private Sub T1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles _
     T15.KeyDown, T2.KeyDown, T1.KeyDown, T3.KeyDown, T4.KeyDown, T5.KeyDown, T6.KeyDown, T7.KeyDown, T8.KeyDown, T9.KeyDown, T10.KeyDown, T11.KeyDown, T12.KeyDown, T13.KeyDown, T14.KeyDown,  T16.KeyDown, T17.KeyDown, T18.KeyDown, T19.KeyDown, T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown,T24.KeyDown, T25.KeyDown, T0.KeyDown
@@ -27,7 +27,6 @@ Partial Public Class frmMagOtp
                             StojiNaTB.Focus()
                         End If
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
                         T1_Enter(StojiNaTB, e)
                     Case Is = "T2"
                         If Not IsNumeric(Val(T2.Text)) Then Exit Sub
