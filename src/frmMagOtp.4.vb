@@ -223,6 +223,7 @@ Partial Public Class frmMagOtp
         IzmenaLageraM("+")
         If Not Ispravno Then
             Me.Close()
+            Exit Sub
         End If
         c_Novi = c
 
@@ -350,6 +351,7 @@ Partial Public Class frmMagOtp
 
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
 
         ' When the last line is gone, the form returns to entering a new document and the commands
@@ -585,13 +587,13 @@ Partial Public Class frmMagOtp
             Red1 = myTable1.Rows(q)
             PaziMag = Red1("Magacin")
             KojiMag = 0
-            PaziKonto = KontoStari
+            PaziKonto = Red1("Konto")
             NapuniCenu()
             IzmenaLageraM("-")
             If Not Ispravno Then
                 Me.Close()
             End If
-            c = c_Stari
+            c_Stari = c
 
             With Red1
 
@@ -599,12 +601,12 @@ Partial Public Class frmMagOtp
                 ' DateValue parses it.
                 DatKal1 = T5.Text & "/" & T4.Text & "/" & T6.Text
                 .Item("DatDokumenta") = DateValue(DatKal1)
-                .Item("BrojDokDrugi") = Val(T3.Text)
+                .Item("BrojDokDrugi") = T3.Text & " "
                 .Item("Vd") = Val(T8.Text)
                 .Item("Nalog") = Val(T9.Text)
                 .Item("Vp") = Val(T7.Text)
                 .Item("SifKomitenta") = Val(T10.Text)
-                .Item("BrojOtpremnice") = Val(T11.Text)
+                .Item("BrojOtpremnice") = T11.Text & ""
                 DatKal2 = T13.Text & "/" & T12.Text & "/" & T14.Text
                 .Item("DatumOtpremnice") = DateValue(DatKal2)
                 .Item("SifraOtpreme") = Val(T15.Text)
@@ -617,13 +619,13 @@ Partial Public Class frmMagOtp
 
             PaziMag = Red1("Magacin")
             KojiMag = 0
-            PaziKonto = KontoStari
+            PaziKonto = Red1("Konto")
             NapuniCenu()
             IzmenaLageraM("+")
             If Not Ispravno Then
                 Me.Close()
             End If
-            c = c_Novi
+            c_Novi = c
             Gre = 0
 
             Do
