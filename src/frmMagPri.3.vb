@@ -5,8 +5,7 @@ Partial Public Class frmMagPri
 
 
     ''' <summary>
-    ''' One handler serves every text box and dispatches on the control's Name, so renaming a box
-    ''' silently drops its Enter and Escape rules.
+    ''' One handler serves every text box and dispatches on the control's Name.
     ''' </summary>
     Private Sub T1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles T1.KeyDown, T2.KeyDown, T3.KeyDown, T4.KeyDown, T5.KeyDown, T6.KeyDown, T7.KeyDown, T8.KeyDown, T9.KeyDown, T10.KeyDown, T11.KeyDown, T12.KeyDown, T13.KeyDown, T14.KeyDown, T15.KeyDown, T16.KeyDown, T23.KeyDown, T22.KeyDown, T24.KeyDown, T25.KeyDown, T26.KeyDown, T27.KeyDown
 
@@ -33,7 +32,6 @@ Partial Public Class frmMagPri
                         End If
                         ' Najveca runs even when the warehouse lookup fails.
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
                         T1_Enter(StojiNaTB, e)
                         Exit Sub
                     Case "T2"
