@@ -566,7 +566,7 @@ Partial Public Class frmMagPri
             If Ispravno = False Then
                 Me.Close()
             End If
-            c = c_Stari
+            c_Stari = c
             '///////////////////////////////////
             With Red1
                 ' DatKal1 is rebuilt from the boxes in the order month/day/year before DateValue
@@ -597,7 +597,7 @@ Partial Public Class frmMagPri
             If Ispravno = False Then
                 Me.Close()
             End If
-            c = c_Novi
+            c_Novi = c
             '///////////////////////////////////
             Gre = 0
             Do
