@@ -4,6 +4,7 @@ Public Class frmMagStanjeSif
 
     Private Sub cmdPrikazi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
 
+        Dim stari As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
         Dim rpt As New rptMagStanje
         reportG = rpt
         CType(rpt, CrystalDecisions.CrystalReports.Engine.ReportDocument).DataSourceConnections.Item(0).SetConnection(putD, putD, False)
@@ -23,6 +24,7 @@ Public Class frmMagStanjeSif
 
         CrystalReportViewer1.DisplayGroupTree = False
         CrystalReportViewer1.ReportSource = rpt
+        If stari IsNot Nothing Then stari.Dispose()
 
     End Sub
 
@@ -31,10 +33,10 @@ Public Class frmMagStanjeSif
     End Sub
 
     ''' <summary>
-    ''' Activated fires each time the form regains focus, so typed T1/T2 values are replaced by the
-    ''' globals.
+    ''' Shown fires once when the form first appears, so T1/T2 start from the globals and typed
+    ''' values are kept afterwards.
     ''' </summary>
-    Private Sub frmMagStanjeSif_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmMagStanjeSif_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         T1.Text = vlngSIFRA_RAC
         T2.Text = Konto
         cmdPrikazi.Focus()
