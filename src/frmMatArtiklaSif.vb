@@ -2,6 +2,7 @@ Public Class frmMatArtiklaSif
     Dim myTable1 As New DataTable
     Dim red1 As DataRow
     Dim BrojRedova As Integer
+    Dim prikazaniIzvjestaj As rptArtikli
     Private Sub frmMatArtiklaSif_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Setuj Minimalnu i maximalnu sifru
         strSQL = "SELECT MIN(Sifra) AS [NajmanjaSifra], MAX(Sifra) AS [NajvecaSifra] FROM MatArtikla"
@@ -44,6 +45,8 @@ Public Class frmMatArtiklaSif
 
         CrystalReportViewer1.DisplayGroupTree = False
         CrystalReportViewer1.ReportSource = myRep
+        If prikazaniIzvjestaj IsNot Nothing Then prikazaniIzvjestaj.Dispose()
+        prikazaniIzvjestaj = myRep
 
     End Sub
 
