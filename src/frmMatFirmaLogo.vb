@@ -90,7 +90,8 @@ Public Class frmMatFirmaLogo
             Dim logodat As Byte()
             Dim selectLogo As Boolean = False
             If Logo.ShowDialog = Windows.Forms.DialogResult.OK Then
-                PB.Image = System.Drawing.Image.FromFile(Logo.FileName)
+                Dim slikaIzFajla As System.Drawing.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(Logo.FileName)))
+                PB.Image = slikaIzFajla
                 PB.SizeMode = PictureBoxSizeMode.Zoom
 
                 Dim memstream As New System.IO.MemoryStream
@@ -100,12 +101,13 @@ Public Class frmMatFirmaLogo
                 logodat = memstream.GetBuffer()
                 memstream.Close()
                 If logodat.Length <> 0 Then
-                    If MsgBox("Zelite li da upisete logo? Yes=DA,No=NE,Cancel=Brisi logo", MsgBoxStyle.YesNoCancel, "IZBOR LOGA") = MsgBoxResult.Yes Then
+                    Dim odgovor As MsgBoxResult = MsgBox("Zelite li da upisete logo? Yes=DA,No=NE,Cancel=Brisi logo", MsgBoxStyle.YesNoCancel, "IZBOR LOGA")
+                    If odgovor = MsgBoxResult.Yes Then
                         ' Slot number comes from the control name: Mid("PictureBox3", 11, 1) is
                         ' "3", and "3" + 1 gives 4, so PictureBox1..4 map to columns Logo2..Logo5.
                         Red1("Logo" & Val(Mid(PB.Name, 11, 1) + 1)) = logodat
                         myAdapter.Update(myTable1)
-                    ElseIf True Then
+                    ElseIf odgovor = MsgBoxResult.Cancel Then
                         Red1("Logo" & Val(Mid(PB.Name, 11, 1) + 1)) = Nothing
                         myAdapter.Update(myTable1)
                     End If
@@ -117,12 +119,16 @@ Public Class frmMatFirmaLogo
                         PB.Image = Nothing
 
                     End If
+                    slikaIzFajla.Dispose()
                 End If
             End If
 
 
-        Catch
-            MsgBox("NE VALJA  logo?", MsgBoxStyle.YesNo, "IZBOR LOGA")
+        Catch ex As Exception
+            If Red1 IsNot Nothing AndAlso Red1.RowState = DataRowState.Modified Then
+                Red1.RejectChanges()
+            End If
+            MessageBox.Show(ex.Message, "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         Finally
 
