@@ -83,6 +83,7 @@ Public Class frmMatGrupa
 
                 If vbooZapisPostoji Then
                     BrisiZapis()
+                    If vbooZapisPostoji Then Exit Select
                     BrisiFormu(0)
                     StojiNaTB.Enabled = False
                     T1.Enabled = True
