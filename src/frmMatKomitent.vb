@@ -35,6 +35,7 @@ Public Class frmMatKomitent
             vstrSQLSel = "ALTER TABLE MatKomitent ALTER COLUMN Adresa TEXT(100)"
             mySelectComand.CommandText = vstrSQLSel
             mySelectComand.Connection = cnADONet1
+            Razno = mySelectComand.ExecuteNonQuery()
             'UPDATE VELICINE POLJA U CENOVNIMA I ROBI
             vstrSQLSel = "ALTER TABLE RobPDVi ALTER COLUMN Naziv TEXT(255)"
             mySelectComand.CommandText = vstrSQLSel
@@ -183,11 +184,13 @@ Public Class frmMatKomitent
                         If vbooZapisPostoji = True Then
                             'Brisanje Zapisa !!!
                             BrisiZapis()
-                            BrisiFormu(0)
-                            lbl4.Text = ""
-                            StojiNaTB.Enabled = False
-                            T1.Enabled = True
-                            T1.Focus()
+                            If vbooZapisPostoji = False Then
+                                BrisiFormu(0)
+                                lbl4.Text = ""
+                                StojiNaTB.Enabled = False
+                                T1.Enabled = True
+                                T1.Focus()
+                            End If
                         Else
                             MsgBox("KOMITENT ne postoji!", MsgBoxStyle.Information, "Brisanje komitenta")
                         End If
