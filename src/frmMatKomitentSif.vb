@@ -4,6 +4,8 @@ Public Class frmMatKomitentSif
     Dim red1 As DataRow
     Private Sub frmMatKomitentSif_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         CloseMinForma(Me)
+        Dim prikazani As IDisposable = TryCast(CrystalReportViewer1.ReportSource, IDisposable)
+        If prikazani IsNot Nothing Then prikazani.Dispose()
         Dispose()
     End Sub
     Private Sub frmMatKomitentSif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -27,6 +29,7 @@ Public Class frmMatKomitentSif
     End Sub
     Private Sub cmdPrikazi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
         Dim cryRpt As New rptKomit1
+        Dim prethodni As IDisposable = TryCast(CrystalReportViewer1.ReportSource, IDisposable)
 
         Dim cryRpt1 As New rptKomit2
         cryRpt.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
@@ -41,11 +44,14 @@ Public Class frmMatKomitentSif
         If Option1.Checked = True Then
             cryRpt1.RecordSelectionFormula = strUslov
             CrystalReportViewer1.ReportSource = cryRpt1
+            cryRpt.Dispose()
 
         Else
             cryRpt.RecordSelectionFormula = strUslov
             CrystalReportViewer1.ReportSource = cryRpt
+            cryRpt1.Dispose()
         End If
+        If prethodni IsNot Nothing Then prethodni.Dispose()
 
         CrystalReportViewer1.DisplayGroupTree = False
 
