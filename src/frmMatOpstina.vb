@@ -162,12 +162,12 @@ Public Class frmMatOpstina
             Try
                 'Code for pulling info from database to form
                 T1.Text = CStr(Red1("Sifra"))
-                T2.Text = CStr(Red1("Naziv"))
-                T3.Text = CStr(Red1("Ptt"))
-                T4.Text = CStr(Red1("DrugaSifra"))
-                T5.Text = CStr(Red1("TrecaSifra"))
-                T6.Text = CStr(Red1("Indikator"))
-                T7.Text = CStr(Red1("Opis"))
+                T2.Text = Red1("Naziv").ToString()
+                T3.Text = Red1("Ptt").ToString()
+                T4.Text = Red1("DrugaSifra").ToString()
+                T5.Text = Red1("TrecaSifra").ToString()
+                T6.Text = Red1("Indikator").ToString()
+                T7.Text = Red1("Opis").ToString()
 
             Catch ex As Exception
                 vIspravkaGrid = False
@@ -176,6 +176,7 @@ Public Class frmMatOpstina
                                 MessageBoxDefaultButton.Button3)
                 'Izlaz iz Interfejsa
                 Call Me.Close()
+                Exit Sub
             Finally
             End Try
         End If
