@@ -127,8 +127,9 @@ Public Class frmMatParametri
         If e.KeyChar = vbBack Then Exit Sub
         ' Chr(0) drops the key. "[" is swallowed in every wired box, whatever ImePolja holds.
         If e.KeyChar = "[" Then e.KeyChar = Chr(0)
-        ' The digit filter is keyed on ImePolja, not on sender. T20 to T23 are not wired to this
+        ' The digit filter is keyed on the name of the sending box. T20 to T23 are not wired to this
         ' handler, so their text is never filtered here.
+        Dim ImePolja As String = CType(sender, TextBox).Name
         If ImePolja = "T1" Or ImePolja = "T2" Or ImePolja = "T3" Or ImePolja = "T4" Or ImePolja = "T5" _
             Or ImePolja = "T6" Or ImePolja = "T7" Or ImePolja = "T8" Or ImePolja = "T9" _
             Or ImePolja = "T10" Or ImePolja = "T11" Or ImePolja = "T12" Or ImePolja = "T13" Or ImePolja = "T14" _
