@@ -167,7 +167,7 @@ Public Class frmMatPorez
         End If
         With Red1
             .Item("Naziv") = T2.Text
-            .Item("StopaPoreza") = Val(T3.Text)
+            .Item("StopaPoreza") = Val(T3.Text.Replace(",", "."))
             .Item("ZiroRacunPoreza") = T4.Text & ""
             .Item("RbObr1Poreza") = Val(T5.Text)
             .Item("RbObr2Poreza") = Val(T6.Text)
