@@ -35,7 +35,7 @@ Public Class frmMatSif
         If vTabelaP = "RobPDVKir" Then
             Me.Text = "KNJIGA IZLAZNIH RACUNA"
         End If
-        If vTabelaP = "RobPDVu" Then
+        If vTabelaP = "RobPDVKur" Then
             Me.Text = "KNJIGA ULAZNIH RACUNA"
         End If
         If vTabelaP = "RobPopis" Then
@@ -48,7 +48,7 @@ Public Class frmMatSif
             Me.Text = "BLAGAJNE"
         End If
         If vTabelaP = "MatGrupa" Then
-            Me.Text = "BLAGAJNE"
+            Me.Text = "GRUPE"
         End If
         If vTabelaP = "MatCenovnik" Then
             Me.Text = "CENOVNIK"
@@ -61,6 +61,11 @@ Public Class frmMatSif
     ''' If no key matches, the viewer stays empty.
     ''' </summary>
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
+
+        If reportG IsNot Nothing AndAlso Me.CrystalReportViewer1.ReportSource Is reportG Then
+            Me.CrystalReportViewer1.ReportSource = Nothing
+            reportG.Dispose()
+        End If
 
         If vTabelaP = "MatRac" Then
             Dim rptRac1 As New rptRac
