@@ -90,6 +90,7 @@ Public Class frmMatTb
                 ' The flag is True only after PrikaziZapis found a row for the code in T1.
                 If vbooZapisPostoji = True Then
                     BrisiZapis()
+                    If vbooZapisPostoji = True Then Exit Sub
                     BrisiFormu(0)
                     StojiNaTB.Enabled = False
                     T1.Enabled = True
@@ -153,12 +154,12 @@ Public Class frmMatTb
 
         With Red1
             .Item("Naziv") = T2.Text
-            ' Val reads the leading number and stops at the first other character, so "12,5" is
-            ' stored as 12 and an empty field as 0.
-            .Item("Por1") = Val(T3.Text)
-            .Item("Por2") = Val(T4.Text)
-            .Item("Por3") = Val(T5.Text)
-            .Item("Por4") = Val(T6.Text)
+            ' A decimal comma is read as a point; Val reads the leading number and stops at the
+            ' first other character, and an empty field is stored as 0.
+            .Item("Por1") = Val(Replace(T3.Text, ",", "."))
+            .Item("Por2") = Val(Replace(T4.Text, ",", "."))
+            .Item("Por3") = Val(Replace(T5.Text, ",", "."))
+            .Item("Por4") = Val(Replace(T6.Text, ",", "."))
             .Item("Indikator") = Val(T7.Text)
         End With
 
