@@ -94,6 +94,7 @@ Public Class frmMatTrgovackiPutnik
                     Case "T2", "T3", "T4"
                         If vbooZapisPostoji Then
                             Call BrisiZapis()
+                            If vbooZapisPostoji Then Exit Sub
                             Call BrisiFormu(0)
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
