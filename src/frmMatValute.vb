@@ -86,10 +86,12 @@ Public Class frmMatValute
                         ' currency was loaded.
                         If vbooZapisPostoji = True Then
                             BrisiZapis()
-                            BrisiFormu(0)
-                            StojiNaTB.Enabled = False
-                            T1.Enabled = True
-                            T1.Focus()
+                            If vbooZapisPostoji = False Then
+                                BrisiFormu(0)
+                                StojiNaTB.Enabled = False
+                                T1.Enabled = True
+                                T1.Focus()
+                            End If
                         Else
                             MsgBox("Valuta ne postoji!", MsgBoxStyle.Information, "Brisanje valute")
                         End If
