@@ -23,7 +23,7 @@ Partial Public Class frmROBKalM
 
                         Najveca(vTabela, Magacin)
 
-                        StojiNaTB.Name = "T2"
+                        StojiNaTB = T2
                         T1_Enter(StojiNaTB, e)
 
                     Case "T2"
@@ -137,7 +137,7 @@ Partial Public Class frmROBKalM
                         Izgled(StojiNaTB.Name, 3) : Skok(StojiNaTB)
                     Case "T26" : If Val(StojiNaTB.Text) = 0 Then Exit Sub
                         Izgled(StojiNaTB.Name, 5) : StojiNaTB.BackColor = Color.White : Skok(StojiNaTB)
-                    Case "T27" : If Val(StojiNaTB.Name) > 100 Then Exit Sub
+                    Case "T27" : If Val(StojiNaTB.Text) > 100 Then Exit Sub
                         Izgled(StojiNaTB.Name, 2) : Skok(StojiNaTB)
                     Case "T28"
                         Izgled(StojiNaTB.Name, 2) : Skok(StojiNaTB)
