@@ -75,14 +75,18 @@ Partial Public Class frmROBKalM
                     T16.Text = .Item("IznosZavTros")
                     T17.Text = .Item("IndikatorZavTros")
                     T18.Text = .Item("IndPoreza")
-                    ' DatumValute may be null. The due-date fields and DatKal3 then keep their
-                    ' previous values.
+                    ' DatumValute may be null. The due-date fields and DatKal3 are then cleared.
                     If Not IsDBNull(.Item("DatumValute")) Then
                         danmesgod(.Item("DatumValute"), dd, mm, gg)
                         DatKal3 = .Item("DatumValute")
                         T19.Text = dd
                         T20.Text = mm
                         T21.Text = gg
+                    Else
+                        DatKal3 = ""
+                        T19.Text = ""
+                        T20.Text = ""
+                        T21.Text = ""
                     End If
                     T22.Text = .Item("IndikatorCeneDob")
                     T23.Text = .Item("Konto")
@@ -171,6 +175,7 @@ Partial Public Class frmROBKalM
         If vstrPDV_FIRME = "NE" And vstrPDV_KOMITENTA = "FL" Then IznosP1 = 0 : IznosP2 = 0 : IznosP3 = 0 : IznosP4 = 0
         Porezi = IznosP1 + IznosP2 + IznosP3 + IznosP4
         Koef = 0
+        Zavisni = 0
         If Val(T32.Text) = 0 Then
             If Val(T17.Text) <> 0 Then
                 If Val(T18.Text) = 0 Then
@@ -193,8 +198,8 @@ Partial Public Class frmROBKalM
             End If
         End If
         ' T28 now holds the computed amount, not the percent or per-unit rate it was read as.
-        ' Zavisni is not cleared at the top, so when no branch above assigns it, the previous
-        ' value is carried into T28 and NV.
+        ' Zavisni is cleared before the branches, so when none of them assigns it, zero is
+        ' carried into T28 and NV.
         T28.Text = Zavisni
         NV = NFV + Zavisni
         dblMarza = Format(NV * Val(T29.Text) / 100, "0.00")
@@ -303,7 +308,7 @@ Darko2:
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("-")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Stari = c
         End If
         ' In edit mode Red1 is already the table row and is changed in place. Only a new item gets
@@ -391,7 +396,7 @@ Darko2:
         PaziKonto = Konto
         NapuniCenu()
         IzmenaLagera("+")
-        If Not Ispravno Then Me.Close()
+        If Not Ispravno Then Me.Close() : Exit Sub
         c_Novi = c
         If vbooIspravka = False Then
             myTable1.Rows.Add(Red1)
@@ -412,7 +417,7 @@ Darko2:
                 End If
             End If
             FizickiUpis(myTable1)
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
