@@ -269,7 +269,7 @@ Partial Public Class frmROBKalM
             NapuniCenu() ' MORA DA POSTOJI I ZATO NEMA PROVERE
             IzmenaLagera("-")
             If Not Ispravno Then Me.Close()
-            c = c_Stari
+            c_Stari = c
 
             ' VRACEVANJE PODATAKA
             With Red1
@@ -320,7 +320,7 @@ Partial Public Class frmROBKalM
             NapuniCenu()
             IzmenaLagera("+")
             If Not Ispravno Then Me.Close()
-            c = c_Novi
+            c_Novi = c
 
             Gre = 0
             Do
