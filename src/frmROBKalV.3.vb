@@ -34,10 +34,10 @@ Partial Public Class frmROBKalV
                             StojiNaTB.Focus()
                         End If
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
+                        StojiNaTB = T2
                         T1_Enter(StojiNaTB, e)
                     Case "T2"
-                        Select Case Not IsNumeric(Val(T1.Text))
+                        Select Case Not IsNumeric(T1.Text)
                             Case True : Exit Sub
                         End Select
                         vbooPostoji = False
@@ -189,10 +189,12 @@ Partial Public Class frmROBKalV
                             Case True : Exit Sub
                         End Select
                         ' The amount is multiplied by the exchange rate only for new entries, so a
-                        ' line reopened in correction is not converted again. With Kurs 1 the
-                        ' amount is unchanged.
-                        If Not vbooIspravka Then T15.Text = CStr(Val(T15.Text) * Kurs)
+                        ' line reopened in correction is not converted again, and only once: Tag
+                        ' marks it converted until its text changes. With Kurs 1 the amount is
+                        ' unchanged.
+                        If Not vbooIspravka AndAlso T15.Tag Is Nothing Then T15.Text = CStr(Val(T15.Text) * Kurs)
                         Izgled(StojiNaTB.Name, 2)
+                        T15.Tag = Kurs
                         Skok(StojiNaTB)
                     Case "T16"
                         Izgled(StojiNaTB.Name, 2)
@@ -291,12 +293,13 @@ Partial Public Class frmROBKalV
                         End Select
                         ' The unit price gets the same rate conversion as T15, and it is applied
                         ' only for new entries.
-                        If Not vbooIspravka Then T26.Text = CStr(Val(T26.Text) * Kurs)
+                        If Not vbooIspravka AndAlso T26.Tag Is Nothing Then T26.Text = CStr(Val(T26.Text) * Kurs)
                         Izgled("T26", 5)
+                        T26.Tag = Kurs
                         StojiNaTB.BackColor = Color.White
                         Skok(StojiNaTB)
                     Case "T27"
-                        Select Case Val(StojiNaTB.Name)
+                        Select Case Val(StojiNaTB.Text)
                             Case Is > 100
                                 Exit Sub
 
@@ -526,5 +529,10 @@ Partial Public Class frmROBKalV
                 Me.Close()
         End Select
 
+    End Sub
+
+    ' A typed, loaded or cleared amount is converted by the rate on Enter again.
+    Private Sub T15_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles T15.TextChanged, T26.TextChanged
+        CType(sender, TextBox).Tag = Nothing
     End Sub
 End Class
