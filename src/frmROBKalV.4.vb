@@ -234,7 +234,7 @@ Partial Public Class frmROBKalV
             Zavisni = Format((Val(T25.Text) * Val(T28.Text)), "0.00")
           End If
         Else
-          If Val(T15.Text) <> 0 Or PiceHrana = 0 Then
+          If Val(T15.Text) <> 0 Then
             If Val(T17.Text) = 0 Then
               ' The cost share of the invoice, e.g. 50 / 1000 = 0.05; customs 100 adds 0.10.
               Koef = System.Math.Round((Val(T16.Text) / Val(T15.Text)), 15, MidpointRounding.AwayFromZero)
@@ -328,7 +328,7 @@ Partial Public Class frmROBKalV
       PaziKonto = KontoStari
       NapuniCenu()
       IzmenaLagera("-")
-      If Ispravno = False Then Me.Close()
+      If Ispravno = False Then Me.Close() : Exit Sub
       c_Stari = c
     End If
     If vbooIspravka = False Then
@@ -409,7 +409,7 @@ Partial Public Class frmROBKalV
     PaziKonto = Konto
     NapuniCenu()
     IzmenaLagera("+")
-    If Ispravno = False Then Me.Close()
+    If Ispravno = False Then Me.Close() : Exit Sub
     ' c_Novi keeps the applied value so that a failed write can undo it.
     c_Novi = c
     If vbooIspravka = False Then
