@@ -46,7 +46,7 @@ Partial Public Class frmROBKalV
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
-
+                Exit Sub
             End If
 
             BrojRedova = BrojRedova - 1
@@ -273,7 +273,7 @@ Partial Public Class frmROBKalV
                 NapuniCenu()
                 IzmenaLagera("-")
                 If Ispravno = False Then Close()
-                c = c_Stari
+                c_Stari = c
 
                 rDaca = Red1
 
@@ -354,7 +354,7 @@ Partial Public Class frmROBKalV
                 IzmenaLagera("+")
                 If Ispravno = False Then Close()
 
-                c = c_Novi
+                c_Novi = c
 
 
                 Gre = 0
