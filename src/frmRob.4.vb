@@ -201,7 +201,7 @@ Partial Public Class frmRob
     End Sub
 
     Private Sub OstaloToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OstaloToolStripMenuItem.Click
-        If TipObjekta < 0 And TipObjekta > 2 Then
+        If TipObjekta < 0 Or TipObjekta > 2 Then
             MsgBox("Promenite objekat ovo je trgivina", , "PAZNJA")
         End If
         NazivFormeGrid = frmRobOstalo
