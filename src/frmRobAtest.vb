@@ -62,7 +62,8 @@ Partial Public Class frmRobAtest
             If System.IO.File.Exists(S) = True Then
                 lImage = Image.FromFile(S)
                 lImage.Save(MS, lImage.RawFormat)
-                bArray = MS.GetBuffer()
+                lImage.Dispose()
+                bArray = MS.ToArray()
 
                 Rr = Tabela.NewRow
                 Rr("Sifra") = vrr("SifArtikla")
