@@ -43,7 +43,7 @@ Partial Public Class frmRobAvans
 				lbKontoA.Text = strIndikator_cit 'NEOPHODNO
 
 				T10.Text = Red1.Item("SifKomitenta") 'NEOPHODNO
-				Mobule1.strSifra_cit = T9.Text
+				Mobule1.strSifra_cit = T10.Text
 				Mobule1.KomitentCit()
 				lb5.Text = strNaziv_cit 'NEOPHODNO
 
