@@ -47,14 +47,15 @@ Partial Public Class frmRobAvans
             KojiMag = 0 : PaziKonto = KontoStari
             ' The write is repeated while Greska stays set, at most 10 times. After the tenth try
             ' the form reports the failure and closes.
+            Gre = 0
             Do
                 Call FizickiUpis(myTable1)
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 Gre = Gre + 1 : If Gre = 10 Then Exit Do
             Loop While Greska
             If Gre = 10 Then
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-                Ispravno = False : Me.Close()
+                Ispravno = False : Me.Close() : Exit Sub
             End If
         Next i
         ' The grid is rebuilt only after every row has been written.
