@@ -30,7 +30,7 @@ Partial Public Class frmRobAvansUsluga
                             StojiNaTB.Focus()
                         End If
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
+                        StojiNaTB = T2
                         T1_Enter(StojiNaTB, e)
                     Case "T2"
                         If Not IsNumeric(Val(T1.Text)) Then Exit Sub
