@@ -16,7 +16,7 @@ Partial Public Class frmRobAvansUsluga
             ' strSifra_cit is set just before each lookup and strNaziv_cit is read right after.
             ' Reordering these statements would mix up the names.
             T8.Text = rRed("Vd") : strSifra_cit = T8.Text : VdCit() : lb4.Text = strNaziv_cit : T9.Text = rRed("Nalog") : T7.Text = rRed("Vp") : strSifra_cit = T7.Text : VpCit() : lb1.Text = strNaziv_cit : lbKontoA.Text = strIndikator_cit
-            T10.Text = rRed("SifKomitenta") : strSifra_cit = T9.Text : KomitentCit() : lb5.Text = strNaziv_cit
+            T10.Text = rRed("SifKomitenta") : strSifra_cit = T10.Text : KomitentCit() : lb5.Text = strNaziv_cit
             T11.Text = rRed("BrojOtpremnice") : danmesgod(rRed("DatumOtpremnice"), dd, mm, gg) : DatKal2 = rRed("DatumOtpremnice")
             T12.Text = dd : T13.Text = mm : T14.Text = gg
 
@@ -192,7 +192,6 @@ Partial Public Class frmRobAvansUsluga
         rRed("Por4Iznos") = IznosP4
 
         rRed("BrutoVrednost") = CDec(Val(lb12.Text))
-        rRed("Dana") = Val(T25.Text)
         rRed("AvansnaS") = Val(T26.Text)
 
         rRed("DatumS") = Now
