@@ -60,7 +60,7 @@ Partial Public Class frmRobAvansUsluga
             ' False the form closes.
             Do
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop While Greska = True
@@ -70,6 +70,7 @@ Partial Public Class frmRobAvansUsluga
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
 
         Next
