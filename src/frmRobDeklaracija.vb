@@ -130,9 +130,10 @@ Public Class frmRobDeklaracija
         gSQL = "SELECT BrojDek, Opis1, Opis2, Opis3, Opis4, Opis5, Opis6, Opis7," & _
                " BrojKomada" & _
                " FROM  RobDeklaracija" & _
+               " WHERE Firma = ?" & _
                " ORDER BY BrojDek"
 
-        CitajTabeluCm(myTableG, gSQL, " ")
+        CitajTabeluP(myTableG, gSQL, vlngSIFRA_FIRME)
         Dim shrb As Integer
         shrb = BrojRedovaWcm - 1
         DataGridView1.DataSource = myTableG
@@ -249,6 +250,8 @@ Public Class frmRobDeklaracija
         Dim BrojStavki As Integer
         Dim BrDek As Integer 'Integer
         Dim x As Integer 'Integer
+        ' Its own row, so the label on screen stays the one that a save or delete changes.
+        Dim Red1 As DataRow
         If vTabelaP <> "RobDeklaracija" Then
             Exit Sub
         End If
@@ -266,7 +269,7 @@ Public Class frmRobDeklaracija
         gSQL = "SELECT * FROM RobDeklaracija" & _
                " WHERE Firma =" & vlngSIFRA_FIRME & _
                " ORDER BY BrojDek"
-        CitajTabeluC(myTable1, gSQL, " ")
+        CitajTabeluC(myTable2, gSQL, " ")
 
         BrDek = 0
 
@@ -274,7 +277,7 @@ Public Class frmRobDeklaracija
         ' BrojDek itself. For example, counts 3 and 2 give five rows with Redosled 0, 0, 0, 1, 1.
         ' A count of zero adds nothing.
         For BrDek = 0 To BrojRedovaWc - 1
-            Red1 = myTable1.Rows(BrDek)
+            Red1 = myTable2.Rows(BrDek)
             BrojStavki = Red1.Item("BrojKomada")
             For x = 0 To BrojStavki - 1
                 RedWM = myTableM.NewRow
@@ -304,6 +307,8 @@ Public Class frmRobDeklaracija
         frmStampa.CrystalReportViewer1.DisplayGroupTree = False
         frmStampa.CrystalReportViewer1.ReportSource = rptDef
         frmStampa.ShowDialog()
+        rptDef.Close()
+        rptDef.Dispose()
     End Sub
 
     Sub NajvecaDek()
@@ -337,7 +342,7 @@ Public Class frmRobDeklaracija
         BrojDek = DataGridView1.Rows(inde).Cells(0).Value
 
         CitajPromene()
-        PrikaziZapis()
+        If BrojRedova > 0 Then PrikaziZapis()
 
         TextBox1.Text = BrojDek
 
