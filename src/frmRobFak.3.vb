@@ -31,7 +31,7 @@ Partial Public Class frmRobFak
                         lb2.Text = strNaziv_cit
                         If booPostoji_cit = True Then Magacin = StojiNaTB.Text : Skok(StojiNaTB) Else StojiNaTB.Focus()
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2" 'Broj dokumenta
+                        StojiNaTB = T2 'Broj dokumenta
                         T1_Enter(StojiNaTB, e) 'preko Enter da dodjemo na broj dokumenta na OVO TREBA VRATITI NAZAD AKO BUDE PROBLEMA SA BROJEVIMA
 
                     Case "T2" 'NA OVOM POLJU MORA DA SE IZVRSI SNIMANJE ILI PROMENA   Broj dokumenta
@@ -169,10 +169,10 @@ Partial Public Class frmRobFak
                         ' quantity reruns T1_Enter instead of moving on.
                         If vNabavnaCena = True Then
                             If vbooIspravka = True Then
-                                ' In edit mode the line's old quantity is also subtracted, so with
-                                ' stock 10, old quantity 4 and new quantity 7 the result is -1 and
-                                ' the entry is refused.
-                                If vStanje - Val(StojiNaTB.Text) - StaraKolicina < 0 Then T1_Enter(StojiNaTB, e) : Exit Sub
+                                ' In edit mode the line's old quantity is added back, so with
+                                ' stock 10, old quantity 4 and new quantity 7 the result is 7 and
+                                ' the entry is accepted.
+                                If vStanje - Val(StojiNaTB.Text) + StaraKolicina < 0 Then T1_Enter(StojiNaTB, e) : Exit Sub
                             ElseIf vStanje - Val(StojiNaTB.Text) < 0 Then
                                 T1_Enter(StojiNaTB, e) : Exit Sub
                             End If
