@@ -248,10 +248,12 @@ Public Class frmRobFakGen
                 If ImePolja = "T2" Or ImePolja = "T3" Or ImePolja = "T4" Then
                     If vbooPostoji = True Then
                         BrisiZapis()
-                        BrisiFormu(0)
-                        StojiNaTB.Enabled = False
-                        T2.Enabled = True
-                        T2.Focus()
+                        If vbooPostoji = False Then
+                            BrisiFormu(0)
+                            StojiNaTB.Enabled = False
+                            T2.Enabled = True
+                            T2.Focus()
+                        End If
                     Else
                         MsgBox("Generisana faktur ne postoji!", MsgBoxStyle.Information, "Brisanje fakture")
                     End If
@@ -386,7 +388,7 @@ Public Class frmRobFakGen
             PuniGrid()
             'ovo je dodato da bi se osvezio grid
 
-            NalogGrid()
+            If vbooZapisPostoji = True Then NalogGrid()
         End If
     End Sub
 
@@ -500,7 +502,7 @@ T2.KeyPress, T3.KeyPress, T4.KeyPress, T5.KeyPress, T6.KeyPress, T7.KeyPress, T8
             inde = e.RowIndex
             ' A click on the column header gives row index -1, which is ignored.
             If inde < 0 Then Exit Sub
-            RedM = myTableM.Rows(inde)
+            RedM = DirectCast(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row
 
             TekuciRed = inde
 
