@@ -200,7 +200,7 @@ Public Class frmRobFakGenObr
 
             Gre = 0
             FizickiUpis(myTable1)
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
         Next i
         ' Shows the last document number that was generated.
         T0.Text = PredlozenBroj
