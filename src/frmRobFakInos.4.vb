@@ -321,7 +321,7 @@ Partial Public Class frmRobFakInos
         myTable = New DataTable
         ' The new invoice number is the highest one for this firm and warehouse plus 1, or 1 when
         ' RobFak has none.
-        strSQL = "SELECT MAX(BrojDokumenta) AS [NajvecaSifra] FROM RobFAk WHERE Firma= " & vlngSIFRA_FIRME & "AND Magacin= " & vlngSIFRA_RAC & ""
+        strSQL = "SELECT MAX(BrojDokumenta) AS [NajvecaSifra] FROM RobFAk WHERE Firma= " & vlngSIFRA_FIRME & " AND Magacin= " & vlngSIFRA_RAC & ""
         CitajTabelu(myTable, strSQL, " ")
 
         If IsDBNull(RedW.Item("NajvecaSifra")) Then
