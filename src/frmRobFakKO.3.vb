@@ -34,7 +34,7 @@ Partial Public Class frmRobFakKO
                             StojiNaTB.Focus()
                         End If
                         Najveca(vTabela, Magacin) ' OVAJ SE POZIVA DA BI SE ODREDIO BROJ DOKUMENTA ALI ODNOSI SE SAMO NA IZABRANI MAGACIN
-                        StojiNaTB.Name = "T2"
+                        StojiNaTB = T2
                         T1_Enter(StojiNaTB, e)
                     Case "T2"
                         If Not IsNumeric(Val(T2.Text)) Then Exit Sub
