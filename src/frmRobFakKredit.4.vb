@@ -32,7 +32,7 @@ Partial Public Class frmRobFakKredit
                                 StojiNaTB.Focus()
                             End If
                             Najveca(vTabela, Magacin)
-                            StojiNaTB.Name = "T2"
+                            StojiNaTB = T2
                             T1_Enter(StojiNaTB, e)
                         End If
                     Case "T2"
