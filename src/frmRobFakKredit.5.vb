@@ -51,6 +51,7 @@ Partial Public Class frmRobFakKredit
                     T21.Text = .Item("SifArtikla")
                     strSifra_cit = T21.Text
                     ArtCit() : lb9.Text = strNaziv_cit : lb10.Text = vstrJm : lb7.Text = vintTb
+                    T26.Text = .Item("AvansnaS")
                     If booPostoji_cit = True Then
                         strSifra_cit = vintTb
                         TbCit()
@@ -99,9 +100,9 @@ Partial Public Class frmRobFakKredit
         ' In a one-line If, every statement after Then is conditional, so all five values are
         ' zeroed together.
         If Val(T19.Text) = 1 Or vstrPDV_FIRME = "NE" Or vstrPDV_KOMITENTA = "OS" Then Porezi = 0 : IznosP1 = 0 : IznosP2 = 0 : IznosP3 = 0 : IznosP4 = 0
-        ' Only the first Else splits the branches, so NFV = BFV - Porezi belongs to the retail
+        ' Only the first Else splits the branches, so NFV = BFV - Rabat - Porezi belongs to the retail
         ' branch. Wholesale example at 20 percent: 112.50 + 22.50 = 135.00.
-        If vRacInd1 = "MP" Then VBP = BFV : NFV = BFV - Porezi Else VBP = BFV - Rabat + Porezi
+        If vRacInd1 = "MP" Then VBP = BFV - Rabat : NFV = BFV - Rabat - Porezi Else VBP = BFV - Rabat + Porezi
         lb12.Text = VBP
     End Sub
 
@@ -130,7 +131,7 @@ Partial Public Class frmRobFakKredit
             ' quantity and value from the row as last saved, and KontoStari is the account that
             ' row was booked under.
             PaziMag = Val(T1.Text) : KojiMag = 0 : PaziKonto = KontoStari : NapuniCenu() : IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             ' Keeps the old stock record so it can be re-applied if every save attempt fails.
             c_Stari = c
         End If
@@ -225,7 +226,7 @@ Partial Public Class frmRobFakKredit
             End If
             c = c_Novi : IzmenaLagera("-") : If Ispravno = False Then Me.Close()
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-            Ispravno = False : Me.Close()
+            Ispravno = False : Me.Close() : Exit Sub
         End If
         LabelRK.Text = BrojRedova
         ' After a successful write the line counts as existing, so edit and delete are allowed.
@@ -252,7 +253,7 @@ Partial Public Class frmRobFakKredit
             If Gre = 10 Then
                 c = c_Stari : IzmenaLagera("+") : If Ispravno = False Then Me.Close()
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-                Ispravno = False : Me.Close()
+                Red1.RejectChanges() : Ispravno = False : Me.Close() : Exit Sub
             End If
             BrojRedova = BrojRedova - 1
             ' When the last line is removed, the form is reset for a new document and commands
