@@ -37,7 +37,7 @@ Partial Public Class frmRobFakKredit
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
 
             c = c_Stari
 
@@ -72,14 +72,14 @@ Partial Public Class frmRobFakKredit
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("+")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
 
             c = c_Novi
             ' Writing is tried up to ten times while Greska stays set.
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 Gre += 1
                 If Gre = 10 Then Exit Do
             Loop While Greska = True
@@ -88,13 +88,14 @@ Partial Public Class frmRobFakKredit
             If Gre = 10 Then
                 c = c_Stari
                 IzmenaLagera("+")
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 c = c_Novi
                 IzmenaLagera("-")
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
 
             End If
 
