@@ -150,10 +150,10 @@ Partial Public Class frmRobFakOBRACUN
             Porezi = 0 : IznosP1 = 0 : IznosP2 = 0 : IznosP3 = 0 : IznosP4 = 0
         End If
 
-        ' For MP the gross stays the entered amount, and the net is gross minus taxes.
+        ' For MP the gross is the entered amount less the discounts, and the net is gross minus taxes.
         If vRacInd1 = "MP" Then
-            VBP = BFV
-            NFV = BFV - Porezi
+            VBP = BFV - Rabat - Rabat2
+            NFV = VBP - Porezi
         Else
             VBP = BFV - Rabat - Rabat2 + Porezi
 
@@ -195,7 +195,7 @@ Partial Public Class frmRobFakOBRACUN
             ' quantity, value and account from Red1, so this must run while Red1 still holds the
             ' saved values, under the account it was saved with (KontoStari).
             IzmenaLagera("-")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
 
 
             ' Kept so the old stock effect can be re-applied if saving fails ten times.
@@ -421,7 +421,7 @@ Partial Public Class frmRobFakOBRACUN
         If vNabavnaCena Then
             ' With vNabavnaCena the value is quantity × purchase price, for example 5 × 80.00 =
             ' 400.00.
-            c.Pot = Format(Red("Kolicina") * vCenaNabavna, "0.00")
+            c.Pot = Format(Red("Kolicina") * Red("NabavnaCena"), "0.00")
         End If
         c.Dug = 0
         c.NabCena = 0
