@@ -62,7 +62,7 @@ Partial Public Class frmRobFakUsluga
             lb1.Text = strNaziv_cit
             lbKontoA.Text = strIndikator_cit
             T10.Text = Red1.Item("SifKomitenta")
-            strSifra_cit = T9.Text
+            strSifra_cit = T10.Text
             KomitentCit()
             lb5.Text = strNaziv_cit
             T11.Text = i.Item("BrojOtpremnice").ToString
@@ -285,7 +285,6 @@ Partial Public Class frmRobFakUsluga
         i.Item("Por4Iznos") = IznosP4
         i.Item("BrutoVrednost") = CDec(Val(lb12.Text))
         '18.11.2014.
-        i.Item("Dana") = Val(T25.Text)
         i.Item("AvansnaS") = Val(T26.Text)
         i.Item("DatumS") = Now
         i.Item("Korisnik") = vstrKORISNIK
@@ -381,7 +380,7 @@ Partial Public Class frmRobFakUsluga
                 If Gre = 10 Then Exit Do
             Loop While Greska
             If Gre = 10 Then
-                If Not Len(Red1.Item("SifArtikla")) = 0 Then
+                If Not Len(Red1.Item("SifArtikla", System.Data.DataRowVersion.Original)) = 0 Then
                     c = c_Stari
                     IzmenaLagera("+")
                     If Ispravno = False Then Me.Close()
