@@ -8,8 +8,9 @@ Partial Public Class frmRobFakUsluga
 
 #Region "VlnkMsg"
     ''' <summary>
-    ''' Filters keystrokes by the field named in ImePolja, not by sender. ImePolja is assigned in
-    ''' the double-click handler. Setting KeyChar to Chr(0) swallows the key.
+    ''' Filters keystrokes by the field named in ImePolja, not by sender. ImePolja is assigned by
+    ''' T1_KeyDown, which runs before each keystroke, and in the double-click handler. Setting
+    ''' KeyChar to Chr(0) swallows the key.
     ''' </summary>
     Private Sub T1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T20.KeyPress, T26.KeyPress, T25.KeyPress, T24.KeyPress, _
         T23.KeyPress, T22.KeyPress, T21.KeyPress, T19.KeyPress, T18.KeyPress, T17.KeyPress, T16.KeyPress, T15.KeyPress, _
@@ -143,7 +144,7 @@ Partial Public Class frmRobFakUsluga
                 IzmenaLagera("-")
                 ' A failed stock change closes the form. Ispravno is checked after every
                 ' IzmenaLagera and FizickiUpis call.
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 c = c_Stari
             End If
             With Red1
@@ -209,6 +210,7 @@ Partial Public Class frmRobFakUsluga
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Close()
+                Exit Sub
             End If
         Next i
 
