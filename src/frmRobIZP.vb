@@ -549,7 +549,7 @@ Public Class frmRobIZP
                     strSifra_cit = T14.Text
                     Call ArtCit()
                     lbl9.Text = strNaziv_cit
-                    lbl10.Text = strIndikator_cit
+                    lbl10.Text = vstrJm
                     If booPostoji_cit = True Then
                         strSifra_cit = vintTb
                         Call TbCit()
@@ -623,7 +623,8 @@ Public Class frmRobIZP
             Call NapuniCenu()
             'IZMENA/BRISANJE LAGERA NA OSNOVU TEKUCE CENE
             Call IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
+            c_Stari = c
 
         End If
         If vbooIspravka = False Then
@@ -967,13 +968,13 @@ Public Class frmRobIZP
             Red1 = myTable1.Rows(i)
             PaziMag = Red1.Item("Magacin")
             KojiMag = 0
-            PaziKonto = KontoStari
+            PaziKonto = Red1.Item("Konto")
             Call NapuniCenu()
             Call IzmenaLagera("-")
             If Ispravno = False Then Me.Close()
 
             ' UCITAVANJE NOVIH RED-ova
-            c = c_Stari
+            c_Stari = c
             With Red1
                 ' The date is rebuilt from T5/T4/T6 for each row, so all lines get the same header
                 ' date.
@@ -990,7 +991,7 @@ Public Class frmRobIZP
             'PRIPREMA ZA STAVLJANJE NOVIH CENA ZA KONTO I ARTIKAL
             PaziMag = Red1.Item("Magacin")
             KojiMag = 0
-            PaziKonto = KontoStari
+            PaziKonto = Red1.Item("Konto")
 
             Call NapuniCenu()
 
@@ -999,7 +1000,7 @@ Public Class frmRobIZP
             If Ispravno = False Then Me.Close()
 
             ' STAVLJANJE NOVOG ZAPISA
-            c = c_Novi
+            c_Novi = c
 
             '  UPIS SLOGOVA
             Gre = 0
@@ -1191,6 +1192,7 @@ Public Class frmRobIZP
             inde = 0
             inde = e.RowIndex
             If inde < 0 Then Exit Sub
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             KontoStari = Red1.Item("Konto")
             TekuciRed = inde
