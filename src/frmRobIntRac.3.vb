@@ -31,7 +31,7 @@ Partial Public Class frmRobIntRac
 						StojiNaTB.Focus()
 					End If
 					Najveca(vTabela, Magacin)
-					StojiNaTB.Name = "T2"
+					StojiNaTB = T2
 					T1_Enter(StojiNaTB, eventArgs)
 					
 				Case "T2"
