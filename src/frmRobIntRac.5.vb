@@ -57,15 +57,15 @@ Partial Public Class frmRobIntRac
             PaziKonto = KontoStari
             NapuniCenu() 'ovo napuni cene po osnovu koda za jedan propisan broj i datum
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
-            c = c_Stari
+            If Ispravno = False Then Me.Close() : Exit Sub
+            c_Stari = c
             PaziMag = Red1.Item("Prodavnica")
             KojiMag = 1
             PaziKonto = Konto_mag1
             NapuniCenu() 'ovo napuni cene po osnovu koda za jedan propisan broj i datum
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
-            c = c_Stari1
+            If Ispravno = False Then Me.Close() : Exit Sub
+            c_Stari1 = c
 
             With Red1
                 ' DateValue parses using the current culture's date order, so T5/T4/T6 must follow
@@ -88,23 +88,23 @@ Partial Public Class frmRobIntRac
             PaziKonto = KontoStari
             NapuniCenu() 'ovo napuni cene po osnovu koda za jedan propisan broj i datum
             IzmenaLagera("+")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
 
-            c = c_Novi
+            c_Novi = c
             PaziMag = Red1.Item("Prodavnica")
             KojiMag = 1
             PaziKonto = Konto_mag1
             NapuniCenu() 'ovo napuni cene po osnovu koda za jedan propisan broj i datum
             IzmenaLagera("+")
-            If Ispravno = False Then Me.Close()
-            c = c_Novi1
+            If Ispravno = False Then Me.Close() : Exit Sub
+            c_Novi1 = c
 
             ' Saving is tried up to ten times while Greska stays set. Gre reaching 10 is treated
             ' as a failed save.
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then
                     Exit Do
@@ -129,6 +129,7 @@ Partial Public Class frmRobIntRac
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
         Next
         Call NalogGrid()
