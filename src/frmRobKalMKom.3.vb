@@ -28,7 +28,7 @@ Partial Public Class frmRobKalMKom
 
                         If booPostoji_cit = True Then Magacin = StojiNaTB.Text : Skok(StojiNaTB) Else StojiNaTB.Focus()
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2" : T1_Enter(StojiNaTB, e)
+                        StojiNaTB = T2 : T1_Enter(StojiNaTB, e)
 
 
                     Case "T2" ' Broj kalkulacije  - Broj dokumenta (ulaz-izlaz)
