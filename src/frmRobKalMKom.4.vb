@@ -231,7 +231,7 @@ Partial Public Class frmRobKalMKom
             ' fee. Example: invoice 1000, taxes 180, fee 20, costs 80 give Koef 0.1, so NFV 450
             ' gets Zavisni 45. With a zero invoice amount Zavisni keeps its previous value.
             If Val(Me.T15.Text) <> 0.0 Then
-                Me.Koef = Math.Round(Val(Me.T16.Text) / Val(Me.T15.Text - Porezi - Taksa), 15, MidpointRounding.AwayFromZero)
+                Me.Koef = Math.Round(Val(Me.T16.Text) / (Val(Me.T15.Text) - Porezi - Taksa), 15, MidpointRounding.AwayFromZero)
                 Me.Zavisni = Format(NFV * Me.Koef, "0.00")
             End If
         End If
@@ -354,6 +354,7 @@ Partial Public Class frmRobKalMKom
             IzmenaLagera("-")
             If Ispravno = False Then
                 Close()
+                Exit Sub
             End If
             c_Stari = c
         End If
