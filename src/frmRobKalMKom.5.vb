@@ -21,6 +21,7 @@ Partial Public Class frmRobKalMKom
             IzmenaLagera("-")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             ' Keeps the record filled by NapuniCenu so that IzmenaLagera("+") can re-add the same
             ' quantity and value if the write fails.
@@ -253,8 +254,9 @@ Partial Public Class frmRobKalMKom
             IzmenaLagera("-")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
-            c = c_Stari
+            c_Stari = c
             With Red1
                 ' DateValue parses the joined string by the current culture, so the order of T5,
                 ' T4 and T6 must match that culture's date order.
@@ -297,7 +299,7 @@ Partial Public Class frmRobKalMKom
             If Ispravno = False Then
                 Me.Close()
             End If
-            c = c_Novi
+            c_Novi = c
             Gre = 0
             Do
                 FizickiUpis(myTable1)
