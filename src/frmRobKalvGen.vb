@@ -21,6 +21,7 @@ Public Class frmRobKalvGen
     Dim Cena As Double
     Dim Marza As Double
     Dim Kolicina As Double
+    Dim RedPreEntera As Integer = -1
 
     Private Sub frmRobKalvGen_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         NazivForme = Me
@@ -97,7 +98,7 @@ Public Class frmRobKalvGen
                         End If
                     Case "T3"
                         cmdCarina.Enabled = True
-                        cmdGenerisi.Enabled = True
+                        cmdGenerisi.Enabled = False
                         cmdCarina.Focus()
 
                 End Select
@@ -154,13 +155,19 @@ Public Class frmRobKalvGen
         End If
     End Sub
 
+    Private Sub DataGridView1_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles DataGridView1.PreviewKeyDown
+        If e.KeyCode = Keys.Enter AndAlso DataGridView1.CurrentCell IsNot Nothing Then
+            RedPreEntera = DataGridView1.CurrentCell.RowIndex
+        End If
+    End Sub
+
     Private Sub DataGridView1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyUp
 
         If e.KeyCode = Keys.Enter Then
             inde = 0
-            ' Enter has already moved the current cell one row down by the time KeyUp fires, so
-            ' the chosen row is the one above.
-            inde = Ee.RowIndex - 1
+            ' The chosen row is the one that was current when Enter was pressed, recorded before
+            ' the grid moves the current cell.
+            inde = RedPreEntera
             If inde < 0 Then
                 Exit Sub
             Else
@@ -193,6 +200,7 @@ Public Class frmRobKalvGen
         Carina.BrojDokumenta = PredlozenBroj
         Carina.Indikator = 9
         frmRobCarina.ShowDialog()
+        cmdGenerisi.Enabled = True
         Ljci.Text = Carina.JCI
         LO18.Text = Carina.OsnovicaPdvVisa
         L18.Text = Carina.PdvVisa
@@ -204,8 +212,8 @@ Public Class frmRobKalvGen
 
     Private Sub cmdGenerisi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGenerisi.Click
 
-        ' Disabled first so a second click cannot generate the same note twice. Only Enter in T3
-        ' enables them again.
+        ' Disabled first so a second click cannot generate the same note twice. Enter in T3
+        ' enables customs again, and the customs dialog enables generation.
         cmdCarina.Enabled = False
         cmdGenerisi.Enabled = False
 
@@ -224,7 +232,7 @@ Public Class frmRobKalvGen
         Else
         End If
 
-        strSQL = "SELECT * FROM RobOst WHERE Firma =" & vlngSIFRA_FIRME & " AND Magacin =" & Val(T1.Text) & " AND BrojDokumenta =" & CInt(Val(IzabranaSifra)) & ""
+        strSQL = "SELECT * FROM RobOst WHERE Firma =" & vlngSIFRA_FIRME & " AND Magacin =" & Val(T1.Text) & " AND VP = 78 AND BrojDokumenta =" & CInt(Val(IzabranaSifra)) & ""
         CitajTabelu(myTable, strSQL, " ")
         If BrojRedovaW < 1 Then
             MsgBox("Ne postoji zadati broj dokumenta", MsgBoxStyle.Information, "Upozorenje")
@@ -333,6 +341,7 @@ Public Class frmRobKalvGen
             IzmenaLagera("+")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
         Next
 
@@ -372,7 +381,7 @@ Public Class frmRobKalvGen
 
         '******posle uspesnog generisanja*******
 
-        strSQL = "UPDATE RobOst SET Indik = 1 WHERE Firma =" & vlngSIFRA_FIRME & " AND Magacin =" & Val(T1.Text) & " AND BrojDokumenta =" & CInt(Val(IzabranaSifra)) & ""
+        strSQL = "UPDATE RobOst SET Indik = 1 WHERE Firma =" & vlngSIFRA_FIRME & " AND Magacin =" & Val(T1.Text) & " AND VP = 78 AND BrojDokumenta =" & CInt(Val(IzabranaSifra)) & ""
         ' Runs only after all item rows and the customs row are written. Indik 1 removes the
         ' note's highlight in the list.
         CitajTabelu(myTable, strSQL, " ")
