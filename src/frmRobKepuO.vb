@@ -5,13 +5,16 @@ Public Class frmRobKepuO
     Dim DatKal1 As String
     Dim vstrSQLSel As String
     Dim PomZaduzenje, PomRazduzenje As String
+    Private PrvoAktiviranje As Boolean = True
     Private Sub frmRobKepuO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         vintIndexTB = T1
         NazivForme = Me
     End Sub
     Private Sub frmRobKepuO_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        ' Activated fires each time the form regains focus, so the fields are reset to 31/12 of
-        ' vlngGODINA and any date typed before switching away is overwritten.
+        ' Activated fires each time the form regains focus. The fields are set to 31/12 of
+        ' vlngGODINA only on the first activation, so a date typed before switching away is kept.
+        If Not PrvoAktiviranje Then Exit Sub
+        PrvoAktiviranje = False
         Me.T1.Text = 31
         T2.Text = 12
         T3.Text = vlngGODINA
@@ -152,7 +155,7 @@ Public Class frmRobKepuO
         ListBox1.Items.Add("UPDATE RobIRac")
         ' Must run between the two RobIRac inserts. If it ran after the next insert, any row that
         ' insert adds with the same NazivTabele would be negated too.
-        vstrSQLSel = "UPDATE RobKepuK SET Zaduzenje = Zaduzenje * -1 WHERE NazivTabele = 'RobIRac'"
+        vstrSQLSel = "UPDATE RobKepuK SET Zaduzenje = Zaduzenje * -1 WHERE NazivTabele = 'RobIRac' AND Firma = " & vlngSIFRA_FIRME
         mySelectComand.CommandText = vstrSQLSel
         mySelectComand.Connection = cnADONet1
         Razno = mySelectComand.ExecuteNonQuery
@@ -175,7 +178,7 @@ Public Class frmRobKepuO
         ListBox1.Items.Add("RobMedj")
         ' Same placement rule as the RobIRac flip. It negates the source-warehouse rows before the
         ' MagacinU/KontoU rows are added.
-        vstrSQLSel = "UPDATE RobKepuK SET Zaduzenje = Zaduzenje * -1 WHERE NazivTabele = 'RobMedj'"
+        vstrSQLSel = "UPDATE RobKepuK SET Zaduzenje = Zaduzenje * -1 WHERE NazivTabele = 'RobMedj' AND Firma = " & vlngSIFRA_FIRME
         mySelectComand.CommandText = vstrSQLSel
         mySelectComand.Connection = cnADONet1
         Razno = mySelectComand.ExecuteNonQuery
