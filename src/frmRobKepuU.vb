@@ -108,6 +108,7 @@ Partial Public Class frmRobKepuU
 							If Not IsDate(DatKal2) Then Exit Sub
 							If DateValue(DatKal2) > Today Then Exit Sub
 						Else
+							DatKal2 = ""
 							T10.Text = ""
 							T11.Text = ""
 							T12.Text = ""
