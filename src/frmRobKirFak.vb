@@ -65,7 +65,7 @@ Public Class frmRobKirFak
                         Else : StojiNaTB.Focus()
                         End If
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
+                        If booPostoji_cit = True Then StojiNaTB = T2
                         T1_Enter(StojiNaTB, e)
 
                     Case "T2"
@@ -237,7 +237,7 @@ Public Class frmRobKirFak
                     ' returns to the store field.
                     Case "T2", "T3", "T4"
                         If vbooZapisPostoji Then : BrisiZapis()
-                            BrisiFormu(2) : StojiNaTB.Enabled = False : T1.Enabled = True : T1.Focus()
+                            If Not vbooZapisPostoji Then BrisiFormu(2) : StojiNaTB.Enabled = False : T1.Enabled = True : T1.Focus()
                         Else : MsgBox("Faktura ne postoji!", 64, "Brisanje fakture")
                         End If
                 End Select
