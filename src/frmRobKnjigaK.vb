@@ -8,6 +8,7 @@ Public Class frmRobKnjigaK
     Dim BrojRedova As Integer
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
         If vTabelaP = "RobKnjigaOPR" Then
+            OslobodiIzvestaj()
             ' Prva (checked at start) loads rptRobKnjigaPR and Druga loads rptRobKnjigaPR1; both
             ' filter on the same Firma field.
             If RadioButton1.Checked Then
@@ -35,7 +36,13 @@ Public Class frmRobKnjigaK
 
     Private Sub frmRobKnjigaK_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
+        OslobodiIzvestaj()
         Me.Dispose()
+    End Sub
+
+    Private Sub OslobodiIzvestaj()
+        Dim staraRpt As IDisposable = TryCast(CrystalReportViewer1.ReportSource, IDisposable)
+        If staraRpt IsNot Nothing Then staraRpt.Dispose()
     End Sub
     Private Sub ResizeMinMax(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         MinMaxForma(Me)
