@@ -163,6 +163,7 @@ Public Class frmRobKnjigaP
                     Case "T2", "T3", "T4"
                         If vbooZapisPostoji = True Then
                             Call BrisiZapis()
+                            If vbooZapisPostoji = True Then Exit Sub
                             Call BrisiFormu(1)
                             StojiNaTB.Enabled = False
                             T2.Enabled = True
