@@ -134,7 +134,7 @@ Public Class frmRobKpoU
     Dim vbooZapisPostoji As Boolean
 
     Private Sub PrikaziZapis(ByRef vvarSifra As Long)
-        gSQL = "SELECT * FROM RobKpoP WHERE RB = " & vvarSifra & ""
+        gSQL = "SELECT * FROM RobKpoP WHERE RB = " & vvarSifra & " AND Firma = " & vlngSIFRA_FIRME & ""
         CitajTabelu1(myTable1, gSQL, " ")
         BrojRedova = BrojRedovaW1
 
@@ -233,6 +233,7 @@ Public Class frmRobKpoU
     Private Sub Unos()
         vbooPostoji = False
         vbooIspravka = False
+        vbooZapisPostoji = False
         cmdIspravka.Enabled = True
         cmdNov.Enabled = False
         Me.BackColor = BOJA
