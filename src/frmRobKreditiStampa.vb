@@ -1,5 +1,6 @@
 Public Class frmRobKreditiStampa
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
+        Dim prethodniIzvestaj As IDisposable = TryCast(Me.CrystalReportViewer1.ReportSource, IDisposable)
 
 
         'ODRADI 2 PREPARATA
@@ -24,6 +25,7 @@ Public Class frmRobKreditiStampa
             Me.CrystalReportViewer1.ReportSource = rptRobKreditiSpisak1
         End If
 
+        If prethodniIzvestaj IsNot Nothing Then prethodniIzvestaj.Dispose()
         CrystalReportViewer1.DisplayGroupTree = False
     End Sub
 
