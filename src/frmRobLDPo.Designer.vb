@@ -126,7 +126,7 @@ Partial Class frmRobLDPo
         'T1
         '
         Me.T1.Location = New System.Drawing.Point(153, 12)
-        Me.T1.MaxLength = 2
+        Me.T1.MaxLength = 32767
         Me.T1.Name = "T1"
         Me.T1.Size = New System.Drawing.Size(57, 20)
         Me.T1.TabIndex = 0
