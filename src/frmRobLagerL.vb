@@ -97,7 +97,12 @@ Public Class frmRobLagerL
         End If
 
         rpt.RecordSelectionFormula = strUslov
+        Dim stariRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
         CrystalReportViewer1.ReportSource = rpt
+        If stariRpt IsNot Nothing Then
+            stariRpt.Close()
+            stariRpt.Dispose()
+        End If
         CrystalReportViewer1.DisplayGroupTree = False
     End Sub
 
@@ -107,6 +112,12 @@ Public Class frmRobLagerL
 
     Private Sub frmRobLagerL_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Call CloseMinForma(Me)
+        Dim izvRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        CrystalReportViewer1.ReportSource = Nothing
+        If izvRpt IsNot Nothing Then
+            izvRpt.Close()
+            izvRpt.Dispose()
+        End If
         Me.Dispose()
     End Sub
 
