@@ -149,6 +149,7 @@ Partial Public Class frmRobMedj
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         ' After the first successful save the document exists, which allows edit and delete mode.
@@ -194,9 +195,14 @@ Partial Public Class frmRobMedj
                 c = c_Stari
                 IzmenaLagera("+")
                 If Ispravno = False Then Close()
+                c = c_Stari1
+                IzmenaLagera("+")
+                If Ispravno = False Then Close()
+                Red1.RejectChanges()
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Close()
+                Exit Sub
             End If
             BrojRedova = BrojRedova - 1
             ' When the last line is deleted, the form returns to a blank header ready for a new
@@ -392,21 +398,21 @@ Partial Public Class frmRobMedj
             ProgressBar1.Value = i
             If i = BrojRedova - 1 Then ProgressBar1.Visible = False
             Red1 = myTable1.Rows(i)
-            Konto_mag1 = Red1.Item("Konto")
+            Konto_mag1 = Red1.Item("KontoU")
             PaziMag = CLng(Red1.Item("Magacin"))
             KojiMag = 0
-            PaziKonto = KontoStari
+            PaziKonto = Red1.Item("Konto")
             NapuniCenu()
             IzmenaLagera("-")
             If Ispravno = False Then Close()
-            c = c_Stari
+            c_Stari = c
             PaziMag = CLng(Red1.Item("MagacinU"))
             KojiMag = 1
             PaziKonto = Red1.Item("KontoU")
             NapuniCenu()
             IzmenaLagera("-")
             If Ispravno = False Then Close()
-            c = c_Stari1
+            c_Stari1 = c
             With Red1
                 ' DateValue parses this string in the current culture's date order.
                 DatKal1 = T5.Text & "/" & T4.Text & "/" & T6.Text
@@ -422,18 +428,18 @@ Partial Public Class frmRobMedj
 
             PaziMag = CLng(Red1.Item("Magacin"))
             KojiMag = 0
-            PaziKonto = KontoStari
+            PaziKonto = Red1.Item("Konto")
             NapuniCenu()
             IzmenaLagera("+")
             If Ispravno = False Then Close()
-            c = c_Novi
+            c_Novi = c
             PaziMag = CLng(Red1.Item("MagacinU"))
             KojiMag = 1
             PaziKonto = Konto_mag1
             NapuniCenu()
             IzmenaLagera("+")
             If Ispravno = False Then Close()
-            c = c_Novi1
+            c_Novi1 = c
             Gre = 0
             Do
                 FizickiUpis(myTable1)
