@@ -41,7 +41,7 @@ Public Class frmRobNiveAut
             " RobStanje.Firma, RobStanje.Magacin, RobStanje.Konto, RobStanje.Do FROM RobStanje WHERE Firma = " & _
             vlngSIFRA_FIRME & " AND Magacin = " & vlngSIFRA_RAC & _
             " AND (RobStanje.Ulaz-RobStanje.Izlaz)>0 AND (RobStanje.Ulaz)>0 AND " & _
-            "round((RobStanje.Ulaz-RobStanje.Izlaz)*(RobStanje.Dug / RobStanje.Ulaz)-(RobStanje.Dug-RobStanje.Pot), 2) <> 0"
+            "round((RobStanje.Ulaz-RobStanje.Izlaz)* round((RobStanje.Dug / RobStanje.Ulaz), 3)-(RobStanje.Dug-RobStanje.Pot), 2) <> 0"
             CitajTabelu1(myTable1, strSQL, " ")
         End If
         If RadioButton3.Checked = True Then
