@@ -93,8 +93,7 @@ Public Class frmRobNivelacija
                         ' Proposes the next free document number for this warehouse before the
                         ' cursor reaches the number field.
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
-                        T1_Enter(StojiNaTB, e)
+                        If booPostoji_cit Then T1_Enter(T2, e)
                     Case "T2"
                         If Not IsNumeric(Val(T1.Text)) Then Exit Sub
                         vbooPostoji = False
@@ -481,7 +480,7 @@ Public Class frmRobNivelacija
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("-")                                       'CFajl.c <> celovit record
-            If Ispravno = False Then Close()                           'Greska u izmeni lagera
+            If Ispravno = False Then Close() : Exit Sub                'Greska u izmeni lagera
             ' Kept so the reversal can be undone if the write fails.
             c_Stari = c
         End If
@@ -550,7 +549,7 @@ Public Class frmRobNivelacija
         PaziKonto = Konto
         NapuniCenu()
         IzmenaLagera("+")                                       'CFajl.c <> celovit record
-        If Ispravno = False Then Close()                           'Greska u izmeni lagera
+        If Ispravno = False Then Close() : Exit Sub                'Greska u izmeni lagera
         c_Novi = c
         red2 = Nothing
         If vbooIspravka = False Then
@@ -558,7 +557,7 @@ Public Class frmRobNivelacija
             ' row.
             myTable1.Rows.Add(Red1)
             BrojRedova = BrojRedova + 1
-            TekuciRed = TekuciRed + 1
+            TekuciRed = BrojRedova - 1
         End If
         ' Up to ten write attempts, retried while Greska is set.
         Gre = 0
@@ -571,7 +570,7 @@ greska11111:
             End If
         End If
         FizickiUpis(myTable1)
-        If Ispravno = False Then Close()           'Greska u fizickom upisu
+        If Ispravno = False Then Close() : Exit Sub 'Greska u fizickom upisu
         Gre = Gre + 1
         If Gre = 10 Then GoTo greska11119
         If Greska = True Then GoTo greska11111
@@ -635,6 +634,7 @@ BrisanjeStarog29:
                 BrojRedova = BrojRedova - 1
                 ' With no lines left, the form goes back to entering a new document.
                 If BrojRedova = 0 Then  'obrisan je poslednji zapis pa formu treba pripremiti za unos novog
+                    vbooPostoji = False
                     BrisiFormu(2)
                     Unos()
                     cmdStampa.Enabled = False
@@ -831,10 +831,12 @@ kraj:
         For vblIndex1 = 0 To BrojRedova - 1
             Red1 = myTable1.Rows(vblIndex1)
             KontoStari = Red1.Item("Konto")
+            PaziMag = Val(T1.Text)
+            PaziKonto = KontoStari
             NapuniCenu()                                    'c.uslova
             IzmenaLagera("-")
             If Ispravno = False Then Close()  'Greska u izmeni lagera
-            c = c_Stari
+            c_Stari = c
             Red2 = Red1
             With Red2
                 DatKal1 = T5.Text & "/" & T4.Text & "/" & T6.Text
@@ -847,7 +849,7 @@ kraj:
             NapuniCenu()
             IzmenaLagera("+")
             If Ispravno = False Then Close()  'Greska u izmeni lagera    
-            c = c_Novi
+            c_Novi = c
 
             Gre = 0
 greska2:
