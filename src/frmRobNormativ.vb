@@ -120,6 +120,7 @@ Private Sub T1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.K
                         Exit Sub
                     Else
                         BrisiZapis()
+                        If vbooZapisPostoji Then Exit Sub
                         BrisiFormu(1)
                         StojiNaTB.Enabled = False
                         T1.Enabled = True
