@@ -15,6 +15,7 @@ Public Class frmRobNormativSif
         ' Company filter as a Crystal selection formula, e.g. company 5 gives
         ' {RobNormativ.Firma}=5.
         strUslov = "{RobNormativ.Firma}=" & vlngSIFRA_FIRME
+        rptRobNormativ1.RecordSelectionFormula = strUslov
         CrystalReportViewer1.ReportSource = rptRobNormativ1
         CrystalReportViewer1.DisplayGroupTree = False
     End Sub
