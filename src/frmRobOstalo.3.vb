@@ -25,7 +25,7 @@ Partial Public Class frmRobOstalo
                         StojiNaTB.Focus()
                     End If
                     Najveca(vTabela, Magacin)
-                    StojiNaTB.Name = "T2"
+                    If booPostoji_cit = True Then StojiNaTB = T2
                     T1_Enter(StojiNaTB, e)
                 Case "T2"
                     If IsNumeric(Val(T1.Text)) = False Then Exit Sub
