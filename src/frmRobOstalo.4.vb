@@ -98,6 +98,7 @@ Partial Public Class frmRobOstalo
         Call IzmenaLagera("+")
         If Ispravno = False Then
             Me.Close()
+            Exit Sub
         End If
 
         ' Snapshot of the new effect, used to undo it if every save attempt fails.
@@ -405,12 +406,15 @@ Partial Public Class frmRobOstalo
 
             Red1 = myTable1.Rows(br)
             KontoStari = Red1.Item("Konto")
+            PaziMag = Red1.Item("Magacin")
+            KojiMag = 0
+            PaziKonto = KontoStari
             Call NapuniCenu()
             Call IzmenaLagera("-")
             If Ispravno = False Then
                 Me.Close()
             End If
-            c = c_Stari
+            c_Stari = c
 
 
             With Red1
@@ -435,7 +439,7 @@ Partial Public Class frmRobOstalo
             If Ispravno = False Then
                 Me.Close()
             End If
-            c = c_Novi
+            c_Novi = c
             Gre = 0
             Do
                 Call FizickiUpis(myTable1)
