@@ -18,7 +18,7 @@ Partial Public Class frmRobOstaloM
                         lbl2.Text = strNaziv_cit
                         If booPostoji_cit Then Magacin = StojiNaTB.Text : Skok(StojiNaTB) Else StojiNaTB.Focus()
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
+                        If booPostoji_cit Then StojiNaTB = T2
                         Call T1_Enter(StojiNaTB, e)
                     Case "T2"
                         If Not IsNumeric(Val(T1.Text)) Then Exit Sub
