@@ -435,10 +435,11 @@ Partial Public Class frmRobOstaloM
             Red1 = myTable1.Rows(i)
             KontoStari = Red1.Item("Konto")
             'UKIDANJE STAVKE
+            PaziMag = Red1.Item("Magacin") : KojiMag = 0 : PaziKonto = KontoStari
             NapuniCenu() 'sve
             IzmenaLagera("-")
             If Not Ispravno Then Me.Close()
-            c = c_Stari
+            c_Stari = c
             With Red1
                 ' The date is rebuilt from the form boxes in month/day/year order for DateValue.
                 DatKal1 = T5.Text + "/" + T4.Text + "/" + T6.Text
@@ -457,7 +458,7 @@ Partial Public Class frmRobOstaloM
             NapuniCenu()
             IzmenaLagera("+")
             If Not Ispravno Then Me.Close()
-            c = c_Novi
+            c_Novi = c
             'UPAMTI GREŠKU
             Gre = 0
             Do
