@@ -97,13 +97,6 @@ Public Class frmRobPDVoKur
 
     Private Sub cmdObradi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdObradi.Click
 
-        ' Only this firm's rows are removed here. The two helper tables below are emptied for all
-        ' firms.
-        gSQL = "DELETE * FROM RobPDVKur WHERE Firma = " & vlngSIFRA_FIRME
-        mySelectComand.CommandText = gSQL
-        mySelectComand.Connection = cnADONet1
-        Razno = mySelectComand.ExecuteNonQuery()
-
         ' The strings are built month first, so T1=5 and T2=3 give "3/5/..." for the 5th of March.
         ' IsDate and DateValue parse them using the current culture. The INSERT also embeds them
         ' in #...# literals, which Access SQL reads month first.
@@ -120,6 +113,13 @@ Public Class frmRobPDVoKur
             MsgBox("NE VALJA DATUM.", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "PDV ! ")
             Exit Sub
         End If
+
+        ' Only this firm's rows are removed here. The two helper tables below are emptied for all
+        ' firms.
+        gSQL = "DELETE * FROM RobPDVKur WHERE Firma = " & vlngSIFRA_FIRME
+        mySelectComand.CommandText = gSQL
+        mySelectComand.Connection = cnADONet1
+        Razno = mySelectComand.ExecuteNonQuery()
 
         ProgressBar1.Value = 0
         ' This handler never re-enables the button. Completion is shown by the title text and
