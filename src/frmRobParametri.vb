@@ -78,6 +78,7 @@ Public Class frmRobParametri
                     Case "T2", "T3", "T4"
                         If vbooZapisPostoji = True Then
                             BrisiZapis()
+                            If vbooZapisPostoji = True Then Exit Sub
                             BrisiFormu(0)
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
