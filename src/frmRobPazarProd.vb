@@ -72,7 +72,7 @@ Public Class frmRobPazarProd
               StojiNaTB.Focus()
             End If
             Najveca(vTabela, Magacin)
-            StojiNaTB.Name = "T2"
+            If booPostoji_cit Then StojiNaTB = T2
             T1_Enter(StojiNaTB, e)
           Case "T2"
             If Not IsNumeric(Val(T2.Text)) Then Exit Sub
@@ -132,7 +132,11 @@ Public Class frmRobPazarProd
             ' On a new document T16 is entered as a gross amount and the VAT is subtracted to get
             ' the base, for example 1200 - 200 = 1000. A loaded document (vbooIspravka) already
             ' holds the net base, so it is left alone.
-            If Not vbooIspravka Then T16.Text = Val(T16.Text) - Val(T17.Text)
+            If Not vbooIspravka Then
+              If T16.Text <> CStr(T17.Tag) Then T16.Tag = T16.Text
+              T16.Text = Val(CStr(T16.Tag)) - Val(T17.Text)
+              T17.Tag = T16.Text
+            End If
             Skok(StojiNaTB)
           Case "T19"
             ' Same rule for the special rate: on new documents only, the gross amount minus the
@@ -144,11 +148,13 @@ Public Class frmRobPazarProd
             lblOsnovica.Text = iOsnovica
             iPDV = Val(T17.Text) + Val(T19.Text)
             lblPdv.Text = iPDV
-            ' The totals are Integer, so the decimal amounts from Val are rounded when assigned,
-            ' with halves going to the even number (2.5 becomes 2). Example: takings 1200, base
+            ' The totals shown are Integer, so the decimal amounts from Val are rounded when assigned,
+            ' with halves going to the even number (2.5 becomes 2). The difference is taken from the
+            ' unrounded amounts. Example: takings 1200, base
             ' 1000 and VAT 200 give 1200 - 1200 = 0. Any other result turns the label red.
-            lblUkupno.Text = Val(iPazar - (iOsnovica + iPDV))
-            If Not Val(lblUkupno.Text) = 0 Then lblUkupno.BackColor = Color.Red Else lblUkupno.BackColor = Boja
+            Dim dRazlika As Decimal = (CDec(Val(T12.Text)) + CDec(Val(T13.Text)) + CDec(Val(T14.Text)) + CDec(Val(T15.Text))) - (CDec(Val(T16.Text)) + CDec(Val(T18.Text)) + CDec(Val(T20.Text)) + CDec(Val(T17.Text)) + CDec(Val(T19.Text)))
+            lblUkupno.Text = dRazlika.ToString()
+            If Not dRazlika = 0 Then lblUkupno.BackColor = Color.Red Else lblUkupno.BackColor = Boja
             Skok(StojiNaTB)
           Case "T21"
             ' The payment date is optional. An empty or zero day skips the range check.
@@ -246,6 +252,7 @@ Public Class frmRobPazarProd
       BrisiFormu(3)
       vbooZapisPostoji = False
       vbooIspravka = False
+      T17.Tag = Nothing
       Parametri()
       Exit Sub
     End If
