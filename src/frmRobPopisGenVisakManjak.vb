@@ -70,9 +70,8 @@ Public Class frmRobPopisGenVisakManjak
             CitajTabelu1(myTable1, strSQL, " ")
 
             BrojRedovaW1 = myTable1.Rows.Count
-            ' Exiting here also skips the shortage pass, so when there are no surplus lines no
-            ' shortage document is made either.
-            If BrojRedovaW1 < 1 Then Exit For
+            ' A pass with no lines makes no document, and the other pass still runs.
+            If BrojRedovaW1 < 1 Then Continue For
 
             Dim RSD As New DataTable
 
