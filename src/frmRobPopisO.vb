@@ -22,10 +22,11 @@ Public Class frmRobPopisO
     Private Sub frmRobPopisO_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         
         ' Activated fires again whenever the form regains focus. After the first run Prekini is
-        ' True, so any later activation closes the form instead of reading the document number
-        ' again.
+        ' True, so a later activation before processing starts closes the form instead of reading
+        ' the document number again; one during or after processing (a message box closing) leaves
+        ' the form and T1 as they are.
         If Prekini = True Then
-            Me.Close()
+            If cmdObradi.Enabled Then Me.Close()
             Exit Sub
         End If
         Dim Tabela As New DataTable
@@ -88,6 +89,12 @@ Public Class frmRobPopisO
         gSQL = "SELECT MAX(RB) AS [rbb], MAX(Konto) AS [KONT], MAX(BrojDokumenta) AS [BrojD], MAX(DatDokumenta) AS [DatDok]" & " FROM RobPopisKon WHERE Firma= " & vlngSIFRA_FIRME & "AND Magacin= " & vlngSIFRA_RAC & " AND BrojDokumenta = " & Val(T1.Text) & ""
         CitajTabeluM(myTableM, gSQL, " ")
         BrojRedovaWM = myTableM.Rows.Count()
+        If IsDBNull(RedWM("BrojD")) Then
+            myTableM.Reset()
+            MsgBox("Nema stavki u Popisu", MsgBoxStyle.Information, "Obavestenje")
+            cmdKraj.Enabled = True
+            Exit Sub
+        End If
         Konto = RedWM("KONT")
         rbb = RedWM("rbb")
         BrojDok = RedWM("BrojD")
@@ -123,7 +130,6 @@ Public Class frmRobPopisO
                     ' item was counted.
                     If BrojRedovaWM = 1 Then
                         RedWM = myTableM.Rows(0)                             'postoji artikal PUNI TABELU RobPopisKon od prvog reda
-                        rbb = BrojRedovaWM
                         If vRacInd1 = "MP" Then
                             If RedWM("Cena") <> RedW1("Cena") Then
                                 MsgBox("Doslo je do promene cene na artiklu : " & RedW1("SifArtikla") & "CENE : " & RedWM("Cena") & " " & RedW1("Cena"), MsgBoxStyle.OkOnly, "Ispravite je u POPISU")
@@ -148,6 +154,7 @@ Public Class frmRobPopisO
                         RedWM("Izlaz") = RedW1("Ulaz") - RedW1("Izlaz")
                         If RedWM("Ulaz") < RedWM("Izlaz") Then
                             RedWM("Pot") = RedWM("Izlaz") - RedWM("Ulaz")
+                            RedWM("Dug") = 0
                         Else
                             RedWM("Dug") = RedWM("Ulaz") - RedWM("Izlaz")
                         End If
