@@ -38,6 +38,7 @@ Public Class frmRobPrePutnici
 
         If Not IsDate(DatKal1) Or Not IsDate(DatKal2) Then
             MsgBox("Nije dobar format datuma", , "Obavestenje")
+            cmdPrikazi.Enabled = True
             Exit Sub
         End If
 
@@ -45,6 +46,7 @@ Public Class frmRobPrePutnici
         ' selects nothing.
         If DateValue(DatKal2) > Today Then
             MsgBox("Ne moze unapred", , "Obavestenje")
+            cmdPrikazi.Enabled = True
             Exit Sub
         End If
 
@@ -160,11 +162,14 @@ Public Class frmRobPrePutnici
 
         End If
 
-        ' This has no Firma filter, so every row in the table gets this date range.
-        vstrSQLSel = "UPDATE RobRealizacija SET RobRealizacija.OdD = #" & DatKal1 & "#, RobRealizacija.DoD = #" & DatKal2 & "#"
+        ' Only this firm's rows get this date range.
+        vstrSQLSel = "UPDATE RobRealizacija SET RobRealizacija.OdD = #" & DatKal1 & "#, RobRealizacija.DoD = #" & DatKal2 & "# WHERE RobRealizacija.Firma = ?"
         mySelectComand.CommandText = vstrSQLSel
         mySelectComand.Connection = cnADONet1
+        mySelectComand.Parameters.Clear()
+        mySelectComand.Parameters.AddWithValue("?", vlngSIFRA_FIRME)
         Razno = mySelectComand.ExecuteNonQuery
+        mySelectComand.Parameters.Clear()
 
         Dim tabelaKupac As New System.Data.DataTable
         CitajTabelu(tabelaKupac, "SELECT * FROM MatKonto where Sifra = '0'", " ")
@@ -239,6 +244,7 @@ Public Class frmRobPrePutnici
             frmStampa.ShowDialog()
 
         End If
+        cmdPrikazi.Enabled = True
     End Sub
 
     Private Sub cmdKraj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdKraj.Click
