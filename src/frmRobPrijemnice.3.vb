@@ -3,6 +3,9 @@ Imports Microsoft.Office.Interop
 Partial Public Class frmRobPrijemnice
     Inherits System.Windows.Forms.Form
 
+    Private vT15Pretvoreno As String = ""
+    Private vT26Pretvoreno As String = ""
+
     ''' <summary>
     ''' One handler serves every T field. StojiNaTB and ImePolja hold the field that raised the key.
     ''' On Enter, a failed check exits with focus left on that field, and Skok moves on only after
@@ -28,9 +31,10 @@ Partial Public Class frmRobPrijemnice
                             Skok(StojiNaTB)
                         Else
                             StojiNaTB.Focus()
+                            Exit Sub
                         End If
                         Najveca(vTabela, Magacin) 'trazim najveci broj dokumenta
-                        StojiNaTB.Name = "T2"
+                        StojiNaTB = T2
                         T1_Enter(StojiNaTB, e)
                     Case Is = "T2"
 
@@ -135,11 +139,12 @@ Partial Public Class frmRobPrijemnice
                         Skok(StojiNaTB)
                     Case Is = "T15"
                         If Len(StojiNaTB.Text) < 1 Then Exit Sub
-                        If vbooIspravka = False Then
+                        If vbooIspravka = False And T15.Text <> vT15Pretvoreno Then
                             ' The foreign amount is converted only on new entry, so a corrected
                             ' value is not multiplied by Kurs again. For example, 100 at Kurs
                             ' 117.5 becomes 11750.
                             T15.Text = Val(T15.Text) * Kurs 'UVOZ
+                            vT15Pretvoreno = T15.Text
                         End If
                         Izgled(StojiNaTB.Name, 2)
                         Skok(StojiNaTB)
@@ -233,9 +238,10 @@ Partial Public Class frmRobPrijemnice
                         Skok(StojiNaTB)
                     Case Is = "T26"
                         If Val(StojiNaTB.Text) = 0 Then Exit Sub
-                        If vbooIspravka = False Then
+                        If vbooIspravka = False And T26.Text <> vT26Pretvoreno Then
                             ' The price is converted the same way as T15: only outside correction.
                             T26.Text = Val(T26.Text) * Kurs 'UVOZ
+                            vT26Pretvoreno = T26.Text
                         End If
                         Izgled("T26", 5)
                         StojiNaTB.BackColor = Color.White
@@ -318,12 +324,12 @@ Partial Public Class frmRobPrijemnice
                 T1_Enter(StojiNaTB, e)
             Case Is = Keys.PageDown
                 If vbooPostoji = False Then Exit Sub
-                If TekuciRed + 1 >= BrojRedova Then Exit Sub
+                If TekuciRed + 1 >= BrojRedova And (vbooIspravka = True Or TekuciRed + 1 > BrojRedova) Then Exit Sub
                 TekuciRed += 1
-                Red1 = myTable1.Rows.Item(TekuciRed)
-                KontoStari = Red1.Item("Konto")
                 If vbooIspravka = False Then
                     If TekuciRed >= BrojRedova Then
+                        ' The new line is saved after the last row, which TekuciRed must keep pointing at.
+                        TekuciRed = BrojRedova - 1
                         BrisiFormu(24)
                         vintIndexTB.Enabled = False
                         IdiNaTxt.Enabled = True
@@ -332,6 +338,8 @@ Partial Public Class frmRobPrijemnice
                         Exit Sub
                     End If
                 End If
+                Red1 = myTable1.Rows.Item(TekuciRed)
+                KontoStari = Red1.Item("Konto")
                 PrikaziZapis(0)
                 T1_Enter(StojiNaTB, e)
 
