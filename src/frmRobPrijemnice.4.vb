@@ -103,6 +103,11 @@ Partial Public Class frmRobPrijemnice
                         T19.Text = dd
                         T20.Text = mm
                         T21.Text = gg
+                    Else
+                        DatKal3 = ""
+                        T19.Text = ""
+                        T20.Text = ""
+                        T21.Text = ""
                     End If
                     T22.Text = .Item("IndikatorCeneDob")
                     T23.Text = .Item("Konto")
@@ -241,7 +246,7 @@ Partial Public Class frmRobPrijemnice
                         Zavisni = Format(Val(T25.Text) * Val(T28.Text), "0.00")
                     End If
                 Else
-                    If Val(T15.Text) <> 0 Or PiceHrana = 0 Then
+                    If Val(T15.Text) <> 0 And PiceHrana = 0 Then
 
                         If Val(T17.Text) = 0 Then
                             ' Example: invoice landed costs 100 on an invoice of 1000 give a
@@ -352,7 +357,10 @@ Partial Public Class frmRobPrijemnice
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then
+                Me.Close()
+                Exit Sub
+            End If
             c_Stari = c
         End If
 
