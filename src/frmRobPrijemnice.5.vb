@@ -243,7 +243,7 @@ Partial Public Class frmRobPrijemnice
                 IzmenaLagera("-")
                 If Ispravno = False Then Me.Close()
 
-                c = c_Stari
+                c_Stari = c
                 Red = Red1
                 ' DateValue parses the joined parts under the current culture and throws if they
                 ' do not form a valid date.
@@ -307,7 +307,7 @@ Partial Public Class frmRobPrijemnice
 
                 If Ispravno = False Then Me.Close()
 
-                c = c_Novi
+                c_Novi = c
                 Gre = 0
                 Do
                     FizickiUpis(myTable1)
