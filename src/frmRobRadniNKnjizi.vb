@@ -12,8 +12,10 @@ Public Class frmRobRadniNKnjizi
     Private Sub frmRobRadniNKnjizi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         strSQL = "SELECT max(BrojDokumenta)as BrojRN, max(DatDokumenta) as Dat, max(MagacinMaterijala) as MagMat FROM RobRadniNalog WHERE " & _
         "Firma =" & vlngSIFRA_FIRME & " AND Magacin =" & vlngSIFRA_RAC & _
-        " AND Proknjizen = False"
-        CitajTabeluC(myTableC, strSQL, " ")
+        " AND Proknjizen = False AND BrojDokumenta = (SELECT max(BrojDokumenta) FROM RobRadniNalog WHERE " & _
+        "Firma = ? AND Magacin = ? AND Proknjizen = False)"
+        CitajTabeluP(myTableC, strSQL, vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        RedWc = myTableC.Rows(0)
         ' An aggregate query always returns one row. With no unposted orders, every column in that
         ' row is DBNull.
         If IsDBNull(RedWc.Item("BrojRN")) Then
