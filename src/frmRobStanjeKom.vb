@@ -14,7 +14,12 @@ Public Class frmRobStanjeKom
         If RadioButton2.Checked = True Then strUslov = "{RobStanjeKom.Firma}=" & vlngSIFRA_FIRME & " and {RobStanjeKom.Magacin}= " & Val(T1.Text) & "  and {RobStanjeKom.Konto}= '" & Replace(T2.Text, "'", "''") & "' and ({RobStanjeKom.Dug} <> {RobStanjeKom.Pot} or {RobStanjeKom.Ulaz} <> {RobStanjeKom.Izlaz})"
 
         report.RecordSelectionFormula = strUslov
+        Dim stari As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
         CrystalReportViewer1.ReportSource = report
+        If stari IsNot Nothing Then
+            stari.Close()
+            stari.Dispose()
+        End If
         CrystalReportViewer1.DisplayGroupTree = False
     End Sub
 
@@ -32,6 +37,11 @@ Public Class frmRobStanjeKom
     End Sub
 
     Private Sub frmRobStanjeKom_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Dim rpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        If rpt IsNot Nothing Then
+            rpt.Close()
+            rpt.Dispose()
+        End If
         CloseMinForma(Me)
         Me.Dispose()
     End Sub
