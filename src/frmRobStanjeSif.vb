@@ -13,6 +13,7 @@ Public Class frmRobStanjeSif
         If TipK = 9 Then
             Dim report As New rptRobLagerStanje
             ' reportG keeps the last report so FormClosed can dispose it.
+            If reportG IsNot Nothing Then reportG.Dispose()
             reportG = report
             report.DataSourceConnections(0).SetConnection(putD, putD, False)
 
@@ -25,13 +26,12 @@ Public Class frmRobStanjeSif
             Me.CrystalReportViewer1.DisplayGroupTree = False
             Me.CrystalReportViewer1.Refresh()
             Me.CrystalReportViewer1.Show()
-            ' Only mode 9 clears TipK, so after its first report any later click here matches no
-            ' branch and leaves the viewer as it is.
-            TipK = 0
+            ' TipK is kept, so any later click here rebuilds the report with the current filter.
         End If
 
         If TipK = 10 Then
             Dim report As New rptRobStanje
+            If reportG IsNot Nothing Then reportG.Dispose()
             reportG = report
             report.DataSourceConnections(0).SetConnection(putD, putD, False)
 
@@ -65,6 +65,7 @@ Public Class frmRobStanjeSif
 
         If TipK = 11 Then
             Dim report As New rptRobStanjeKonto
+            If reportG IsNot Nothing Then reportG.Dispose()
             reportG = report
             report.DataSourceConnections(0).SetConnection(putD, putD, False)
 
@@ -88,6 +89,7 @@ Public Class frmRobStanjeSif
 
         If TipK = 12 Then
             Dim report As New rptRobStanjePopis
+            If reportG IsNot Nothing Then reportG.Dispose()
             reportG = report
             report.DataSourceConnections(0).SetConnection(putD, putD, False)
 
