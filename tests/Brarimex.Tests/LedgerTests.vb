@@ -333,6 +333,19 @@ Public Class LedgerTests
     End Sub
 
     <Fact>
+    Public Sub BilansStanjaOduzimaKontoSaVodecomNulom()
+        TestDb.Prijavi()
+        Stavka("GKKartica", 1, 7, 1, "0220", 1000, 0)
+        Stavka("GKKartica", 1, 7, 2, "0230", 100, 0)
+        Stavka("GKKartica", 1, 7, 3, "2300", 50, 0)
+        Aop(1, 1, 2, "022", "-023")
+        Dim f = TestDb.Prikazi(New frmGkBilansStanjaPunjenje)
+        f.cmdObradi.PerformClick()
+        f.Close()
+        Assert.Equal(900.0, Tg("GkBilansStanja", 2))
+    End Sub
+
+    <Fact>
     Public Sub BilansUspehaPuniSabiraIIspravljaRucno()
         TestDb.Prijavi()
         Stavka("GKKartica", 1, 7, 1, "6010", 0, 900)
