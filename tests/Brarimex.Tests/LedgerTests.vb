@@ -371,6 +371,16 @@ Public Class LedgerTests
     End Sub
 
     <Fact>
+    Public Sub IspravkaBilansaUspehaBezAopRedaMenjaPostojeciRed()
+        TestDb.Prijavi()
+        TestDb.Upis("INSERT INTO GkBilansUspeha (Firma, AOPU, PG, TG) VALUES (1, 1050, 0, 100)")
+        Dim i = TestDb.Prikazi(New frmGkBilansUspehaIspravka)
+        TestDb.Unesi(i, "T1=1050", "T2=10", "T3=450")
+        i.Close()
+        Assert.Equal(450.0, Tg("GkBilansUspeha", 1050))
+    End Sub
+
+    <Fact>
     Public Sub BilansiSeIzvozeUXml()
         TestDb.Prijavi()
         TestDb.Upis("INSERT INTO GkBilansStanja (Firma, AOPU, PG, TG, PGp) VALUES (1, 2, 5, 1000, 0)")
