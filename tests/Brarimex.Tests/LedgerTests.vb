@@ -189,6 +189,15 @@ Public Class LedgerTests
     End Sub
 
     <Fact>
+    Public Sub BlagajnaNeUpisujeNultiIznos()
+        TestDb.Prijavi()
+        Dim f = Blagajna(1, 500)
+        Blagajna(1, 0, f)
+        f.Close()
+        Assert.Equal(1.0, Broj("SELECT COUNT(*) FROM GkBlagajna"))
+    End Sub
+
+    <Fact>
     Public Sub NalogIDnevnikBlagajneIBrisanjeDana()
         TestDb.Prijavi()
         Dim f = Blagajna(1, 500)
