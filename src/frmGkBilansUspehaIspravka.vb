@@ -89,6 +89,7 @@ Public Class frmGkBilansUspehaIspravka
                     Case "T1", "T2", "T3"
                         If vbooZapisPostoji = True Then
                             Call BrisiZapis()
+                            If vbooZapisPostoji Then Exit Sub
                             BrisiFormu(0)
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
