@@ -165,7 +165,7 @@ Public Class frmGkBilansUspehaPunjenje
                     ZnakMinus = True
                     ' Drops the leading minus and keeps at most three characters after it, so
                     ' "-7211" becomes "721".
-                    XXX = Val(Mid(XXX, 2, 3)).ToString()
+                    XXX = Mid(XXX, 2, 3)
                 End If
 
                 If Not Val(XXX) = 0 Then
