@@ -23,6 +23,7 @@ Public Class frmGkKarticaSif
 	Private customersByCityReport As ReportDocument
 	Private rptKonto_st As ReportDocument
 	Private prikazaniReport As ReportDocument
+	Private PeriodPostavljen As Boolean
     Private Const PARAMETER_FIELD_NAME As String = "DO"
 	
     Dim myTable1 As New DataTable
@@ -55,18 +56,21 @@ Public Class frmGkKarticaSif
         vstrKonto1 = T2.Text
         vstrKonto2 = T1.Text
 
-        ' Each activation resets the period to the whole of year vlngGODINA and overwrites any
-        ' dates typed before.
-        T3.Text = 1
-        T4.Text = 1
-        T5.Text = vlngGODINA
-        T6.Text = 31
-        T7.Text = 12
-        T8.Text = vlngGODINA
+        ' The first activation sets the period to the whole of year vlngGODINA; later ones keep
+        ' the dates typed since.
+        If Not PeriodPostavljen Then
+            PeriodPostavljen = True
+            T3.Text = 1
+            T4.Text = 1
+            T5.Text = vlngGODINA
+            T6.Text = 31
+            T7.Text = 12
+            T8.Text = vlngGODINA
 
-        ' Date literals inside #...# are built month/day/year, the same order used at 430 and 474.
-        DatKal1 = "01/01/" & vlngGODINA
-        DatKal2 = "12/31/" & vlngGODINA
+            ' Date literals inside #...# are built month/day/year, the same order used at 430 and 474.
+            DatKal1 = "01/01/" & vlngGODINA
+            DatKal2 = "12/31/" & vlngGODINA
+        End If
 
         vintIndexTB.Focus()
         vintIndexTB.Select(0, Len(vintIndexTB.Text))
