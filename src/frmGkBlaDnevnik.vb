@@ -118,6 +118,7 @@ Public Class frmGkBlaDnevnik
         ' Uses = on the date, unlike the balance queries' <, so each entry is counted once.
         strUslov = "{GkBlagajna.Firma}=" & vlngSIFRA_FIRME & " and {GkBlagajna.Sifra}=" & Val(T1.Text) & " and {GkBlagajna.DatDokumenta}= #" & DatKal1 & "#"
         Izvestaj.RecordSelectionFormula = strUslov
+        If TypeOf Me.CrystalReportViewer1.ReportSource Is rptGkBlaDnevnik Then Me.CrystalReportViewer1.ReportSource.Dispose()
         Me.CrystalReportViewer1.ReportSource = Izvestaj
         Me.CrystalReportViewer1.DisplayGroupTree = False
     End Sub
@@ -127,6 +128,7 @@ Public Class frmGkBlaDnevnik
     End Sub
 
     Private Sub frmGkBlaDnevnik_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If TypeOf Me.CrystalReportViewer1.ReportSource Is rptGkBlaDnevnik Then Me.CrystalReportViewer1.ReportSource.Dispose()
         CloseMinForma(Me)
         Me.Close()
         Me.Dispose()
