@@ -68,6 +68,7 @@ Public Class frmMatVd
                 End Select
                 If vbooZapisPostoji = True Then
                     BrisiZapis()
+                    If vbooZapisPostoji Then Exit Sub
                     BrisiFormu(0)
                     StojiNaTB.Enabled = False
                     T1.Enabled = True
