@@ -139,6 +139,7 @@ Partial Public Class frmGkSablon
 
                         If vbooZapisPostoji = True Then
                             BrisiZapis()
+                            If vbooZapisPostoji Then Exit Sub
                             BrisiFormu(3)                                 '3 znaci na start sa tec god. 1 sa drugim 2 sa trecim(ukljucujuci i redni br)
                             StojiNaTB.Enabled = False
                             ' T0 is enabled before Focus because a disabled control cannot take
