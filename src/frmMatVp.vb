@@ -71,6 +71,7 @@ Public Class frmMatVp
                 End Select
                 If vbooZapisPostoji = True Then
                     BrisiZapis()
+                    If vbooZapisPostoji Then Exit Sub
                     BrisiFormu(0)
                     lbl3.Text = ""
                     StojiNaTB.Enabled = False
