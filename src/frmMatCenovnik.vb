@@ -120,6 +120,7 @@ Public Class frmMatCenovnik
                         ' F11 deletes only a record loaded by PrikaziZapis.
                         If vbooZapisPostoji Then
                             BrisiZapis()
+                            If vbooZapisPostoji Then Exit Sub
                             BrisiFormu(2)
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
