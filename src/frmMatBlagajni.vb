@@ -101,6 +101,7 @@ Public Class frmMatBlagajni
 						If vbooZapisPostoji = True Then
 							' Delete is offered only from T2, T3 and T4.
 							Call BrisiZapis()
+							If vbooZapisPostoji Then Exit Sub
 							Call BrisiFormu(0)
 							StojiNaTB.Enabled = False
 							T1.Enabled = True
