@@ -70,6 +70,7 @@ Public Class frmMatKonto
                 End Select
                 If vbooZapisPostoji = True Then
                     BrisiZapis()
+                    If vbooZapisPostoji Then Exit Sub
                     BrisiFormu(0)
                     StojiNaTB.Enabled = False
                     T1.Enabled = True
