@@ -63,6 +63,7 @@ Public Class frmMatFirma
                 If ImePolja = "T1" Then Exit Sub
                 If vbooZapisPostoji = True Then
                     BrisiZapis()
+                    If vbooZapisPostoji Then Exit Sub
                     BrisiFormu(0)
                     PictureBox1.Image = Nothing
                     StojiNaTB.Enabled = False
