@@ -78,6 +78,7 @@ Public Class frmMatRac
                 End Select
                 If vbooZapisPostoji = True Then
                     BrisiZapis()
+                    If vbooZapisPostoji Then Exit Sub
                     BrisiFormu(0)
                     lbl4.Text = ""
                     StojiNaTB.Enabled = False
