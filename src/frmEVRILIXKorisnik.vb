@@ -52,6 +52,7 @@ Public Class frmEVRILIXKorisnik
                 If ImePolja = "T1" Then Exit Sub
                 If vbooZapisPostoji = True Then
                     BrisiZapis()
+                    If vbooZapisPostoji Then Exit Sub
                     BrisiFormu(0)
                     StojiNaTB.Enabled = False
                     T1.Enabled = True
