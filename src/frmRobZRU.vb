@@ -222,6 +222,7 @@ Public Class frmRobZRU
 
                         If vbooZapisPostoji Then
                             BrisiZapis()
+                            If vbooZapisPostoji Then Exit Sub
                             BrisiFormu(1)
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
