@@ -76,6 +76,7 @@ Public Class frmMatArtikla
                 End Select
                 If vbooZapisPostoji = True Then
                     BrisiZapis()
+                    If vbooZapisPostoji Then Exit Sub
                     BrisiFormu(0)
                     Nazivi()
                     StojiNaTB.Enabled = False
