@@ -101,7 +101,7 @@ Partial Public Class frmGkKontiranje
 
             BrDokN = Red.Item("BrojDokumenta")
             BrDokNOrginal = Red.Item("BrojDokumenta")
-            BiloStavki = False
+            If I = 0 Then BiloStavki = False
 
             ProgressBar1.Value = I
 
@@ -323,7 +323,7 @@ Partial Public Class frmGkKontiranje
 
             BrDokN = Red.Item("BrojDokumenta")
             BrDokNOrginal = Red.Item("BrojDokumenta")
-            BiloStavki = False
+            If I = 0 Then BiloStavki = False
 
             ProgressBar1.Value = I
 
