@@ -91,7 +91,7 @@ Partial Public Class frmGkKontiranje
             End If
             BrDokN = Red.Item("BrojDokumenta")
             BrDokNOrginal = Red.Item("BrojFakture").ToString
-            BiloStavki = False
+            If I = 0 Then BiloStavki = False
             ProgressBar1.Value = I
             VPw = Red.Item("Vp")
             Kontow = Red.Item("Konto")
