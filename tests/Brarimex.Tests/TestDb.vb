@@ -180,14 +180,14 @@ Public Module TestDb
         Upis("UPDATE GkSablon SET " & postavke & " WHERE Vp = 1")
     End Sub
 
-    ''' <summary>Posts documents <paramref name="broj"/> of that kind ("09-Ulazni troskovi", ...) into today's voucher 1/<paramref name="nalog"/> through frmGkKontiranje.</summary>
-    Public Sub Kontiraj(ByVal vrsta As String, ByVal nalog As Integer, ByVal broj As Integer)
+    ''' <summary>Posts documents <paramref name="broj"/> (to <paramref name="doBroja"/>, if given) of that kind ("09-Ulazni troskovi", ...) into today's voucher 1/<paramref name="nalog"/> through frmGkKontiranje.</summary>
+    Public Sub Kontiraj(ByVal vrsta As String, ByVal nalog As Integer, ByVal broj As Integer, Optional ByVal doBroja As Integer = 0)
         Dim f As frmGkKontiranje = Prikazi(New frmGkKontiranje)
         f.ComboBox1.Text = vrsta
         Pozovi(f, "ComboBox1_LostFocus")
         Unesi(f, "T1=1", "T2=" & nalog)
         Unesi(f, Danas("T3", "T4", "T5"))
-        Unesi(f, "T6=" & broj, "T7=" & broj)
+        Unesi(f, "T6=" & broj, "T7=" & If(doBroja = 0, broj, doBroja))
         Pozovi(f, "cmdKontiraj_Click")
         f.Close()
     End Sub

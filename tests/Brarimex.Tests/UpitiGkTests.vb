@@ -28,6 +28,49 @@ Public Class UpitiGkTests
     End Sub
 
     ''' <summary>
+    ''' Wholesale calculation 7 on two accounts (1320: 100 + margin 20 + VAT 20, 1321: 50 + 10 + 10,
+    ''' invoice 180): the gap booked for the first row is evened out by the second, and the voucher balances.
+    ''' </summary>
+    <Fact>
+    Public Sub KontiranjeKalkulacijeNaDvaKontaPraviUravnotezenNalog()
+        TestDb.Prijavi()
+        Kalkulacija(7, 1, "1320", 20, 100, 20, 120)
+        Kalkulacija(7, 2, "1321", 10, 50, 10, 60)
+        TestDb.Sablon(SablonKalkulacije)
+        TestDb.Upis("UPDATE GkSablon SET Konto = '1321'")
+        TestDb.Sablon(SablonKalkulacije)
+        TestDb.Kontiraj("01-Kalkulacija na veliko", 3, 7)
+        Dim t = TestDb.Redovi("SELECT SUM(Dug), SUM(Pot) FROM GkNalog WHERE Firma = ? AND Vd = 1 AND Nalog = 3", vlngSIFRA_FIRME)
+        Assert.Equal({210.0, 210.0}, {CDbl(t.Rows(0)(0)), CDbl(t.Rows(0)(1))})
+        Assert.True(CBool(TestDb.Redovi("SELECT Proknjizen FROM RobKalV WHERE Firma = ? AND BrojDokumenta = 7", vlngSIFRA_FIRME).Rows(0)(0)))
+    End Sub
+
+    ''' <summary>
+    ''' Calculation 7 ends with a row on account 1321, which has no template: calculation 8 after it
+    ''' is still posted with its own lines, its supplier's among them.
+    ''' </summary>
+    <Fact>
+    Public Sub KontiranjeBezSablonaZaPoslednjiRedNeKvariSledecuKalkulaciju()
+        TestDb.Prijavi()
+        Kalkulacija(7, 1, "1320", 20, 100, 20, 120)
+        Kalkulacija(7, 2, "1321", 10, 50, 10, 60)
+        Kalkulacija(8, 1, "1320", 20, 100, 20, 120)
+        TestDb.Sablon(SablonKalkulacije)
+        TestDb.Kontiraj("01-Kalkulacija na veliko", 3, 7, 8)
+        Dim t = TestDb.Redovi("SELECT Konto, SUM(Dug), SUM(Pot) FROM GkNalog WHERE Firma = ? AND Vd = 1 AND Nalog = 3 AND BrDok = 'F-8' GROUP BY Konto ORDER BY Konto", vlngSIFRA_FIRME)
+        Assert.Equal({"1320 120 0", "1329 0 20", "2700 20 0", "4350 0 120"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & CDbl(r(1)) & " " & CDbl(r(2))).ToArray())
+        Assert.True(CBool(TestDb.Redovi("SELECT Proknjizen FROM RobKalV WHERE Firma = ? AND BrojDokumenta = 8", vlngSIFRA_FIRME).Rows(0)(0)))
+    End Sub
+
+    Private Const SablonKalkulacije As String = "KontoPot = '4350', KontoDug1 = '2700', KontoPot4 = '1329', KontoDug5 = '1320'"
+
+    ''' <summary>Line <paramref name="rb"/>, of tariff 1, of wholesale calculation F-<paramref name="broj"/>, whose invoice is 180 (7) or 120 (8).</summary>
+    Private Shared Sub Kalkulacija(ByVal broj As Integer, ByVal rb As Integer, ByVal konto As String, ByVal porez As Double, ByVal nabavna As Double, ByVal marza As Double, ByVal vp As Double)
+        TestDb.Upis("INSERT INTO RobKalV (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Vd, Nalog, Vp, SifKomitenta, BrojFakture, IznosFakture, DatumValute, SifArtikla, Kolicina, Tb, PPor1Iznos, NabVrednost, MarzaIznos, VpVrednost, AvansnaS) " & _
+            "VALUES (?, ?, ?, ?, ?, ?, 1, 1, 1, 1, ?, ?, ?, 'A1', 1, 1, ?, ?, ?, ?, 0)", vlngSIFRA_FIRME, vlngSIFRA_RAC, broj, rb, Today, konto, "F-" & broj, If(broj = 7, 180, 120), Today, porez, nabavna, marza, vp)
+    End Sub
+
+    ''' <summary>
     ''' Posting work order 1 (4 of product P1, whose normative takes 2.5 of material M1) makes
     ''' requisition 1 in the materials warehouse: 10 of M1 at its purchase price 8, taken off its stock.
     ''' </summary>
