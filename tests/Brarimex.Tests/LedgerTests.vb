@@ -264,6 +264,22 @@ Public Class LedgerTests
         Assert.Equal(120.0, CDbl(t.Rows(0)("Dug")))
     End Sub
 
+    <Fact>
+    Public Sub RazlikaUCeniVelikogStanjaZadrzavaPareUNalogu()
+        TestDb.Prijavi()
+        Dim konta = {"1320", "1329", "5011"}
+        Dim iznosi = {1000.0, -200.0, 12345678.9}
+        For i = 0 To 2
+            TestDb.Upis("INSERT INTO GKKartica (Firma, Vd, Nalog, RB, Konto, Pkonto, DatumNal, Dug, Pot) VALUES (1, 1, 1, ?, ?, '100', ?, ?, ?)", _
+                        i + 1, konta(i), New Date(TestDb.Godina, 1, 5), Math.Max(iznosi(i), 0), Math.Max(-iznosi(i), 0))
+        Next
+        Dim f = TestDb.Prikazi(New frmGkRazUCeni)
+        TestDb.Unesi(f, "T1=1", "T2=40", "T3=31", "T4=1", "T5=" & (TestDb.Godina - 2000), "T6=1320", "T7=100", "T8=1329", "T9=100", "T10=5011", "T11=100")
+        f.cmdKontiraj.PerformClick()
+        f.Close()
+        Assert.Equal(2469135.78, CDbl(TestDb.Redovi("SELECT Dug FROM GkNalog WHERE Vd = 1 AND Nalog = 40 AND Konto = '1329'").Rows(0)(0)))
+    End Sub
+
     ' ---- G18-G20 custom report: groups, links, processing ----
 
     <Fact>
