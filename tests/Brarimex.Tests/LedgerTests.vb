@@ -538,6 +538,18 @@ Public Class LedgerTests
         Assert.Equal("Pocetno Stanje", t.Rows(0)("BrDok"))
     End Sub
 
+    <Fact>
+    Public Sub PocetnoStanjeBezBazePrethodneGodineCuvaPreuzetoStanje()
+        Analitika()
+        Stavka("GkAnalitika", 150, 1, 1, "2040", 600, 0, 5)
+        Brarimex.Mobule1.Godina = TestDb.Godina
+        Dim f = TestDb.Prikazi(New frmFAPocStanje)
+        f.cmdPreuzmi.PerformClick()
+        f.Close()
+        Assert.Contains("Obavestenje", TestDb.Poruke)
+        Assert.Equal(600.0, Broj("SELECT SUM(Dug) FROM GkAnalitika WHERE Firma = 1 AND Vd = 150 AND Nalog = 1"))
+    End Sub
+
     ' ---- G1 voucher correction, F1 analytic voucher print, G28 compensation print ----
 
     <Fact>
