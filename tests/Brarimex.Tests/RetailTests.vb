@@ -184,6 +184,21 @@ Public Class RetailTests
         Assert.Equal("PROIZVOD", t.Rows(0)("Opis1"))
     End Sub
 
+    ''' <summary>Label 2 shown and printed, then deleted with F11: label 2 goes and label 1 stays.</summary>
+    <Fact>
+    Public Sub DeklaracijaPosleStampeBriseSeOnaSaEkrana()
+        TestDb.Prijavi(0)
+        KrozMeni(Of frmRobDeklaracija)("mnuDeklaracija", Sub(f)
+                                                             Unesi(f, "TextBox1=1", "T1=PRVA", "T8=1", "TextBox1=2", "T1=DRUGA", "T8=1", "TextBox1=2")
+                                                             TestDb.Kad("frmStampa", Sub(s) s.Close())
+                                                             f.cmdStampaj.PerformClick()
+                                                             TestDb.UzDa(Sub() TestDb.Taster(f, "T1_KeyDown", f.T2, "", Keys.F11))
+                                                         End Sub)
+        Dim t = TestDb.Redovi("SELECT * FROM RobDeklaracija WHERE Firma = ?", vlngSIFRA_FIRME)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal("PRVA", t.Rows(0)("Opis1"))
+    End Sub
+
     <Fact>
     Public Sub MagacinskaPrijemnicaIOtpremnicaMenjajuMagCene()
         Sifarnici(4)
