@@ -150,10 +150,10 @@ Partial Public Class frmRobFakKO
             Porezi = 0 : IznosP1 = 0 : IznosP2 = 0 : IznosP3 = 0 : IznosP4 = 0
         End If
 
-        ' For MP the gross stays the entered amount, and the net is gross minus taxes.
+        ' For MP the gross is the entered amount less the discounts, and the net is gross minus taxes.
         If vRacInd1 = "MP" Then
-            VBP = BFV
-            NFV = BFV - Porezi
+            VBP = BFV - Rabat - Rabat2
+            NFV = VBP - Porezi
         Else
             VBP = BFV - Rabat - Rabat2 + Porezi
 
@@ -421,7 +421,7 @@ Partial Public Class frmRobFakKO
         If vNabavnaCena Then
             ' With vNabavnaCena the value is quantity × purchase price, for example 5 × 80.00 =
             ' 400.00.
-            c.Pot = Format(Red("Kolicina") * vCenaNabavna, "0.00")
+            c.Pot = Format(Red("Kolicina") * Red("NabavnaCena"), "0.00")
         End If
         c.Dug = 0
         c.NabCena = 0
