@@ -163,11 +163,11 @@ Partial Public Class frmRobFakUsluga
         If Val(T19.Text) = 1 Or vstrPDV_FIRME = "NE" Or vstrPDV_KOMITENTA = "OS" Then
             Porezi = 0 : IznosP1 = 0 : IznosP2 = 0 : IznosP3 = 0 : IznosP4 = 0
         End If
-        ' In retail, the gross value stays what was entered and the net value is the gross minus
-        ' taxes. For example, BFV 120 with 20% tax gives tax 20, NFV 100, VBP 120.
+        ' In retail, the gross value is what was entered less the discount and the net value is the
+        ' gross minus taxes. For example, BFV 120 with 20% tax gives tax 20, NFV 100, VBP 120.
         If vRacInd1 = "MP" Then
-            VBP = BFV
-            NFV = BFV - Porezi
+            VBP = BFV - Rabat
+            NFV = VBP - Porezi
         Else
             ' In wholesale, tax is added on top of the discounted value. For example, 3 x 12.50 =
             ' 37.50, a 10% discount of 3.75 leaves 33.75, and 20% tax of 6.75 gives VBP 40.50.
