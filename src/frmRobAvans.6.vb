@@ -171,11 +171,11 @@ Partial Public Class frmRobAvans
 			IznosP4 = 0
 		End If
 
-		' For retail, the gross value stays the entered amount and the net is what remains after
-		' taxes. Otherwise, taxes are added on top of the discounted value.
+		' For retail, the gross value is the entered amount less the discount and the net is what
+		' remains after taxes. Otherwise, taxes are added on top of the discounted value.
 		If vRacInd1 = "MP" Then
-			VBP = BFV
-			NFV = BFV - Porezi
+			VBP = BFV - Rabat
+			NFV = VBP - Porezi
 		Else
 
 			VBP = BFV - Rabat + Porezi
