@@ -84,10 +84,10 @@ Partial Public Class frmRobAvansUsluga
             Porezi = 0 : IznosP1 = 0 : IznosP2 = 0 : IznosP3 = 0 : IznosP4 = 0
         End If
         If vRacInd1 = "MP" Then
-            ' In retail the gross stays the entered amount and the net becomes gross minus tax,
-            ' e.g. 125.00 - 18.75 = 106.25. Wholesale adds tax to the discounted amount, e.g.
-            ' 125.00 - 12.50 + 22.50 = 135.00.
-            VBP = BFV : NFV = BFV - Porezi
+            ' In retail the gross is the entered amount less the discount and the net becomes gross
+            ' minus tax, e.g. 125.00 - 12.50 - 18.75 = 93.75. Wholesale adds tax to the discounted
+            ' amount, e.g. 125.00 - 12.50 + 22.50 = 135.00.
+            VBP = BFV - Rabat : NFV = VBP - Porezi
         Else
             VBP = BFV - Rabat + Porezi
         End If
