@@ -296,10 +296,10 @@ Public Class frmRobFakGenObr
             IznosP3 = 0
             IznosP4 = 0
         End If
-        ' For MP the gross value is BFV itself, and the net value is BFV minus the taxes.
+        ' For MP the gross value is BFV less the discount, and the net value is that minus the taxes.
         If vRacInd1 = "MP" Then
-            VBP = BFV
-            NFV = BFV - Porezi
+            VBP = BFV - Rabat
+            NFV = VBP - Porezi
         Else
             VBP = (BFV - Rabat - Rabat2 + Porezi)
         End If
