@@ -11,7 +11,7 @@ Partial Public Class frmRob
     Private Sub mnuOstalo_Click(ByVal sender As System.Object, _
         ByVal e As System.EventArgs) Handles mnuOstalo.Click
 
-        If TipObjekta < 0 And TipObjekta > 2 Then
+        If TipObjekta < 0 Or TipObjekta > 2 Then
             MsgBox("Promenite objekat ovo je veleprodaja", , "PAZNJA")
         End If
         NazivFormeGrid = frmRobOstalo
