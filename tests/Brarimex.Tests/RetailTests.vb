@@ -595,6 +595,21 @@ Public Class RetailTests
         Assert.Equal(3.0, CDbl(TestDb.Lager("A2")("Izlaz")))
     End Sub
 
+    ''' <summary>The only invoice basis, shown again and deleted with F11: it is gone and the form stays open.</summary>
+    <Fact>
+    Public Sub GeneratorBriseJedinuOsnovu()
+        Sifarnici(0)
+        TestDb.Komitent("PARTNER DOO")
+        KrozMeni(Of frmRobFakGen)("UnosenjeOsnovaToolStripMenuItem", Sub(f)
+                                                                         Unesi(f, "T9=1320")
+                                                                         Unesi(f, "T2=1", "T3=1", "T4=A1", "T5=2", "T6=100", "T7=0", "T8=MESECNO")
+                                                                         Unesi(f, "T2=1", "T3=1", "T4=A1")
+                                                                         TestDb.UzDa(Sub() TestDb.Taster(f, "T1_KeyDown", f.T4, "A1", Keys.F11))
+                                                                         Assert.False(f.IsDisposed)
+                                                                     End Sub)
+        Assert.Equal(0, TestDb.Redovi("SELECT * FROM RobFakGen WHERE Firma = ?", vlngSIFRA_FIRME).Rows.Count)
+    End Sub
+
     <Fact>
     Public Sub AutomatskaNivelacijaPraviOstaliDokument()
         Sifarnici(0)
