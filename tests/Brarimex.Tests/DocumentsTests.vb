@@ -49,6 +49,25 @@ Public Class DocumentsTests
         Assert.Equal(3.0, CDbl(TestDb.Lager("A2")("Izlaz")))
     End Sub
 
+    ''' <summary>A retail invoice line of 1 × 120 (tax included, 20%) at 10% discount: gross 108, net 90, tax 18.</summary>
+    <Fact>
+    Public Sub MaloprodajnaFakturaOduzimaRabat()
+        TestDb.Prijavi(1)
+        TestDb.Komitent("KUPAC DOO")
+        TestDb.Artikli()
+        Dim f As frmRobFak = TestDb.Prikazi(New frmRobFak)
+        TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
+        TestDb.Unesi(f, "T2=" & f.T2.Text, "T3=")
+        TestDb.Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+        TestDb.Unesi(f, "T7=2", "T8=1", "T9=1", "T10=1", "T11=OTP-1")
+        TestDb.Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+        TestDb.Unesi(f, "T15=1", "T16=Nema", "T17=VIRMAN", "T18=15", "T19=0", "T20=" & Konto)
+        TestDb.Unesi(f, "T21=A1", "T22=1", "T23=120", "T24=10", "T25=0", "T26=0")
+        f.Close()
+        Dim r = TestDb.Redovi("SELECT * FROM RobFak WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows(0)
+        Assert.Equal({108.0, 90.0, 18.0}, {CDbl(r("BrutoVrednost")), CDbl(r("NetoVrednost")), CDbl(r("Por1Iznos"))})
+    End Sub
+
     <Fact>
     Public Sub BrisanjeStavkeFaktureVracaRobuNaLager()
         Sifarnici()
