@@ -568,7 +568,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
             lb1.Text = strNaziv_cit
             lbKontoA.Text = strIndikator_cit
             T10.Text = Red1.Item("SifKomitenta")
-            strSifra_cit = T9.Text
+            strSifra_cit = T10.Text
             KomitentCit()
             lb5.Text = strNaziv_cit
             T11.Text = i.Item("BrojOtpremnice").ToString
@@ -791,7 +791,6 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
         i.Item("Por4Iznos") = IznosP4
         i.Item("BrutoVrednost") = CDec(Val(lb12.Text))
         '18.11.2014.
-        i.Item("Dana") = Val(T25.Text)
         i.Item("AvansnaS") = Val(T26.Text)
         i.Item("DatumS") = Now
         i.Item("Korisnik") = vstrKORISNIK
