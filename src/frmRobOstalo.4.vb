@@ -19,6 +19,7 @@ Partial Public Class frmRobOstalo
             Call IzmenaLagera("-")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             ' Snapshot of the reversal, used if the save fails and the old stock effect must be
             ' put back.
