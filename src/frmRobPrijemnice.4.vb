@@ -456,7 +456,7 @@ Partial Public Class frmRobPrijemnice
         PaziKonto = Konto
         NapuniCenu()
         IzmenaLagera("+")
-        If Ispravno = False Then Me.Close()
+        If Ispravno = False Then Me.Close() : Exit Sub
         c_Novi = c
         If vbooIspravka = False Then
             myTable1.Rows.Add(Red1)
