@@ -113,7 +113,7 @@ Partial Public Class frmRobOstaloM
             PaziKonto = KontoStari  'U ovom slucaju ( UCITAVANJE ) dozvoljeno je da konto bude string
             NapuniCenu()
             IzmenaLagera("-")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Stari = c
         End If
         'UPISUJU SE PROMENE________________________________________________
@@ -179,7 +179,7 @@ Partial Public Class frmRobOstaloM
         PaziMag = Val(T1.Text) : KojiMag = 0 : PaziKonto = Konto   'U ovom slucaju ( UCITAVANJE ) dozvoljeno je da konto bude string
         NapuniCenu()
         IzmenaLagera("+")
-        If Not Ispravno Then Me.Close()
+        If Not Ispravno Then Me.Close() : Exit Sub
         c_Novi = c
         If Not vbooIspravka Then
             myTable1.Rows.Add(Red1)
