@@ -141,7 +141,11 @@ Public Class frmRobPazarProd
           Case "T19"
             ' Same rule for the special rate: on new documents only, the gross amount minus the
             ' VAT gives the base.
-            If Not vbooIspravka Then T18.Text = Val(T18.Text) - Val(T19.Text)
+            If Not vbooIspravka Then
+              If T18.Text <> CStr(T19.Tag) Then T18.Tag = T18.Text
+              T18.Text = Val(CStr(T18.Tag)) - Val(T19.Text)
+              T19.Tag = T18.Text
+            End If
             Skok(StojiNaTB)
           Case "T20"
             iOsnovica = Val(T16.Text) + Val(T18.Text) + Val(T20.Text)
@@ -253,6 +257,7 @@ Public Class frmRobPazarProd
       vbooZapisPostoji = False
       vbooIspravka = False
       T17.Tag = Nothing
+      T19.Tag = Nothing
       Parametri()
       Exit Sub
     End If
