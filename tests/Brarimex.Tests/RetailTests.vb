@@ -551,6 +551,24 @@ Public Class RetailTests
         Assert.Equal(3.0, CDbl(t.Rows(1)("Ulaz")) - CDbl(t.Rows(1)("Izlaz")))
     End Sub
 
+    ''' <summary>A1 counted 8 of 10 after two other counted lines, A2 on stock but not counted: the row added after a counted one takes a new RB, and a shortage row carries no surplus.</summary>
+    <Fact>
+    Public Sub ObradaPopisaDajeNoviRBIManjakBezViska()
+        Sifarnici(0)
+        For Each a In {New Object() {"A1", 10}, New Object() {"A2", 5}}
+            TestDb.Upis("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena) VALUES (?, ?, ?, ?, ?, ?, 0, 0, 0, 5)", vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, a(0), vlngSifarnik, a(1))
+        Next
+        For Each s In {New Object() {1, "A1", 8}, New Object() {2, "A3", 1}, New Object() {3, "A4", 1}}
+            TestDb.Upis("INSERT INTO RobPopis (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Sifarnik, SifArtikla, Ulaz, Cena, Dug) VALUES (?, ?, 1, ?, ?, ?, ?, ?, ?, 5, ?)", _
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, s(0), Today, Konto, vlngSifarnik, s(1), s(2), 5 * s(2))
+        Next
+        KrozMeni(Of frmRobPopisO)("mnuPopisObrada", Sub(f) f.cmdObradi.PerformClick())
+        Dim t = TestDb.Redovi("SELECT * FROM RobPopisKon WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = 1 ORDER BY SifArtikla", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(4, t.Rows.Count)
+        Assert.Equal({2.0, 0.0}, {CDbl(t.Rows(0)("Pot")), CDbl(t.Rows(0)("Dug"))})
+        Assert.Equal(5.0, CDbl(t.Rows(1)("Pot")))
+    End Sub
+
     <Fact>
     Public Sub ViskoviIManjkoviPostajuOstaliDokumenti()
         Sifarnici(0)
