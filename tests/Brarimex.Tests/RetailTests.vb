@@ -569,6 +569,18 @@ Public Class RetailTests
         Assert.Equal(5.0, CDbl(t.Rows(1)("Pot")))
     End Sub
 
+    ''' <summary>A count with shortage lines only still makes the shortage document.</summary>
+    <Fact>
+    Public Sub ManjakBezViskaPostajeOstaliDokument()
+        Sifarnici(0)
+        TestDb.Upis("INSERT INTO RobPopisKon (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Sifarnik, SifArtikla, Cena, Dug, Pot, Tb) VALUES (?, ?, 1, 1, ?, ?, ?, 'A2', 5, 0, 2, 1)", _
+                    vlngSIFRA_FIRME, vlngSIFRA_RAC, Today, Konto, vlngSifarnik)
+        KrozMeni(Of frmRobPopisGenVisakManjak)("mnuGenerisanjeViskovaManjkova", Sub(f) f.cmdObradi.PerformClick())
+        Dim t = TestDb.Redovi("SELECT * FROM RobOst WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(90, CInt(t.Rows(0)("Vp")))
+    End Sub
+
     <Fact>
     Public Sub ViskoviIManjkoviPostajuOstaliDokumenti()
         Sifarnici(0)
