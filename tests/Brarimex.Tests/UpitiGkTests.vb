@@ -92,6 +92,26 @@ Public Class UpitiGkTests
     End Sub
 
     ''' <summary>
+    ''' With two unposted work orders, the highest (2, materials from warehouse 400) is posted and
+    ''' its material comes off warehouse 400's stock, not off that of the highest warehouse of all
+    ''' unposted orders (500, of order 1).
+    ''' </summary>
+    <Fact>
+    Public Sub KnjizenjeRadnogNalogaUzimaMagacinNajvecegNaloga()
+        TestDb.Prijavi()
+        TestDb.Upis("INSERT INTO RobNormativ (Firma, SifArtikla, SifMaterijala, Sifarnik, UtrJm, Rezerva, Grupa, Indikator) VALUES (?, 'P1', 'M1', ?, '2.5', '0', 0, '')", vlngSIFRA_FIRME, vlngSifarnik)
+        For Each n In {New Object() {1, 500}, New Object() {2, 400}}
+            TestDb.Upis("INSERT INTO RobRadniNalog (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, MagacinMaterijala, Proknjizen, Sifarnik, SifArtikla, Kolicina) VALUES (?, ?, ?, 1, ?, ?, False, ?, 'P1', 4)", vlngSIFRA_FIRME, vlngSIFRA_RAC, n(0), Today, n(1), vlngSifarnik)
+        Next
+        TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, NabCena, CenaVeliko, DatVeliko) VALUES (?, 400, '1010', 'M1', ?, 100, 0, 800, 0, 8, 8, ?)", vlngSIFRA_FIRME, vlngSifarnik, Today)
+        Dim f As frmRobRadniNKnjizi = TestDb.Prikazi(New frmRobRadniNKnjizi)
+        TestDb.Pozovi(f, "Knjizi_Click")
+        f.Close()
+        Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobTrebovanja WHERE Firma = ? AND Magacin = 400 AND BrojDokumenta = 1", vlngSIFRA_FIRME).Rows.Count)
+        Assert.Equal(10.0, CDbl(TestDb.Redovi("SELECT Izlaz FROM RobCene WHERE Firma = ? AND Magacin = 400 AND SifArtikla = 'M1'", vlngSIFRA_FIRME).Rows(0)(0)))
+    End Sub
+
+    ''' <summary>
     ''' A shop's day of takings (cash 120 = sales 100 + VAT 20) posted as kind 12: cash on the
     ''' debit side, sales and VAT on the credit side, a balanced voucher, and the day marked posted.
     ''' </summary>
