@@ -182,6 +182,26 @@ Public Class RobnoTests
         Assert.Equal("{RobOst.Firma}=1 and {RobOst.Magacin}=100 and {RobOst.BrojDokumenta}>=1 and {RobOst.BrojDokumenta}<=1", rpt.RecordSelectionFormula)
     End Sub
 
+    ''' <summary>Correcting the header of a document whose lines are on two accounts leaves each account's stock as it was.</summary>
+    <Fact>
+    Public Sub IspravkaZaglavljaOstalogDokumentaCuvaStanjePoKontima()
+        Sifarnici()
+        NaStanju("A1")
+        Dim lista As DataTable = Nothing, rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
+        Dim meni As New frmRob
+        KrozListu(Sub() TestDb.Pozovi(meni, "mnuOstalo_Click"), "frmRobOstalo", _
+                  Sub(f)
+                      Zaglavlje(f)
+                      TestDb.Unesi(f, "T10=1", "T11=", "T12=1320")
+                      TestDb.Unesi(f, "T13=A1", "T14=2", "T15=", "T16=100", "T17=200", "T18=")
+                      TestDb.Unesi(f, "T12=1330", "T13=A2", "T14=3", "T15=", "T16=100", "T17=300", "T18=")
+                      TestDb.Pozovi(f, "cmdIspravka_Click")
+                      TestDb.Pozovi(f, "cmdIspravkaZaglavlja_Click")
+                  End Sub, lista, rpt)
+        Assert.Equal(12.0, CDbl(TestDb.Lager("A1")("Ulaz")))
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A2", "1330")("Ulaz")))
+    End Sub
+
     <Fact>
     Public Sub NivelacijaNaVelikoIzListeDokumenata()
         Sifarnici()
