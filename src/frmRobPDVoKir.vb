@@ -115,13 +115,6 @@ Public Class frmRobPDVoKir
 
     Private Sub cmdObradi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdObradi.Click
 
-        ' Clears this company's previous ledger before the period is copied in, so running again
-        ' for another range does not stack rows.
-        gSQL = "DELETE * FROM RobPDVKir WHERE Firma = " & vlngSIFRA_FIRME
-        mySelectComand.CommandText = gSQL
-        mySelectComand.Connection = cnADONet1
-        Razno = mySelectComand.ExecuteNonQuery
-
         ' Both dates are built as month/day/year, the order Access expects inside #...# literals;
         ' T2=1, T1=5 and T3 as the year give "1/5/" followed by the year.
         DatKal1 = T2.Text & "/" & T1.Text & "/" & T3.Text
@@ -136,6 +129,13 @@ Public Class frmRobPDVoKir
             MsgBox("NE VALJA DATUM.", vbCritical, "PDV ! ")
             Exit Sub
         End If
+        ' Clears this company's previous ledger before the period is copied in, so running again
+        ' for another range does not stack rows.
+        gSQL = "DELETE * FROM RobPDVKir WHERE Firma = " & vlngSIFRA_FIRME
+        mySelectComand.CommandText = gSQL
+        mySelectComand.Connection = cnADONet1
+        Razno = mySelectComand.ExecuteNonQuery
+
         ProgressBar1.Value = 0
 
         ' Disabled so the ledger cannot be rebuilt twice at once. Nothing here turns it back on.
