@@ -21,18 +21,22 @@ Public Class frmRobPDVoKur
         vintIndexTB = T1
     End Sub
 
+    Private DatumiPostavljeni As Boolean
     ''' <summary>
-    ''' This runs on every activation, not only the first. Coming back to the dialog resets the
-    ''' range to 1/1 through 31/12 of vlngGODINA and discards what was typed.
+    ''' This runs on every activation, not only the first. The range is set to 1/1 through 31/12
+    ''' of vlngGODINA only on the first, so coming back to the dialog keeps what was typed.
     ''' </summary>
     Private Sub frmRobPDVoKur_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         NazivForme = Me
-        T1.Text = 1
-        T2.Text = 1
-        T3.Text = vlngGODINA
-        T4.Text = 31
-        T5.Text = 12
-        T6.Text = vlngGODINA
+        If Not DatumiPostavljeni Then
+            DatumiPostavljeni = True
+            T1.Text = 1
+            T2.Text = 1
+            T3.Text = vlngGODINA
+            T4.Text = 31
+            T5.Text = 12
+            T6.Text = vlngGODINA
+        End If
         vintIndexTB.Focus()
     End Sub
 
