@@ -13,17 +13,21 @@ Public Class frmRobPDVoKir
         vintIndexTB = T1
     End Sub
 
+    Private DatumiPostavljeni As Boolean
     Private Sub frmRobPDVo_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         NazivForme = Me
-        ' Defaults to the whole year of vlngGODINA, from 1/1 to 31/12. Activated runs each time
-        ' the form regains focus, so these values are reset then.
-        T1.Text = 1
-        T2.Text = 1
-        T3.Text = vlngGODINA
-        T4.Text = 31
-        T5.Text = 12
-        T6.Text = vlngGODINA
+        If Not DatumiPostavljeni Then
+            DatumiPostavljeni = True
+            ' Defaults to the whole year of vlngGODINA, from 1/1 to 31/12. Activated runs each time
+            ' the form regains focus, so these values are set on the first one only.
+            T1.Text = 1
+            T2.Text = 1
+            T3.Text = vlngGODINA
+            T4.Text = 31
+            T5.Text = 12
+            T6.Text = vlngGODINA
+        End If
         vintIndexTB.Focus()
 
     End Sub
