@@ -18,12 +18,16 @@ Public Class frmRobObradaKom
         vintIndexTB = T1 : NazivForme = Me
     End Sub
 
+    Private DatumiPostavljeni As Boolean
     Private Sub frmRobObrada_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        T1.Text = 31
-        T2.Text = 12
-        T3.Text = vlngGODINA
+        If Not DatumiPostavljeni Then
+            DatumiPostavljeni = True
+            T1.Text = 31
+            T2.Text = 12
+            T3.Text = vlngGODINA
 
-        DatKal1 = T2.Text & "/" & T1.Text & "/" & T3.Text
+            DatKal1 = T2.Text & "/" & T1.Text & "/" & T3.Text
+        End If
         T1.Focus()
         Call T1_Enter(T1, e)
     End Sub
