@@ -6,6 +6,7 @@ Public Class frmGkNalogBrisanje
     End Sub
 
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
+        If reportG IsNot Nothing Then reportG.Dispose()
         reportG = New rptGkNalogDnev
         reportG.DataSourceConnections(0).SetConnection(putD, putD, False)
         ' Val gives 0 for empty or non-numeric text, so blank fields select Vd 0 and Nalog 0
