@@ -203,6 +203,7 @@ Public Class frmRobKarticaSif
         reportT.SetParameterValue("Strana", crParameterValues)
 
         ' The report is kept in reportG so FormClosed can dispose it.
+        If reportG IsNot Nothing Then reportG.Dispose()
         reportG = reportT
         reportT.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
 
