@@ -486,6 +486,7 @@ Public Class frmRobStampaDok
         If vTabelaP = "RobRadniNalog" Then
             If DugmeUGridu Then
                 Dim report1 As New rptRobRadniNalog
+                If reportG IsNot Nothing Then reportG.Dispose()
                 reportG = report1
                 report1.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
                 report1.RecordSelectionFormula = strUslov
@@ -547,6 +548,7 @@ Public Class frmRobStampaDok
     ''' parameter for the rate. reportG keeps the report so it can be released when the form closes.
     ''' </summary>
     Private Sub Stampa(ByVal report1 As CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        If reportG IsNot Nothing Then reportG.Dispose()
         reportG = report1
         Dim objParameters As New CrystalDecisions.Shared.ParameterValues
         Dim ParameterDiscreteValue1, ParameterDiscreteValue2 As CrystalDecisions.Shared.ParameterDiscreteValue
@@ -578,6 +580,7 @@ Public Class frmRobStampaDok
     ''' given Proba1. Every other layout passed here must define Proba.
     ''' </summary>
     Private Sub StampaSpec(ByVal report1 As CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        If reportG IsNot Nothing Then reportG.Dispose()
         reportG = report1
         If vTabelaP <> "GkNalog" Then
             Dim objParameters As New CrystalDecisions.Shared.ParameterValues
