@@ -469,6 +469,26 @@ Public Class LedgerTests
     End Sub
 
     <Fact>
+    Public Sub PregledAnalitikeNovogKontaNeNosiKomitentaPrethodnog()
+        Analitika()
+        TestDb.Upis("INSERT INTO MatKomitent (Sifra, Naziv, Mesto, Adresa, PTT, PDV, PIB, ValutaDana, TipRabata, Indikator1) VALUES (6, 'DOBAVLJAC DOO', 'NOVI SAD', '', '', 'DA', '', 15, 0, 0)")
+        Stavka("GkAnalitika", 1, 4, 1, "4350", 0, 300, 6)
+        Dim f = TestDb.Prikazi(New frmGridPregledIzvestaji)
+        Dim g = f.DataGridView1, enter = New KeyEventArgs(Keys.Enter)
+        ' Enter on 2040 moves the grid to the last row, 4350; Enter there leaves it in place.
+        g.CurrentCell = g.Rows(0).Cells(0)
+        TestDb.Pozovi(f, "DataGridView1_KeyDown", g, enter)
+        g.CurrentCell = g.Rows(1).Cells(0)
+        TestDb.Pozovi(f, "DataGridView1_KeyUp", g, enter)
+        TestDb.Pozovi(f, "DataGridView2_CellClick", f, New DataGridViewCellEventArgs(0, 0))
+        TestDb.Pozovi(f, "DataGridView1_KeyDown", g, enter)
+        TestDb.Pozovi(f, "DataGridView1_KeyUp", g, enter)
+        TestDb.Modalno(Of frmStampa)(Sub() f.cmdKartica.PerformClick(), Sub(s) Return)
+        f.Close()
+        Assert.Contains("{GkKarticaAnal.Konto}=  '4350'  and {GkKarticaAnal.SifAnal}=6", reportG.RecordSelectionFormula)
+    End Sub
+
+    <Fact>
     Public Sub KarticaDospeceDeviznaIStanjePoKontima()
         Analitika()
         Dim ocekivano = {"{GkKarticaAnal.Konto}=  '2040'  and {GkKarticaAnal.SifAnal}=5", "{GkKarticaAnalDospelo.Dospelo} <> {GkKarticaAnalDospelo.DospeloANePlaceno}", "{GkKarticaAnal.SifAnal}=5", "{FaStanje.Firma}=1"}
