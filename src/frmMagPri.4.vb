@@ -246,6 +246,7 @@ Partial Public Class frmMagPri
         Call IzmenaLageraM("+")
         If Ispravno = False Then
             Me.Close()
+            Exit Sub
         End If
         c_Novi = c
         '///////////////////////////////////
@@ -359,6 +360,7 @@ Partial Public Class frmMagPri
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
             '///////////////////////////////////
             BrojRedova = BrojRedova - 1
