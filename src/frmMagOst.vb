@@ -191,7 +191,6 @@ Partial Public Class frmMagOst
                         lbl2.Text = strNaziv_cit
                         If booPostoji_cit Then Magacin = StojiNaTB.Text : Skok(StojiNaTB) Else StojiNaTB.Focus()
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
                         Call T1_Enter(StojiNaTB, e)
                     Case "T2"
                         If Not IsNumeric(Val(T1.Text)) Then Exit Sub
@@ -659,7 +658,7 @@ Partial Public Class frmMagOst
         PaziMag = Val(T1.Text) : KojiMag = 0 : PaziKonto = Konto   'U ovom slucaju ( UCITAVANJE ) dozvoljeno je da konto bude string
         NapuniCenu()
         IzmenaLageraM("+")
-        If Not Ispravno Then Me.Close()
+        If Not Ispravno Then Me.Close() : Exit Sub
         c_Novi = c
         If Not vbooIspravka Then
             myTable1.Rows.Add(Red1)
@@ -741,7 +740,7 @@ Partial Public Class frmMagOst
                 c = c_Stari : IzmenaLageraM("+")
                 If Not Ispravno Then Me.Close()
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-                Ispravno = False : Me.Close()
+                Ispravno = False : Me.Close() : Exit Sub
             End If
 
             'KRAJ
@@ -914,11 +913,12 @@ Partial Public Class frmMagOst
             If i = BrojRedova - 1 Then ProgressBar1.Visible = False
             Red1 = myTable1.Rows(i)
             KontoStari = Red1.Item("Konto")
+            PaziMag = Red1.Item("Magacin") : KojiMag = 0 : PaziKonto = KontoStari
             'UKIDANJE STAVKE
             NapuniCenu() 'sve
             IzmenaLageraM("-")
             If Not Ispravno Then Me.Close()
-            c = c_Stari
+            c_Stari = c
             With Red1
                 ' The date is rebuilt from the form boxes in month/day/year order for DateValue.
                 DatKal1 = T5.Text + "/" + T4.Text + "/" + T6.Text
@@ -937,7 +937,7 @@ Partial Public Class frmMagOst
             NapuniCenu()
             IzmenaLageraM("+")
             If Not Ispravno Then Me.Close()
-            c = c_Novi
+            c_Novi = c
             'UPAMTI GREŠKU
             Gre = 0
             Do
