@@ -5,9 +5,9 @@ Public Class frmMagLagerL
 
     Private Sub frmMagLagerL_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
-        ' This runs on every activation, so coming back to the form resets the account box to
-        ' Konto and drops any typed value.
-        T1.Text = Konto
+        ' This runs on every activation; the account box gets Konto only while it is empty, so a
+        ' typed value is kept.
+        If T1.Text = "" Then T1.Text = Konto
         T1.Select(0, Len(T1.Text))
         T1.Focus()
 
