@@ -28,9 +28,10 @@ Public Class frmRobStanjeKom
     End Sub
 
     ''' <summary>
-    ''' Runs on every activation, so both fields are reset from the shared values each time.
+    ''' Shown fires once when the form first appears, so T1/T2 start from the shared values and
+    ''' typed values are kept afterwards.
     ''' </summary>
-    Private Sub frmRobStanjeKom_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmRobStanjeKom_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         T1.Text = vlngSIFRA_RAC
         T2.Text = Konto
         cmdPrikazi.Focus()
