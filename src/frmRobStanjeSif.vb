@@ -2,9 +2,9 @@ Public Class frmRobStanjeSif
 
     Private Sub frmRobStanjeSif_Activated(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles Me.Activated
-        ' Activated runs every time the form regains focus, so T1 is reset from vlngSIFRA_RAC each
-        ' time, while T2 is filled only when empty and keeps whatever account the user typed.
-        T1.Text = vlngSIFRA_RAC
+        ' Activated runs every time the form regains focus, so T1 and T2 are filled only when
+        ' empty and keep whatever the user typed.
+        If T1.Text = "" Then T1.Text = vlngSIFRA_RAC
         If T2.Text = "" Then T2.Text = Konto
         cmdPrikazi.Focus()
     End Sub
