@@ -235,6 +235,31 @@ Public Class RetailTests
     End Sub
 
     <Fact>
+    Public Sub IspravkaZaglavljaOtpremniceOstavljaStavkeNaNjihovimKontima()
+        Sifarnici(4)
+        TestDb.Komitent("PARTNER DOO")
+        NoviDokument(Of frmMagOtp)("mnuOtpr", Sub(f)
+                                                  Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                  Unesi(f, "T2=" & f.T2.Text, "T3=OTP-7")
+                                                  Unesi(f, TestDb.Danas("T4", "T5", "T6"))
+                                                  Unesi(f, "T7=1", "T8=1", "T9=1", "T10=1", "T11=")
+                                                  Unesi(f, TestDb.Danas("T12", "T13", "T14"))
+                                                  Unesi(f, "T15=1", "T16=", "T17=", "T18=0", "T19=", "T20=1320")
+                                                  For Each stavka In {"1320|A1|3", "1330|A2|1"}
+                                                      Dim p = stavka.Split("|"c)
+                                                      Unesi(f, "T20=" & p(0), "T21=" & p(1), "T22=" & p(2))
+                                                      Unesi(f, "T23=" & f.T23.Text, "T24=" & f.T24.Text, "T25=" & f.T25.Text)
+                                                  Next
+                                                  TestDb.Pozovi(f, "cmdIspravka_Click")
+                                                  TestDb.Pozovi(f, "cmdIspravkaZaglavlja_Click")
+                                              End Sub)
+        Assert.Equal(3.0, CDbl(TestDb.Lager("A1", "1320", "MagCene")("Izlaz")))
+        Assert.Equal(1.0, CDbl(TestDb.Lager("A2", "1330", "MagCene")("Izlaz")))
+        Assert.Equal(0, TestDb.Redovi("SELECT * FROM MagCene WHERE SifArtikla = 'A1' AND Konto = '1330'").Rows.Count)
+        Assert.Equal("OTP-7", CStr(TestDb.Redovi("SELECT BrojDokDrugi FROM MagOtp WHERE SifArtikla = 'A1'").Rows(0)(0)).Trim())
+    End Sub
+
+    <Fact>
     Public Sub MagacinskaKarticaStanjeILagerSeStampaju()
         TestDb.Prijavi(4)
         Dim k = KrozMeni(Of frmMagKartica)("mnuKarticaMag", Sub(f)
