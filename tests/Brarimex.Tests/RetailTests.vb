@@ -281,6 +281,29 @@ Public Class RetailTests
     End Sub
 
     <Fact>
+    Public Sub MagacinskiIzvestajiZadrzavajuUnetiKontoKadSeProzorVrati()
+        TestDb.Prijavi(4)
+        Dim k = KrozMeni(Of frmMagKartica)("mnuKarticaMag", Sub(f)
+                                                                f.T1.Text = "1330"
+                                                                TestDb.Aktiviraj(f)
+                                                                f.cmdPrikazi.PerformClick()
+                                                            End Sub)
+        Assert.Contains("{MagKartica.Konto}='1330'", k.CrystalReportViewer1.Report.RecordSelectionFormula)
+        Dim s = KrozMeni(Of frmMagStanjeSif)("mnuStanjeMag", Sub(f)
+                                                                 f.T2.Text = "1330"
+                                                                 TestDb.Aktiviraj(f)
+                                                                 f.cmdPrikazi.PerformClick()
+                                                             End Sub)
+        Assert.Contains("{MagStanje.Konto}= '1330'", s.CrystalReportViewer1.Report.RecordSelectionFormula)
+        Dim l = KrozMeni(Of frmMagLagerL)("mnuLagerMag", Sub(f)
+                                                             f.T1.Text = "1330"
+                                                             TestDb.Aktiviraj(f)
+                                                             f.cmdPrikazi.PerformClick()
+                                                         End Sub)
+        Assert.Contains("{MagCene.Konto}= '1330'", l.CrystalReportViewer1.Report.RecordSelectionFormula)
+    End Sub
+
+    <Fact>
     Public Sub KalkulacijaNaMaloStavljaRobuNaLager()
         Sifarnici(1)
         TestDb.Komitent("PARTNER DOO")
