@@ -41,7 +41,6 @@ Partial Public Class frmRobAvans
                     End If
 
                     Najveca(vTabela, Magacin)
-                    StojiNaTB.Name = "T2"   ' BROJ RACUNA --------
                     T1_Enter(StojiNaTB, e)
 
                     '                     BROJ DOKUMENTA 
