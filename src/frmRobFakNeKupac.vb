@@ -187,7 +187,6 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
                             StojiNaTB.Focus()
                         End If
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
                         Call T1_Enter(StojiNaTB, e)
                     Case "T2"
                         If IsNumeric(Val(T1.Text)) = False Then Exit Sub
