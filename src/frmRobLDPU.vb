@@ -90,7 +90,6 @@ Public Class frmRobLDPU
                             StojiNaTB.Focus()
                         End If
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
                         T1_Enter(StojiNaTB, e)
                     Case "T2"
                         If Not IsNumeric(Val(T1.Text)) Then Exit Sub
