@@ -94,7 +94,6 @@ Partial Public Class frmRobNiveM
                         ' Proposes the next free document number for this warehouse before the
                         ' cursor reaches the number field.
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
                         T1_Enter(StojiNaTB, e)
                     Case "T2"
                         If Not IsNumeric(Val(T1.Text)) Then Exit Sub
