@@ -175,7 +175,6 @@ Partial Public Class frmRobOtp
                             StojiNaTB.Focus()
                         End If
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
                         T1_Enter(StojiNaTB, e)
                     Case Is = "T2"
                         If Not IsNumeric(Val(T2.Text)) Then Exit Sub
