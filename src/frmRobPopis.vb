@@ -197,7 +197,6 @@ Partial Public Class frmRobPopis
                         StojiNaTB.Focus()
                     End If
                     Najveca(vTabela, Magacin)
-                    StojiNaTB.Name = "T2"
                     T1_Enter(StojiNaTB, e)
                 Case "T2"
                     If IsNumeric(Val(T1.Text)) = False Then Exit Sub
