@@ -30,7 +30,6 @@ Partial Public Class frmRobPredRac
                             StojiNaTB.Focus()
                         End If
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
                         T1_Enter(StojiNaTB, e)
                     Case "T2"   ' BROJ DOKUMENTA
                         If Not IsNumeric(Val(T1.Text)) Then
