@@ -29,7 +29,6 @@ Partial Public Class frmRobTrebovanja
                             StojiNaTB.Focus()
                         End If
                         Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
                         T1_Enter(StojiNaTB, e)
 
                     Case "T2"
