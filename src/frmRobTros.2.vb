@@ -31,7 +31,6 @@ Partial Public Class frmRobTros
                             StojiNaTB.Focus()
                         End If
                         Call Najveca(vTabela, Magacin)
-                        StojiNaTB.Name = "T2"
                         T1_Enter(StojiNaTB, e)
                     Case "T2"
                         If Not IsNumeric((Val(T2.Text))) Then Exit Sub
