@@ -218,8 +218,9 @@ Partial Public Class frmRobKalMKom
         '*************************************************************
         Porezi = IznosP1 + IznosP2 + IznosP3 + IznosP4
 
-        ' Koef stays 0 unless it is computed in the invoice-ratio branch below.
+        ' Koef and Zavisni stay 0 unless they are computed below.
         Me.Koef = 0
+        Me.Zavisni = 0
         If Val(Me.T17.Text) = 0.0 Then          'rabatue
             If Val(Me.T18.Text) = 0.0 Then      'nijepoprez
                 Me.Zavisni = Format(NFV * Val(Me.T28.Text) / 100, "0.00")
@@ -229,7 +230,7 @@ Partial Public Class frmRobKalMKom
         Else
             ' Dependent costs are spread in proportion to the invoice amount net of taxes and the
             ' fee. Example: invoice 1000, taxes 180, fee 20, costs 80 give Koef 0.1, so NFV 450
-            ' gets Zavisni 45. With a zero invoice amount Zavisni keeps its previous value.
+            ' gets Zavisni 45. With a zero invoice amount Zavisni stays 0.
             If Val(Me.T15.Text) <> 0.0 Then
                 Me.Koef = Math.Round(Val(Me.T16.Text) / (Val(Me.T15.Text) - Porezi - Taksa), 15, MidpointRounding.AwayFromZero)
                 Me.Zavisni = Format(NFV * Me.Koef, "0.00")
