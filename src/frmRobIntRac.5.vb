@@ -48,6 +48,7 @@ Partial Public Class frmRobIntRac
             End If
 
             Red1 = myTable1.Rows(i)
+            KontoStari = Red1.Item("Konto")
 
             ' The warehouse side is done first (KojiMag 0, old konto), then the shop side (KojiMag
             ' 1, Konto_mag1). c is saved after each call so the undo below can replay each side's
