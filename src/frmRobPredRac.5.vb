@@ -59,7 +59,7 @@ Partial Public Class frmRobPredRac
             IzmenaLagera("-")
             If Ispravno = False Then Me.Close()
 
-            c = c_Stari
+            c_Stari = c
 
             ' rrB and Red1 refer to the same DataRow, so the assignments below change the row
             ' inside myTable1 itself. Setting rrB to Nothing later only releases the local
@@ -102,7 +102,7 @@ Partial Public Class frmRobPredRac
             IzmenaLagera("+")
             If Ispravno = False Then Me.Close()
 
-            c = c_Novi
+            c_Novi = c
             Gre = 0
             ' FizickiUpis is repeated while Greska stays true, at most ten times; if Ispravno
             ' becomes false after any attempt, Close is requested.
