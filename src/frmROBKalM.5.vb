@@ -518,6 +518,7 @@ Partial Public Class frmROBKalM
             If inde < 0 Then
                 Exit Sub
             End If
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             KontoStari = Red1.Item("Konto")
 
