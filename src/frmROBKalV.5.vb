@@ -543,6 +543,7 @@ Partial Public Class frmROBKalV
             inde = e.RowIndex
             ' A click on the column header gives row index -1 and is ignored.
             If inde < 0 Then Exit Sub
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             KontoStari = Red1.Item("Konto")
             TekuciRed = inde
