@@ -505,6 +505,7 @@ Partial Public Class frmRobKalMKom
             If inde < 0 Then
                 Exit Sub
             End If
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             TekuciRed = inde
             Red1 = myTable1.Rows(inde)
             KontoStari = Red1("Konto")
