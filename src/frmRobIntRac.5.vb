@@ -361,6 +361,7 @@ Partial Public Class frmRobIntRac
         inde = 0
         inde = e.RowIndex
         If inde < 0 Then Exit Sub
+        inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
 
         Red1 = myTable1.Rows(inde)
         ' The row's konto is kept as KontoStari, because the header edit removes the old stock
