@@ -398,6 +398,7 @@ Partial Public Class frmRobPredRac
             inde = e.RowIndex
 
             If inde < 0 Then Exit Sub
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             ' e.RowIndex is -1 for a header click, which is rejected above. The clicked row's
             ' Konto is stored in KontoStari before the row is shown, and header edits use that
             ' value.
