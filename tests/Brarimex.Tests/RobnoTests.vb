@@ -275,6 +275,19 @@ Public Class RobnoTests
     End Sub
 
     <Fact>
+    Public Sub IznosSePreracunavaKursomSamoJednom()
+        TestDb.Prijavi()
+        Dim f = TestDb.Prikazi(New frmROBKalV)
+        TestDb.Kad("frmRobUvozKurs", Sub(k) TestDb.Unesi(k, "T5=2"))
+        TestDb.Pokreni(Sub() TestDb.Taster(f, "T1_KeyDown", f.T15, "", Keys.F9))
+        ' Enter, back to the amount and Enter again: it is converted once
+        TestDb.Unesi(f, "T15=10")
+        TestDb.Unesi(f, "T15=" & f.T15.Text)
+        Assert.Equal("20.00", f.T15.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub KalkulacijaGenerisanaIzInterneOtpremnice()
         Sifarnici()
         For Each r In {New Object() {1, "A1", 4, 50}, New Object() {2, "A2", 6, 100}}
