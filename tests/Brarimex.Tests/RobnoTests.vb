@@ -288,6 +288,24 @@ Public Class RobnoTests
     End Sub
 
     <Fact>
+    Public Sub TroskoviBezIznosaFaktureNeKvareCenu()
+        Sifarnici()
+        TestDb.Kad("frmGridDok", Sub(g) TestDb.Pozovi(g, "cmdUnos_Click"))
+        TestDb.Kad("frmROBKalV", Sub(f)
+                                     ZaglavljeKalV(f)
+                                     TestDb.Unesi(f, "T15=0", "T16=50")
+                                     StavkaKalV(f, "A1", 2, 100, 150)
+                                     f.Close()
+                                 End Sub)
+        TestDb.Kad("frmGridDok", Sub(g) g.Close())
+        Dim meni As New frmRob
+        TestDb.Pokreni(Sub() meni.mnuKalv_Click(meni, EventArgs.Empty))
+        Dim t = TestDb.Redovi("SELECT * FROM RobKalV WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(200.0, CDbl(t.Rows(0)("NabVrednost")))
+        Assert.Equal(150.0, CDbl(t.Rows(0)("VpCena")))
+    End Sub
+
+    <Fact>
     Public Sub KalkulacijaGenerisanaIzInterneOtpremnice()
         Sifarnici()
         For Each r In {New Object() {1, "A1", 4, 50}, New Object() {2, "A2", 6, 100}}
