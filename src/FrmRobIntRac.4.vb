@@ -25,13 +25,13 @@ Partial Public Class frmRobIntRac
             IzmenaLagera("-")
             ' These snapshots of c are the values the rollback below re-applies if writing fails.
             c_Stari = c
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             PaziMag = Val(T10.Text)
             KojiMag = 1
             PaziKonto = Konto_mag1
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
 
             c_Stari1 = c
         End If
@@ -111,14 +111,14 @@ Partial Public Class frmRobIntRac
         NapuniCenu()
         IzmenaLagera("+")
 
-        If Ispravno = False Then Me.Close()
+        If Ispravno = False Then Me.Close() : Exit Sub
         c_Novi = c
         PaziMag = Val(T10.Text)
         KojiMag = 1
         PaziKonto = Konto_mag1
         NapuniCenu()
         IzmenaLagera("+")
-        If Ispravno = False Then Me.Close()
+        If Ispravno = False Then Me.Close() : Exit Sub
         c_Novi1 = c
 
         ' Only a new row changes the row count and the current position.
@@ -189,14 +189,14 @@ Partial Public Class frmRobIntRac
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Stari = c
             PaziMag = Val(T10.Text)
             KojiMag = 1
             PaziKonto = Konto_mag1
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Stari1 = c
 
             Red1.Delete()
