@@ -320,7 +320,7 @@ Partial Public Class frmRobPredRac
         ' be undone if every save attempt fails.
         NapuniCenu()
         IzmenaLagera("+")
-        If Ispravno = False Then Me.Close()
+        If Ispravno = False Then Me.Close() : Exit Sub
         c_Novi = c
 
 
@@ -387,7 +387,7 @@ Partial Public Class frmRobPredRac
 
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Stari = c
 
             Red1.Delete()
