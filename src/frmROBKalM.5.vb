@@ -18,7 +18,7 @@ Partial Public Class frmROBKalM
                 NapuniCenu()
                 'PRO PRIPREMITI BRISANJE MORA SE SKINUTI LAGER
                 IzmenaLagera("-")
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 c_Stari = c ' CUVAMO CENU ZA ODREDJENI DOKUMENT
                 ' Stock is taken off before the row is deleted, while the row's quantity and value
                 ' can still be read into c. c_Stari keeps that price so the stock can be put back
@@ -45,6 +45,7 @@ Partial Public Class frmROBKalM
                     MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                     Ispravno = False
                     Me.Close()
+                    Exit Sub
                 End If
                 ' With no rows left, the form goes back to entry mode and starts a new document at
                 ' T1. Otherwise the previous row is shown, never going below index 0.
@@ -268,7 +269,7 @@ Partial Public Class frmROBKalM
             PaziKonto = KontoStari
             NapuniCenu() ' MORA DA POSTOJI I ZATO NEMA PROVERE
             IzmenaLagera("-")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Stari = c
 
             ' VRACEVANJE PODATAKA
@@ -319,7 +320,7 @@ Partial Public Class frmROBKalM
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("+")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Novi = c
 
             Gre = 0
