@@ -24,7 +24,7 @@ Partial Public Class frmROBKalV
             PaziKonto = KontoStari
             NapuniCenu()
             Call IzmenaLagera("-")
-            If Ispravno = False Then Close()
+            If Ispravno = False Then Close() : Exit Sub
 
             ' The values removed from stock are kept in c_Stari so the same amounts can be added
             ' back if the deletion cannot be written.
@@ -272,7 +272,7 @@ Partial Public Class frmROBKalV
 
                 NapuniCenu()
                 IzmenaLagera("-")
-                If Ispravno = False Then Close()
+                If Ispravno = False Then Close() : Exit Sub
                 c_Stari = c
 
                 rDaca = Red1
@@ -352,7 +352,7 @@ Partial Public Class frmROBKalV
                 ' with the new header values.
                 NapuniCenu()
                 IzmenaLagera("+")
-                If Ispravno = False Then Close()
+                If Ispravno = False Then Close() : Exit Sub
 
                 c_Novi = c
 
