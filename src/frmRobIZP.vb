@@ -675,7 +675,7 @@ Public Class frmRobIZP
 
         'STAVLJANJE STANJA PO NOVO
         Call IzmenaLagera("+")
-        If Ispravno = False Then Me.Close()
+        If Ispravno = False Then Me.Close() : Exit Sub
 
         ' Keeps the record of the "+" just applied, so it can be taken back with "-" if the write
         ' fails.
@@ -745,7 +745,7 @@ Public Class frmRobIZP
             Call NapuniCenu()
             'IZMENA/BRISANJE LAGERA NA OSNOVU TEKUCE CENE
             Call IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             ' Kept so the "+" below can give the stock back if the deletion cannot be written.
             c_Stari = c
             Red1.Delete()
@@ -764,6 +764,7 @@ Public Class frmRobIZP
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
             BrojRedova = BrojRedova - 1
             ' If the last line was removed, the document is gone, so the form goes back to an
@@ -971,7 +972,7 @@ Public Class frmRobIZP
             PaziKonto = Red1.Item("Konto")
             Call NapuniCenu()
             Call IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
 
             ' UCITAVANJE NOVIH RED-ova
             c_Stari = c
@@ -997,7 +998,7 @@ Public Class frmRobIZP
 
             'STAVLJANJE STANJA PO NOVO
             Call IzmenaLagera("+")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
 
             ' STAVLJANJE NOVOG ZAPISA
             c_Novi = c
