@@ -456,6 +456,7 @@ Partial Public Class frmRobKalMKom
         IzmenaLagera("+")
         If Ispravno = False Then
             Me.Close()
+            Exit Sub
         End If
         c_Novi = c
 
