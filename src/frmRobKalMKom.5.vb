@@ -51,6 +51,7 @@ Partial Public Class frmRobKalMKom
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
             BrojRedova = BrojRedova - 1
             ' The last item is gone, so the form goes back to entering a new document with its
@@ -298,6 +299,7 @@ Partial Public Class frmRobKalMKom
             IzmenaLagera("+")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             c_Novi = c
             Gre = 0
