@@ -57,7 +57,7 @@ Partial Public Class frmRobPredRac
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
 
             c_Stari = c
 
@@ -100,7 +100,7 @@ Partial Public Class frmRobPredRac
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("+")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
 
             c_Novi = c
             Gre = 0
