@@ -879,6 +879,7 @@ Public Class frmRobPazar
             inde = e.RowIndex
             ' A click on the column header gives a negative row index.
             If inde < 0 Then Exit Sub
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             KontoStari = Red1("Konto")
             TekuciRed = inde
