@@ -348,6 +348,7 @@ Partial Public Class frmGkNalog
         If Not vbooIspravka Or Not vbooPostoji Then Exit Sub
         inde = e.RowIndex
         If inde < 0 Then Exit Sub
+        inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
         Red1 = myTable1.Rows(inde)
         TekuciRed = inde
         PrikaziZapis(0)
