@@ -241,8 +241,9 @@ Partial Public Class frmMagOtp
             If inde < 0 Then
                 Exit Sub
             End If
-            ' The grid row index is used directly as a row index into myTable1, so this relies on
-            ' the grid rows keeping the same order and count as the table.
+            ' The grid row is mapped to its row in myTable1, so a grid sorted by a column still
+            ' opens the line that was clicked.
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             ' Keeps the line's konto as it was before PrikaziZapis fills the fields for editing.
             KontoStari = Red1("Konto")
