@@ -105,6 +105,7 @@ Partial Public Class frmMagPri
             If inde < 0 Then
                 Exit Sub
             End If
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             ' The row's account is kept in KontoStari before PrikaziZapis loads the row for
             ' editing.
