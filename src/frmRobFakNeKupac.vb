@@ -1419,6 +1419,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
             If inde < 0 Then
                 Exit Sub
             End If
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             ' Choosing a row also refreshes KontoStari. A later header edit then uses this row's
             ' account for every row.
