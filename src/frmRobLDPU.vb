@@ -1077,6 +1077,7 @@ Public Class frmRobLDPU
             ' Double-clicking the column header gives row index −1.
             If inde < 0 Then Exit Sub
 
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
 
             KontoStari = Red1.Item("Konto")
