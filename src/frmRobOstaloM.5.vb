@@ -173,6 +173,7 @@ Partial Public Class frmRobOstaloM
                 Exit Sub
             End If
 
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             ' The row's account is saved before the row is shown, so the value from before the
             ' edit is still available.
