@@ -1137,6 +1137,7 @@ Partial Public Class frmRobPopis
             ' Double-clicking the column header gives RowIndex -1, so leave before indexing
             ' myTable1.
             If inde < 0 Then Exit Sub
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             KontoStari = CStr(Red1("Konto"))
             TekuciRed = inde
