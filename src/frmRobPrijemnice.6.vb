@@ -36,6 +36,7 @@ Partial Public Class frmRobPrijemnice
             inde = e.RowIndex
             ' Double-clicking a header cell gives RowIndex -1, which has no data row.
             If inde < 0 Then Exit Sub
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             ' The row's account is kept in KontoStari before the record is shown for editing.
             KontoStari = Red1.Item("Konto")
