@@ -494,6 +494,7 @@ Izlaz:
             inde = 0 : inde = e.RowIndex
             ' A double click on the header row gives a negative index and is ignored.
             If inde < 0 Then Exit Sub
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             KontoStari = Red1.Item("Konto")
             TekuciRed = inde : Call PrikaziZapis(0)
