@@ -557,6 +557,7 @@ Partial Public Class frmRobTros
         If vbooIspravka = True And vbooPostoji = True Then
             inde = e.RowIndex
             If inde < 0 Then Exit Sub
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             KontoStari = Red1.Item("Konto")
             TekuciRed = inde
