@@ -114,6 +114,7 @@ Public Class frmRobKpoU
                         ' loaded.
                         If vbooZapisPostoji = True Then
                             BrisiZapis()
+                            If vbooZapisPostoji = True Then Exit Sub
                             BrisiFormu(1)
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
