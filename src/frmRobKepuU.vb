@@ -192,6 +192,7 @@ Partial Public Class frmRobKepuU
 					Case Else
 						If vbooZapisPostoji Then
 							Call BrisiZapis()
+							If vbooZapisPostoji Then Exit Sub
 							Call BrisiFormu(1)
 							StojiNaTB.Enabled = False
 							T1.Enabled = True
