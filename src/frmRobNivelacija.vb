@@ -589,6 +589,7 @@ greska11119:
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -612,13 +613,13 @@ greska11119:
                 PaziKonto = KontoStari
                 NapuniCenu()
                 IzmenaLagera("-")                                       'CFajl.c <> celovit record
-                If Ispravno = False Then Close()                           'Greska u izmeni lagera
+                If Ispravno = False Then Close() : Exit Sub                           'Greska u izmeni lagera
                 c_Stari = c
                 Red1.Delete()
                 Gre = 0
 BrisanjeStarog2:
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Close()           'Greska u fizickom upisu
+                If Ispravno = False Then Close() : Exit Sub           'Greska u fizickom upisu
                 Gre = Gre + 1
                 If Gre = 10 Then GoTo BrisanjeStarog29
                 If Greska = True Then GoTo BrisanjeStarog2
@@ -630,6 +631,7 @@ BrisanjeStarog29:
                     MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                     Ispravno = False
                     Close()
+                    Exit Sub
                 End If
                 BrojRedova = BrojRedova - 1
                 ' With no lines left, the form goes back to entering a new document.
@@ -835,7 +837,7 @@ kraj:
             PaziKonto = KontoStari
             NapuniCenu()                                    'c.uslova
             IzmenaLagera("-")
-            If Ispravno = False Then Close()  'Greska u izmeni lagera
+            If Ispravno = False Then Close() : Exit Sub  'Greska u izmeni lagera
             c_Stari = c
             Red2 = Red1
             With Red2
@@ -848,13 +850,13 @@ kraj:
             End With
             NapuniCenu()
             IzmenaLagera("+")
-            If Ispravno = False Then Close()  'Greska u izmeni lagera    
+            If Ispravno = False Then Close() : Exit Sub  'Greska u izmeni lagera    
             c_Novi = c
 
             Gre = 0
 greska2:
             FizickiUpis(myTable1)
-            If Ispravno = False Then Close()   'Greska u fizickom upisu
+            If Ispravno = False Then Close() : Exit Sub   'Greska u fizickom upisu
 
             Gre = Gre + 1
             If Gre = 10 Then GoTo greska2gg
@@ -870,6 +872,7 @@ greska2gg:
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Close()
+                Exit Sub
             End If
         Next vblIndex1
         NalogGrid()
