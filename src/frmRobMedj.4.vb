@@ -20,13 +20,13 @@ Partial Public Class frmRobMedj
             NapuniCenu()
             IzmenaLagera("-")
             c_Stari = c
-            If Ispravno = False Then Close()
+            If Ispravno = False Then Close() : Exit Sub
             PaziMag = Val(T10.Text)
             KojiMag = 1
             PaziKonto = Red1.Item("KontoU")
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Close()
+            If Ispravno = False Then Close() : Exit Sub
             c_Stari1 = c
         End If
         ' In edit mode no row is created. The selected Red1 is changed in place, and the key
@@ -97,14 +97,14 @@ Partial Public Class frmRobMedj
         PaziKonto = Konto
         NapuniCenu()
         IzmenaLagera("+")
-        If Ispravno = False Then Close()
+        If Ispravno = False Then Close() : Exit Sub
         c_Novi = c
         PaziMag = Val(T10.Text)
         KojiMag = 1
         PaziKonto = Konto_mag1
         NapuniCenu()
         IzmenaLagera("+")
-        If Ispravno = False Then Close()
+        If Ispravno = False Then Close() : Exit Sub
         c_Novi1 = c
         If vbooIspravka = False Then
             myTable1.Rows.Add(Red1)
@@ -125,7 +125,7 @@ Partial Public Class frmRobMedj
                 End If
             End If
             FizickiUpis(myTable1)
-            If Ispravno = False Then Close()
+            If Ispravno = False Then Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop Until Greska = False
@@ -174,20 +174,20 @@ Partial Public Class frmRobMedj
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Close()
+            If Ispravno = False Then Close() : Exit Sub
             c_Stari = c
             PaziMag = Val(T10.Text)
             KojiMag = 1
             PaziKonto = Konto_mag1
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Close()
+            If Ispravno = False Then Close() : Exit Sub
             c_Stari1 = c
             Red1.Delete()
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Close()
+                If Ispravno = False Then Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop Until Greska = False
@@ -404,14 +404,14 @@ Partial Public Class frmRobMedj
             PaziKonto = Red1.Item("Konto")
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Close()
+            If Ispravno = False Then Close() : Exit Sub
             c_Stari = c
             PaziMag = CLng(Red1.Item("MagacinU"))
             KojiMag = 1
             PaziKonto = Red1.Item("KontoU")
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Close()
+            If Ispravno = False Then Close() : Exit Sub
             c_Stari1 = c
             With Red1
                 ' DateValue parses this string in the current culture's date order.
@@ -431,19 +431,19 @@ Partial Public Class frmRobMedj
             PaziKonto = Red1.Item("Konto")
             NapuniCenu()
             IzmenaLagera("+")
-            If Ispravno = False Then Close()
+            If Ispravno = False Then Close() : Exit Sub
             c_Novi = c
             PaziMag = CLng(Red1.Item("MagacinU"))
             KojiMag = 1
             PaziKonto = Konto_mag1
             NapuniCenu()
             IzmenaLagera("+")
-            If Ispravno = False Then Close()
+            If Ispravno = False Then Close() : Exit Sub
             c_Novi1 = c
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Close()
+                If Ispravno = False Then Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop Until Greska = False
@@ -463,6 +463,7 @@ Partial Public Class frmRobMedj
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Close()
+                Exit Sub
             End If
         Next
         NalogGrid()
