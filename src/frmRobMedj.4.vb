@@ -109,7 +109,7 @@ Partial Public Class frmRobMedj
         If vbooIspravka = False Then
             myTable1.Rows.Add(Red1)
             BrojRedova = BrojRedova + 1
-            TekuciRed = TekuciRed + 1
+            TekuciRed = BrojRedova - 1
         End If
         Gre = 0
         ' The write is retried until Greska is False, at most ten times. For a new document that
@@ -208,6 +208,7 @@ Partial Public Class frmRobMedj
             ' When the last line is deleted, the form returns to a blank header ready for a new
             ' document.
             If BrojRedova = 0 Then
+                vbooPostoji = False
                 BrisiFormu(2)
                 Unos()
                 cmdStampa.Enabled = False
