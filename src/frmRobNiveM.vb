@@ -482,7 +482,7 @@ Partial Public Class frmRobNiveM
             PaziKonto = KontoStari
             NapuniCenu()
             IzmenaLagera("-")                                       'CFajl.c <> celovit record
-            If Ispravno = False Then Close()                           'Greska u izmeni lagera
+            If Ispravno = False Then Close() : Exit Sub                'Greska u izmeni lagera
             ' Kept so the reversal can be undone if the write fails.
             c_Stari = c
         End If
@@ -551,7 +551,7 @@ Partial Public Class frmRobNiveM
         PaziKonto = Konto
         NapuniCenu()
         IzmenaLagera("+")                                       'CFajl.c <> celovit record
-        If Ispravno = False Then Close()                           'Greska u izmeni lagera
+        If Ispravno = False Then Close() : Exit Sub                'Greska u izmeni lagera
         c_Novi = c
         red2 = Nothing
         If vbooIspravka = False Then
@@ -559,7 +559,7 @@ Partial Public Class frmRobNiveM
             ' row.
             myTable1.Rows.Add(Red1)
             BrojRedova = BrojRedova + 1
-            TekuciRed = TekuciRed + 1
+            TekuciRed = BrojRedova - 1
         End If
         ' Up to ten write attempts, retried while Greska is set.
         Gre = 0
@@ -572,7 +572,7 @@ greska11111:
             End If
         End If
         FizickiUpis(myTable1)
-        If Ispravno = False Then Close()           'Greska u fizickom upisu
+        If Ispravno = False Then Close() : Exit Sub 'Greska u fizickom upisu
         Gre = Gre + 1
         If Gre = 10 Then GoTo greska11119
         If Greska = True Then GoTo greska11111
@@ -591,6 +591,7 @@ greska11119:
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -614,13 +615,13 @@ greska11119:
                 PaziKonto = KontoStari
                 NapuniCenu()
                 IzmenaLagera("-")                                       'CFajl.c <> celovit record
-                If Ispravno = False Then Close()                           'Greska u izmeni lagera
+                If Ispravno = False Then Close() : Exit Sub                           'Greska u izmeni lagera
                 c_Stari = c
                 Red1.Delete()
                 Gre = 0
 BrisanjeStarog2:
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Close()           'Greska u fizickom upisu
+                If Ispravno = False Then Close() : Exit Sub           'Greska u fizickom upisu
                 Gre = Gre + 1
                 If Gre = 10 Then GoTo BrisanjeStarog29
                 If Greska = True Then GoTo BrisanjeStarog2
@@ -632,10 +633,12 @@ BrisanjeStarog29:
                     MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                     Ispravno = False
                     Close()
+                    Exit Sub
                 End If
                 BrojRedova = BrojRedova - 1
                 ' With no lines left, the form goes back to entering a new document.
                 If BrojRedova = 0 Then  'obrisan je poslednji zapis pa formu treba pripremiti za unos novog
+                    vbooPostoji = False
                     BrisiFormu(2)
                     Unos()
                     cmdStampa.Enabled = False
@@ -832,10 +835,12 @@ kraj:
         For vblIndex1 = 0 To BrojRedova - 1
             Red1 = myTable1.Rows(vblIndex1)
             KontoStari = Red1.Item("Konto")
+            PaziMag = Val(T1.Text)
+            PaziKonto = KontoStari
             NapuniCenu()                                    'c.uslova
             IzmenaLagera("-")
-            If Ispravno = False Then Close()  'Greska u izmeni lagera
-            c = c_Stari
+            If Ispravno = False Then Close() : Exit Sub  'Greska u izmeni lagera
+            c_Stari = c
             Red2 = Red1
             With Red2
                 DatKal1 = T5.Text & "/" & T4.Text & "/" & T6.Text
@@ -847,13 +852,13 @@ kraj:
             End With
             NapuniCenu()
             IzmenaLagera("+")
-            If Ispravno = False Then Close()  'Greska u izmeni lagera    
-            c = c_Novi
+            If Ispravno = False Then Close() : Exit Sub  'Greska u izmeni lagera    
+            c_Novi = c
 
             Gre = 0
 greska2:
             FizickiUpis(myTable1)
-            If Ispravno = False Then Close()   'Greska u fizickom upisu
+            If Ispravno = False Then Close() : Exit Sub   'Greska u fizickom upisu
 
             Gre = Gre + 1
             If Gre = 10 Then GoTo greska2gg
@@ -869,6 +874,7 @@ greska2gg:
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Close()
+                Exit Sub
             End If
         Next vblIndex1
         NalogGrid()
