@@ -1090,13 +1090,13 @@ Partial Public Class frmRobOtp
             Red1 = myTable1.Rows(q)
             PaziMag = Red1("Magacin")
             KojiMag = 0
-            PaziKonto = KontoStari
+            PaziKonto = Red1("Konto")
             NapuniCenu()
             IzmenaLagera("-")
             If Not Ispravno Then
                 Me.Close()
             End If
-            c = c_Stari
+            c_Stari = c
 
             With Red1
 
@@ -1122,13 +1122,13 @@ Partial Public Class frmRobOtp
 
             PaziMag = Red1("Magacin")
             KojiMag = 0
-            PaziKonto = KontoStari
+            PaziKonto = Red1("Konto")
             NapuniCenu()
             IzmenaLagera("+")
             If Not Ispravno Then
                 Me.Close()
             End If
-            c = c_Novi
+            c_Novi = c
             Gre = 0
 
             Do
