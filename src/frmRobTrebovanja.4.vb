@@ -309,11 +309,11 @@ Izlaz:
                 Red1 = myTable1.Rows(I)
                 PaziMag = Red1.Item("Magacin")
                 KojiMag = 0
-                PaziKonto = KontoStari
+                PaziKonto = Red1.Item("Konto")
                 Call NapuniCenu()
                 Call IzmenaLagera("-")
                 If Ispravno = False Then Me.Close()
-                c = c_Stari
+                c_Stari = c
                 With Red1
                     ' The parts are joined as T5/T4/T6 and parsed by DateValue under the current
                     ' culture's date order.
@@ -331,11 +331,11 @@ Izlaz:
 
                 PaziMag = Red1.Item("Magacin")
                 KojiMag = 0
-                PaziKonto = KontoStari
+                PaziKonto = Red1.Item("Konto")
                 Call NapuniCenu()
                 Call IzmenaLagera("+")
                 If Ispravno = False Then Me.Close()
-                c = c_Novi
+                c_Novi = c
 
                 Gre = 0
                 Do
