@@ -1110,16 +1110,15 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
             If Len(Red1.Item("SifArtikla")) <> 0 Then
                 PaziMag = Red1.Item("Magacin")
                 KojiMag = 0
-                ' Both the reversal and the re-application use KontoStari. This is the Konto read
-                ' from the row last shown in correction mode. The header edit therefore never
-                ' moves stock between accounts.
-                PaziKonto = KontoStari
+                ' Both the reversal and the re-application use the row's own Konto, the account
+                ' it was posted to, so the header edit never moves stock between accounts.
+                PaziKonto = Red1.Item("Konto")
                 NapuniCenu()
                 IzmenaLagera("-")
                 ' A failed stock change closes the form. Ispravno is checked after every
                 ' IzmenaLagera and FizickiUpis call.
                 If Not Ispravno Then Me.Close()
-                c = c_Stari
+                c_Stari = c
             End If
             With Red1
                 ' DateValue parses the joined text with the current culture's date order. The
@@ -1153,11 +1152,11 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
             If Len(Red1.Item("SifArtikla")) <> 0 Then
                 PaziMag = Red1.Item("Magacin")
                 KojiMag = 0
-                PaziKonto = KontoStari
+                PaziKonto = Red1.Item("Konto")
                 NapuniCenu()
                 IzmenaLagera("+")
                 If Not Ispravno Then Me.Close()
-                c = c_Novi
+                c_Novi = c
             End If
 
             ' Each row is saved by calling FizickiUpis repeatedly while Greska stays True, for at
