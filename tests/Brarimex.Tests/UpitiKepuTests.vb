@@ -44,6 +44,18 @@ Public Class UpitiKepuTests
         Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobKepuK WHERE Firma = ? AND DatumKnjizenja = ? AND Razduzenje = 100", vlngSIFRA_FIRME, Today).Rows.Count)
     End Sub
 
+    ''' <summary>Another firm's book rows from retail invoices and transfers keep their sign when this firm is processed.</summary>
+    <Fact>
+    Public Sub ObradaKepuNeMenjaKnjiguDrugeFirme()
+        TestDb.Prijavi(1)
+        For Each tabela In {"RobIRac", "RobMedj"}
+            TestDb.Upis("INSERT INTO RobKepuK (Firma, Magacin, BrojDokumenta, Zaduzenje, NazivTabele) VALUES (?, 1, 1, 100, ?)", vlngSIFRA_FIRME + 1, tabela)
+        Next
+        ObradiKepu()
+        Dim t = TestDb.Redovi("SELECT Zaduzenje FROM RobKepuK WHERE Firma = ?", vlngSIFRA_FIRME + 1)
+        Assert.Equal({100.0, 100.0}, t.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray())
+    End Sub
+
     ''' <summary>
     ''' Shrinkage from wholesale costings: article A1 (rate 2 %) taken in twice within the dates
     ''' (10 for 500, 5 for 250) and once before them; the list holds 15 for 750 and shrinkage 15.
