@@ -72,6 +72,24 @@ Public Class RetailTests
         Assert.Equal(Today, CDate(t.Rows(0)("DatumKnjizenja")))
     End Sub
 
+    ''' <summary>Correcting entry 1 changes this firm's entry 1, not another firm's entry of that number.</summary>
+    <Fact>
+    Public Sub KpoIspravkaMenjaStavkuSvojeFirme()
+        TestDb.Prijavi(1)
+        Dim kpo = "INSERT INTO RobKpoP (Firma, RB, Rac, Opis, DatumKnjizenja, POP, POU) VALUES (?, 1, ?, ?, ?, 10, 0)"
+        TestDb.Upis(kpo, vlngSIFRA_FIRME + 1, vlngSIFRA_RAC, "TUDJA", Today)
+        TestDb.Upis(kpo, vlngSIFRA_FIRME, vlngSIFRA_RAC, "NASA", Today)
+        KrozMeni(Of frmRobKpoU)("mnuUnosenjeKPO", Sub(f)
+                                                      TestDb.Pozovi(f, "cmdIspravka_Click")
+                                                      TestDb.Taster(f, "TXTRB_KeyDown", f.txtRB, "1")
+                                                      Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                      Unesi(f, TestDb.Danas("T2", "T3", "T4"))
+                                                      Unesi(f, "T5=ISPRAVKA", "T6=20", "T7=0")
+                                                  End Sub)
+        Dim t = TestDb.Redovi("SELECT Firma, Opis FROM RobKpoP ORDER BY Firma")
+        Assert.Equal({vlngSIFRA_FIRME & " ISPRAVKA", vlngSIFRA_FIRME + 1 & " TUDJA"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)).ToArray())
+    End Sub
+
     <Fact>
     Public Sub KnjigaPrihodaSeUnosiListaIStampa()
         TestDb.Prijavi(1)
