@@ -160,6 +160,25 @@ Public Class RobnoTests
         Assert.IsType(Of rptRobMedj)(rpt)
     End Sub
 
+    ''' <summary>Correcting the header of a transfer (1320 to warehouse 400 under 1330) keeps the received stock under 1330.</summary>
+    <Fact>
+    Public Sub MedjumagacinskiPrenosIspravkaZaglavljaCuvaKontoPrijema()
+        Sifarnici()
+        NaStanju("A1")
+        Dim lista As DataTable = Nothing, rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
+        Dim meni As New frmRob
+        KrozListu(Sub() TestDb.Pozovi(meni, "mnuRobMedj_Click"), "frmRobMedj", _
+                  Sub(f)
+                      Zaglavlje(f)
+                      TestDb.Unesi(f, "T10=400", "T11=", "T12=1320")
+                      TestDb.Unesi(f, "T13=A1", "T14=2", "T15=100")
+                      TestDb.Pozovi(f, "cmdIspravka_Click")
+                      TestDb.Pozovi(f, "cmdIspravkaZaglavlja_Click")
+                  End Sub, lista, rpt)
+        Dim t = TestDb.Redovi("SELECT Konto, Ulaz FROM RobCene WHERE Firma = ? AND Magacin = ? AND SifArtikla = 'A1' AND Ulaz <> 0", vlngSIFRA_FIRME, 400)
+        Assert.Equal({"1330 2"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & CDbl(r(1))).ToArray())
+    End Sub
+
     <Fact>
     Public Sub OstaliRobniDokumentIzListeDokumenata()
         Sifarnici()
