@@ -242,6 +242,28 @@ Public Class RobnoTests
         Assert.IsType(Of rptRobNive)(rpt)
     End Sub
 
+    ''' <summary>Once the only line of a levelling is deleted, correction mode (F6) says the line does not exist.</summary>
+    <Fact>
+    Public Sub NivelacijaPosleBrisanjaJedineStavkeNemaIspravke()
+        Sifarnici()
+        NaStanju("A1")
+        Dim meni As New frmRob
+        TestDb.Kad("frmGridDok", Sub(g) TestDb.Pozovi(g, "cmdUnos_Click"))
+        TestDb.Kad("frmRobNivelacija", Sub(f)
+                                           Zaglavlje(f)
+                                           TestDb.Unesi(f, "T10=1320")
+                                           TestDb.Unesi(f, "T11=A1", "T12=10", "T13=100", "T14=110")
+                                           For Each k In {Keys.F6, Keys.F11, Keys.F6}
+                                               TestDb.Taster(f, "T1_KeyDown", TestDb.Polje(f, "T11"), "", k)
+                                           Next
+                                           f.Close()
+                                       End Sub)
+        TestDb.Kad("frmGridDok", Sub(g) g.Close())
+        TestDb.Pokreni(Sub() TestDb.Pozovi(meni, "mnuNIVALACIJE_Click"))
+        Assert.Equal(0, TestDb.Redovi("SELECT * FROM RobNive WHERE Firma = ?", vlngSIFRA_FIRME).Rows.Count)
+        Assert.Contains("Unosenje dokumenata", TestDb.Poruke)
+    End Sub
+
     <Fact>
     Public Sub ListaDokumenataOdbijaTabeluIzPravaKoriscenja()
         Sifarnici()
