@@ -592,6 +592,24 @@ Public Class RetailTests
         Assert.Contains("{RobKepuP.RB}>= 1 and {RobKepuP.RB}<= 99", l.CrystalReportViewer1.Report.RecordSelectionFormula)
     End Sub
 
+    ''' <summary>A payment date left without its year is stored as none, not as the previous entry's payment date.</summary>
+    <Fact>
+    Public Sub KepuUplataBezGodineNemaDatumaUplate()
+        TestDb.Prijavi(1)
+        KrozMeni(Of frmRobKepuU)("mnuUnosenje", Sub(f)
+                                                    Unesi(f, "T1=" & vlngSIFRA_RAC)
+                                                    Unesi(f, "T2=" & f.T2.Text)
+                                                    For Each dan As String() In {TestDb.Danas("T10", "T11", "T12"), New String() {"T10=5", "T11=3", "T12="}}
+                                                        Unesi(f, TestDb.Danas("T3", "T4", "T5"))
+                                                        Unesi(f, "T6=UPLATA", "T7=0", "T8=0", "T9=0")
+                                                        Unesi(f, dan)
+                                                        Unesi(f, "T13=100")
+                                                    Next
+                                                End Sub)
+        Dim t = TestDb.Redovi("SELECT DatumUplate FROM RobKepuP WHERE Firma = ? ORDER BY RB", vlngSIFRA_FIRME)
+        Assert.Equal({Today.ToString(), ""}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()).ToArray())
+    End Sub
+
     <Fact>
     Public Sub KnjigaPdvListaIStampaBiranuTabelu()
         TestDb.Prijavi(0)
