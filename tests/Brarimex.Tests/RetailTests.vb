@@ -90,6 +90,22 @@ Public Class RetailTests
         Assert.Equal({vlngSIFRA_FIRME & " ISPRAVKA", vlngSIFRA_FIRME + 1 & " TUDJA"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)).ToArray())
     End Sub
 
+    ''' <summary>After a correction, "new" starts a new entry 2 instead of overwriting entry 1.</summary>
+    <Fact>
+    Public Sub KpoNovaStavkaPosleIspravkeNePrepisujeIspravljenu()
+        TestDb.Prijavi(1)
+        TestDb.Upis("INSERT INTO RobKpoP (Firma, RB, Rac, Opis, DatumKnjizenja, POP, POU) VALUES (?, 1, ?, 'PRVA', ?, 10, 0)", vlngSIFRA_FIRME, vlngSIFRA_RAC, Today)
+        KrozMeni(Of frmRobKpoU)("mnuUnosenjeKPO", Sub(f)
+                                                      TestDb.Pozovi(f, "cmdIspravka_Click")
+                                                      TestDb.Taster(f, "TXTRB_KeyDown", f.txtRB, "1")
+                                                      Unesi(f, "T1=" & vlngSIFRA_RAC, "T2=" & Today.Day, "T3=" & Today.Month, "T4=" & Today.Year, "T5=PRVA", "T6=10", "T7=0")
+                                                      TestDb.Pozovi(f, "cmdNovi_Click")
+                                                      Unesi(f, "T1=" & vlngSIFRA_RAC, "T2=" & Today.Day, "T3=" & Today.Month, "T4=" & Today.Year, "T5=DRUGA", "T6=20", "T7=0")
+                                                  End Sub)
+        Dim t = TestDb.Redovi("SELECT RB, Opis FROM RobKpoP WHERE Firma = ? ORDER BY RB", vlngSIFRA_FIRME)
+        Assert.Equal({"1 PRVA", "2 DRUGA"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)).ToArray())
+    End Sub
+
     <Fact>
     Public Sub KnjigaPrihodaSeUnosiListaIStampa()
         TestDb.Prijavi(1)
