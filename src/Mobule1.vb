@@ -1010,7 +1010,7 @@ Module Mobule1
                 Else
                     MessageBox.Show(ex.Message, "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error,
                     MessageBoxDefaultButton.Button3)
-
+                    Ispravno = False
                     Exit Sub
                 End If
             Finally
@@ -1127,7 +1127,7 @@ Module Mobule1
                 Else
                     MessageBox.Show(ex.Message, "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error,
                     MessageBoxDefaultButton.Button3)
-
+                    Ispravno = False
                     Exit Sub
                 End If
             Finally
@@ -1165,6 +1165,7 @@ Module Mobule1
                     MessageBox.Show("Neko u istom momentu azurira ovaj artikal kliknite na OK", "Obavestenje", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button3)
                 Else
                     MessageBox.Show(ex.Message, "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
+                    Ispravno = False
                     Exit Sub
                 End If
             Finally
