@@ -123,6 +123,7 @@ Public Class frmMatOpstina
                         'Brisanje Zapisa
                         If vbooZapisPostoji = True Then
                             BrisiZapis()
+                            If vbooZapisPostoji Then Exit Sub
                             BrisiFormu(0)
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
