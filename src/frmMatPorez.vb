@@ -88,6 +88,7 @@ Public Class frmMatPorez
 
                         If vbooZapisPostoji Then
                             BrisiZapis()
+                            If vbooZapisPostoji Then Exit Sub
                             BrisiFormu(0)
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
