@@ -39,6 +39,30 @@ Public Class MasterTests
     End Sub
 
     <Fact>
+    Public Sub StopaSaDecimalnimZarezomSeCuvaCela()
+        TestDb.Prijavi()
+        Dim f = TestDb.Prikazi(New frmMatPorez)
+        UnesiRedom(f, "T1_KeyDown", "91|POREZ PROBA|12,5|840-1|1|2|4700")
+        f.Close()
+        Assert.Equal(12.5, CDbl(TestDb.Redovi("SELECT StopaPoreza FROM MatPoreza WHERE Sifra = 91").Rows(0)(0)))
+        Dim t = TestDb.Prikazi(New frmMatTb)
+        UnesiRedom(t, "T1_KeyDown", "91|TARIFA PROBA|10,5|0|0|0|1")
+        t.Close()
+        Assert.Equal(10.5, CDbl(TestDb.Redovi("SELECT Por1 FROM MatTb WHERE Sifra = 91").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub OpstinaSaPraznimPoljemSePrikazuje()
+        TestDb.Prijavi()
+        TestDb.Upis("INSERT INTO MatOpstina (Sifra, Naziv, Ptt) VALUES (11, 'NOVI SAD', NULL)")
+        Dim f = TestDb.Prikazi(New frmMatOpstina)
+        UnesiRedom(f, "T1_KeyDown", "11")
+        Assert.False(f.IsDisposed)
+        Assert.Equal("NOVI SAD", f.T2.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub KomitentSeUnosiUpozoravaNaIstiPibIBrise()
         TestDb.Prijavi()
         Dim f = TestDb.Prikazi(New frmMatKomitent)
@@ -98,6 +122,17 @@ Public Class MasterTests
         Assert.Equal(117.2, Val(f.T6.Text))
         f.Close()
         Assert.Equal(117.5, CDbl(TestDb.Redovi("SELECT KursP FROM Kurs WHERE Sifra = 978").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub KursKojiNijeBrojSeNeUpisuje()
+        TestDb.Prijavi()
+        TestDb.Upis("INSERT INTO MatValute (Sifra, Naziv, VaziZa, Oznaka) VALUES (978, 'EVRO', 1, 'EUR')")
+        Dim f = TestDb.Prikazi(New frmKurs)
+        UnesiRedom(f, "T1_KeyDown", "10|2|2026|978|1|abc|116.9|117.5")
+        Assert.True(f.T8.Enabled)
+        f.Close()
+        Assert.Equal(0, TestDb.Redovi("SELECT * FROM Kurs").Rows.Count)
     End Sub
 
     <Fact>
