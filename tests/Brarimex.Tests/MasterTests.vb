@@ -173,7 +173,10 @@ Public Class MasterTests
         f = TestDb.Prikazi(New frmMatFirmaLogo)
         Assert.Null(f.PictureBox1.Image)
         Assert.NotNull(f.PictureBox2.Image)
+        ' Answering No to the save prompt keeps the stored logo.
+        TestDb.UzDa(Sub() TestDb.Pozovi(f, "PictureBox_Click", f.PictureBox2), slika, "No")
         f.Close()
+        Assert.False(IsDBNull(TestDb.Redovi("SELECT Logo3 FROM MatFirmaLogo WHERE Firma = 1").Rows(0)(0)))
     End Sub
 
     <Fact>

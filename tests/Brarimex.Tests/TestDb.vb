@@ -304,10 +304,10 @@ Public Module TestDb
     End Sub
 
     ''' <summary>
-    ''' Runs the action answering "Yes" (or OK) to its message boxes and, given a path, its file dialogs
+    ''' Runs the action answering "Yes" (or the given answer, or OK) to its message boxes and, given a path, its file dialogs
     ''' with that path; the closer, which would only close the boxes, is held meanwhile.
     ''' </summary>
-    Public Sub UzDa(ByVal radnja As Action, Optional ByVal putanja As String = Nothing)
+    Public Sub UzDa(ByVal radnja As Action, Optional ByVal putanja As String = Nothing, Optional ByVal odgovor As String = "Yes")
         zatvarac.Stop()
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub(s, e)
@@ -315,7 +315,7 @@ Public Module TestDb
                                    Dim dugmad = f.Controls.OfType(Of Button)()
                                    If f.GetType().Name = "MessageBoxForm" Then
                                        Poruke.Add(f.Text)
-                                       dugmad.First(Function(b) b.Text = "Yes" OrElse b.Text = "OK").PerformClick()
+                                       dugmad.First(Function(b) b.Text = odgovor OrElse b.Text = "OK").PerformClick()
                                    ElseIf f.GetType().Name = "DialogForm" AndAlso putanja IsNot Nothing Then
                                        f.Controls.OfType(Of ComboBox)().Where(Function(c) c.GetType() Is GetType(ComboBox))(1).Text = putanja
                                        dugmad.First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
