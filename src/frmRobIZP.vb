@@ -112,7 +112,6 @@ Public Class frmRobIZP
                         StojiNaTB.Focus()
                     End If
                     Najveca(vTabela, Magacin)
-                    StojiNaTB.Name = "T2"
                     Call T1_Enter(StojiNaTB, e)
                 Case "T2"
                     If Not IsNumeric(Val(T1.Text)) Then Exit Sub

@@ -43,7 +43,7 @@ Public Class RetailTests
 
     ''' <summary>
     ''' Types each "Tn=text" into its box and presses Enter there. The box is the form's field of that
-    ''' name: some forms rename T1 to "T2" once the object is entered, so a search by Name would not do.
+    ''' name.
     ''' </summary>
     Private Shared Sub Unesi(ByVal f As Form, ByVal ParamArray polja() As String)
         For Each p In polja
