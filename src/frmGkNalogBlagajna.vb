@@ -618,6 +618,7 @@ Public Class frmGkNalogBlagajna
         inde = 0
         inde = e.RowIndex
         If inde < 0 Then Exit Sub
+        inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
         Red1 = myTable1.Rows(inde)
         PrikaziZapis(0)
         TekuciRed = inde
