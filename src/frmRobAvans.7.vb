@@ -201,6 +201,7 @@ Partial Public Class frmRobAvans
             inde = 0 : inde = e.RowIndex
             ' RowIndex is -1 for the header row, so that click is ignored.
             If inde < 0 Then Exit Sub
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             ' The row's account is kept in KontoStari before editing; header correction later
             ' passes it on as PaziKonto.
             Red1 = myTable1.Rows(inde) : KontoStari = CType(Red1("Konto"), String)
