@@ -449,6 +449,7 @@ Partial Public Class frmRobFakUsluga
             If inde < 0 Then
                 Exit Sub
             End If
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             ' Choosing a row also refreshes KontoStari. A later header edit then uses this row's
             ' account for every row.
