@@ -1033,6 +1033,7 @@ greska2gg:
             inde = 0
             inde = e.RowIndex
             If inde < 0 Then Exit Sub
+            inde = myTable1.Rows.IndexOf(CType(DataGridView1.Rows(inde).DataBoundItem, DataRowView).Row)
             Red1 = myTable1.Rows(inde)
             KontoStari = Red1.Item("Konto")
             TekuciRed = inde
