@@ -37,7 +37,7 @@ Partial Public Class frmMagOtp
                     lb1.Text = Mobule1.strNaziv_cit
                     lbKontoA.Text = Mobule1.strIndikator_cit
                     T10.Text = .Item("SifKomitenta")
-                    strSifra_cit = T9.Text
+                    strSifra_cit = T10.Text
                     KomitentCit()
                     lb5.Text = Mobule1.strNaziv_cit
                     T11.Text = .Item("BrojOtpremnice")
