@@ -39,7 +39,7 @@ Partial Public Class frmRobFakKredit
             IzmenaLagera("-")
             If Ispravno = False Then Me.Close() : Exit Sub
 
-            c = c_Stari
+            c_Stari = c
 
             Dim R As DataRow = Red1
             With R
@@ -74,7 +74,7 @@ Partial Public Class frmRobFakKredit
             IzmenaLagera("+")
             If Ispravno = False Then Me.Close() : Exit Sub
 
-            c = c_Novi
+            c_Novi = c
             ' Writing is tried up to ten times while Greska stays set.
             Gre = 0
             Do
