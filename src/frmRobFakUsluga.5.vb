@@ -145,7 +145,7 @@ Partial Public Class frmRobFakUsluga
                 ' A failed stock change closes the form. Ispravno is checked after every
                 ' IzmenaLagera and FizickiUpis call.
                 If Not Ispravno Then Me.Close() : Exit Sub
-                c = c_Stari
+                c_Stari = c
             End If
             With Red1
                 ' DateValue parses the joined text with the current culture's date order. The
@@ -183,7 +183,7 @@ Partial Public Class frmRobFakUsluga
                 NapuniCenu()
                 IzmenaLagera("+")
                 If Not Ispravno Then Me.Close()
-                c = c_Novi
+                c_Novi = c
             End If
 
             ' Each row is saved by calling FizickiUpis repeatedly while Greska stays True, for at
