@@ -53,6 +53,7 @@ Public Class frmGkVeze
                         ' record.
                         If vbooZapisPostoji = True Then
                             BrisiZapis()
+                            If vbooZapisPostoji Then Exit Sub
                             BrisiFormu(0)
                             StojiNaTB.Enabled = False : T1.Enabled = True : T1.Focus()
                         Else
