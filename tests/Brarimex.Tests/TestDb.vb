@@ -233,7 +233,8 @@ Public Module TestDb
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub(s, e)
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Modal AndAlso f.GetType().Name <> "MessageBoxForm" Then imena.Add(f.GetType().Name) : f.Close()
+                                   ' a user closes a dialog only after the program has gone idle with it shown
+                                   If f.Modal AndAlso f.GetType().Name <> "MessageBoxForm" Then Application.RaiseIdle(EventArgs.Empty) : imena.Add(f.GetType().Name) : f.Close()
                                Next
                            End Sub
         t.Start()
