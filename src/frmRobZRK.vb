@@ -4,6 +4,7 @@ Public Class frmRobZRK
     Private BrojRedova As Integer
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
         ' A new report is built on each click, so the filter always uses the current text.
+        Dim stari As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
         Dim b As New rptRobZRK
         b.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
         ' Val gives 0 for empty or non-numeric text, so a blank box lists every entry from 0
@@ -11,6 +12,10 @@ Public Class frmRobZRK
         strUslov = "{RobZRK.Firma}=" & vlngSIFRA_FIRME & "and {RobZRK.Rac}>=" & CLng(Val(T0.Text)) & " "
         b.RecordSelectionFormula = strUslov
         CrystalReportViewer1.ReportSource = b
+        If stari IsNot Nothing Then
+            stari.Close()
+            stari.Dispose()
+        End If
         CrystalReportViewer1.DisplayGroupTree = False
     End Sub
     Private Sub cmdKraj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdKraj.Click
