@@ -275,7 +275,7 @@ Partial Public Class frmRobFakOBRACUN
         NapuniCenu()
         IzmenaLagera("+")
 
-        If Not Ispravno Then Me.Close()
+        If Not Ispravno Then Me.Close() : Exit Sub
         c_Novi = c
         If Not vbooIspravka Then
             ' A new row joins the table only after its stock change has been applied.
@@ -297,7 +297,7 @@ Partial Public Class frmRobFakOBRACUN
 
 
             FizickiUpis(myTable1)
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
 
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
@@ -316,6 +316,7 @@ Partial Public Class frmRobFakOBRACUN
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -339,7 +340,7 @@ Partial Public Class frmRobFakOBRACUN
         NapuniCenu()
         ' Stock is reversed before the row is deleted; after ten failed saves it is added back.
         IzmenaLagera("-")
-        If Not Ispravno Then Me.Close()
+        If Not Ispravno Then Me.Close() : Exit Sub
 
 
         c_Stari = c
@@ -347,7 +348,7 @@ Partial Public Class frmRobFakOBRACUN
         Gre = 0
         Do
             FizickiUpis(myTable1)
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
 
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
@@ -360,6 +361,7 @@ Partial Public Class frmRobFakOBRACUN
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         BrojRedova = BrojRedova - 1
         ' If the last line was removed, the form resets to entering a new document.
