@@ -197,7 +197,7 @@ Partial Public Class frmRobFakKredit
         End With
         ' LINIJA LAGERA
         PaziMag = Val(T1.Text) : KojiMag = 0 : PaziKonto = Konto : NapuniCenu() : IzmenaLagera("+")
-        If Ispravno = False Then Me.Close()
+        If Ispravno = False Then Me.Close() : Exit Sub
         ' Keeps the new stock record so it can be reversed if the save fails.
         c_Novi = c
         ' Only new rows are added to the table and counted.
@@ -214,7 +214,7 @@ Partial Public Class frmRobFakKredit
                 End If
             End If
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1 : If Gre = 10 Then Exit Do
         Loop While Greska = True
         ' After 10 failures both stock changes are undone in reverse: the old values are
@@ -243,11 +243,11 @@ Partial Public Class frmRobFakKredit
         If Proknjizen = True Then MessageBox.Show("Ovaj dokument je proknjizen u glavnoj knjizi, ne mozete ga menjati!", "UPOZORENJE", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3) : vintIndexTB.Focus() : Exit Sub
         If vbooIspravka = True And vbooPostoji = True Then
             PaziMag = Val(T1.Text) : KojiMag = 0 : PaziKonto = KontoStari : NapuniCenu() : IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Stari = c
             Red1.Delete() : Gre = 0
             Do
-                FizickiUpis(myTable1) : If Ispravno = False Then Me.Close()
+                FizickiUpis(myTable1) : If Ispravno = False Then Me.Close() : Exit Sub
                 Gre = Gre + 1 : If Gre = 10 Then Exit Do
             Loop While Greska = True
             If Gre = 10 Then
