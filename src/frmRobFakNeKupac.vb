@@ -721,7 +721,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
                 PaziKonto = KontoStari
                 NapuniCenu()
                 IzmenaLagera("-")
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 ' Kept so the reversal can be undone if all save attempts fail.
                 c_Stari = c
             End If
@@ -807,7 +807,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
             PaziKonto = Konto
             NapuniCenu()
             IzmenaLagera("+")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Novi = c
         End If
         ' Only a new item is added to the table. An edit changes the row already in it.
@@ -830,7 +830,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
                 End If
             End If
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
@@ -852,6 +852,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -872,7 +873,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
                 PaziKonto = KontoStari
                 NapuniCenu()
                 IzmenaLagera("-")
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 c_Stari = c
             End If
             ' The row is only marked here, and FizickiUpis writes the deletion.
@@ -880,7 +881,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop While Greska
@@ -893,6 +894,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
             BrojRedova = BrojRedova - 1
             ' Deleting the last item resets the form for a new document.
@@ -1117,7 +1119,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
                 IzmenaLagera("-")
                 ' A failed stock change closes the form. Ispravno is checked after every
                 ' IzmenaLagera and FizickiUpis call.
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 c_Stari = c
             End If
             With Red1
@@ -1155,7 +1157,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
                 PaziKonto = Red1.Item("Konto")
                 NapuniCenu()
                 IzmenaLagera("+")
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 c_Novi = c
             End If
 
@@ -1164,7 +1166,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
             Gre = 0
             Do
                 Call FizickiUpis(myTable1)
-                If Not Ispravno Then Close()
+                If Not Ispravno Then Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop While Greska
@@ -1183,6 +1185,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Close()
+                Exit Sub
             End If
         Next i
 
