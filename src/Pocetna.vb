@@ -102,6 +102,7 @@ Public Class Pocetna
         CrystalReportViewer1.DisplayGroupTree = False
         ' Crystal formula that shows only Stope rows with Stopa of at least 12.
         CrystalReportViewer1.SelectionFormula = "{Stope.Stopa}>=12"
+        If TypeOf CrystalReportViewer1.ReportSource Is rptFirma1 Then CrystalReportViewer1.ReportSource.Dispose()
         CrystalReportViewer1.ReportSource = kristalni
 
     End Sub
@@ -112,6 +113,7 @@ Public Class Pocetna
         kristalni.DataSourceConnections(0).SetConnection(putD, putD, False)
         CrystalReportViewer2.DisplayGroupTree = False
         CrystalReportViewer2.SelectionFormula = "{Stope.Stopa}>=12"
+        If TypeOf CrystalReportViewer2.ReportSource Is rptTb Then CrystalReportViewer2.ReportSource.Dispose()
         CrystalReportViewer2.ReportSource = kristalni
     End Sub
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
