@@ -67,6 +67,7 @@ Public Class frmFAIzvod
         End If
         myReport.RecordSelectionFormula = strUslov
         myReport.DataSourceConnections(0).SetConnection(putD, putD, False)
+        If TypeOf CrystalReportViewer1.ReportSource Is rptFaIzvod Then CrystalReportViewer1.ReportSource.Dispose()
         CrystalReportViewer1.ReportSource = myReport
         CrystalReportViewer1.DisplayGroupTree = False
 
