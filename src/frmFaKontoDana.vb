@@ -27,6 +27,8 @@ Public Class frmFaKontoDana
         My.Forms.frmStampa.CrystalReportViewer1.DisplayGroupTree = False
         My.Forms.frmStampa.CrystalReportViewer1.ReportSource = CReport
         My.Forms.frmStampa.ShowDialog()
+        CReport.Close()
+        CReport.Dispose()
     End Sub
 
     Private Sub frmFaKontoDana_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
