@@ -200,6 +200,8 @@ Public Class frmGkVeze
         dokument.RecordSelectionFormula = strUslov
         frmStampa.CrystalReportViewer1.DisplayGroupTree = False : frmStampa.CrystalReportViewer1.ReportSource = dokument
         frmStampa.ShowDialog()
+        dokument.Close()
+        dokument.Dispose()
     End Sub
 
 
