@@ -270,6 +270,8 @@ Public Class frmGridPregledIzvestaji
         frmStampa.CrystalReportViewer1.ReportSource = report1
 
         frmStampa.ShowDialog()
+        report1.Close()
+        report1.Dispose()
 
     End Sub
 
