@@ -216,7 +216,7 @@ Partial Public Class frmRobFakUsluga
                 PaziKonto = KontoStari
                 NapuniCenu()
                 IzmenaLagera("-")
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 ' Kept so the reversal can be undone if all save attempts fail.
                 c_Stari = c
             End If
@@ -302,7 +302,7 @@ Partial Public Class frmRobFakUsluga
             PaziKonto = Konto
             NapuniCenu()
             IzmenaLagera("+")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Novi = c
         End If
         ' Only a new item is added to the table. An edit changes the row already in it.
@@ -325,7 +325,7 @@ Partial Public Class frmRobFakUsluga
                 End If
             End If
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
@@ -347,6 +347,7 @@ Partial Public Class frmRobFakUsluga
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -367,7 +368,7 @@ Partial Public Class frmRobFakUsluga
                 PaziKonto = KontoStari
                 NapuniCenu()
                 IzmenaLagera("-")
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 c_Stari = c
             End If
             ' The row is only marked here, and FizickiUpis writes the deletion.
@@ -375,7 +376,7 @@ Partial Public Class frmRobFakUsluga
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop While Greska
@@ -388,6 +389,7 @@ Partial Public Class frmRobFakUsluga
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
             BrojRedova = BrojRedova - 1
             ' Deleting the last item resets the form for a new document.
