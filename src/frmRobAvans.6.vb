@@ -317,7 +317,7 @@ Partial Public Class frmRobAvans
 
 			Call FizickiUpis(myTable1)
 
-			If Not Ispravno Then Me.Close()
+			If Not Ispravno Then Me.Close() : Exit Sub
 
 			Gre = Gre + 1
 
@@ -329,6 +329,7 @@ NapustiDoUpisa:
 			MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button3)
 			Ispravno = False
 			Me.Close()
+			Exit Sub
 		End If
 
 		LabelRK.Text = BrojRedova
@@ -353,7 +354,7 @@ NapustiDoUpisa:
 			Gre = 0
 			Do
 				FizickiUpis(myTable1)
-				If Not Ispravno Then Me.Close()
+				If Not Ispravno Then Me.Close() : Exit Sub
 				Gre = Gre + 1
 				If Gre = 10 Then GoTo NapustiDoUpisa
 			Loop While (Greska = True)
@@ -362,6 +363,7 @@ NapustiDoUpisa:
 				MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button3)
 				Ispravno = False
 				Me.Close()
+				Exit Sub
 			End If
 			BrojRedova = BrojRedova - 1
 			' When the last item is removed, the form returns to entry with only the warehouse
