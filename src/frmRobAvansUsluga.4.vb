@@ -223,6 +223,7 @@ NovoNaMaxVr:
         FizickiUpis(myTable1)
         If Ispravno = False Then
             Close()
+            Exit Sub
         End If
         Gre = Gre + 1
         If Gre = 10 Then GoTo GreskaUpisa
@@ -230,7 +231,7 @@ NovoNaMaxVr:
 GreskaUpisa:
         If Gre = 10 Then
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-            Ispravno = False : Close()
+            Ispravno = False : Close() : Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -249,13 +250,13 @@ GreskaUpisa:
                 Red1.Delete()
                 Gre = 0
 Brisi:          FizickiUpis(myTable1)
-                If Ispravno = False Then Close()
+                If Ispravno = False Then Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then GoTo GreskaBrisanja
                 If Greska Then GoTo Brisi
 GreskaBrisanja: If Gre = 10 Then
                     MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-                    Ispravno = False : Close()
+                    Ispravno = False : Close() : Exit Sub
                 End If
                 BrojRedova = BrojRedova - 1
                 ' When the last line is gone, the form returns to starting a new document from the
