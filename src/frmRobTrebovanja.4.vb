@@ -17,7 +17,7 @@ Partial Public Class frmRobTrebovanja
             PaziKonto = KontoStari
             Call NapuniCenu()
             Call IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Stari = c '' sacuvala starog
         End If
 
@@ -67,7 +67,7 @@ Partial Public Class frmRobTrebovanja
         PaziKonto = Konto
         Call NapuniCenu()
         Call IzmenaLagera("+")
-        If Ispravno = False Then Me.Close()
+        If Ispravno = False Then Me.Close() : Exit Sub
         c_Novi = c
 
         ' BrojRedova and TekuciRed advance together only when a row is really added.
@@ -92,7 +92,7 @@ Partial Public Class frmRobTrebovanja
                 End If
             End If
             Call FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska = True
@@ -111,6 +111,7 @@ Partial Public Class frmRobTrebovanja
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         ' From here on the document exists, so the next line is added to the same document number.
@@ -137,7 +138,7 @@ Partial Public Class frmRobTrebovanja
             PaziKonto = KontoStari
             Call NapuniCenu()
             Call IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Stari = c '' sacuvala starog
             Red1.Delete()
 
@@ -145,7 +146,7 @@ Partial Public Class frmRobTrebovanja
 
             Do
                 Call FizickiUpis(myTable1)
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop While Greska = True
@@ -158,6 +159,7 @@ Partial Public Class frmRobTrebovanja
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
             BrojRedova = BrojRedova - 1
             ' Removing the last line resets the form to start a new document from T1.
@@ -312,7 +314,7 @@ Izlaz:
                 PaziKonto = Red1.Item("Konto")
                 Call NapuniCenu()
                 Call IzmenaLagera("-")
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 c_Stari = c
                 With Red1
                     ' The parts are joined as T5/T4/T6 and parsed by DateValue under the current
@@ -334,13 +336,13 @@ Izlaz:
                 PaziKonto = Red1.Item("Konto")
                 Call NapuniCenu()
                 Call IzmenaLagera("+")
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 c_Novi = c
 
                 Gre = 0
                 Do
                     Call FizickiUpis(myTable1)
-                    If Ispravno = False Then Me.Close()
+                    If Ispravno = False Then Me.Close() : Exit Sub
                     Gre = Gre + 1
                     If Gre = 10 Then Exit Do
                 Loop While Greska = True
@@ -355,6 +357,7 @@ Izlaz:
                     MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button3)
                     Ispravno = False
                     Me.Close()
+                    Exit Sub
                 End If
             Next I
             NalogGrid()
