@@ -663,6 +663,7 @@ Partial Public Class frmRobOtp
             IzmenaLagera("-")
             If Not Ispravno Then
                 Me.Close()
+                Exit Sub
             End If
             c_Stari = c
         End If
@@ -728,6 +729,7 @@ Partial Public Class frmRobOtp
         IzmenaLagera("+")
         If Not Ispravno Then
             Me.Close()
+            Exit Sub
         End If
         c_Novi = c
 
@@ -755,6 +757,7 @@ Partial Public Class frmRobOtp
             FizickiUpis(myTable1)
             If Not Ispravno Then
                 Me.Close()
+                Exit Sub
             End If
             Gre = Gre + 1
 
@@ -787,6 +790,7 @@ Partial Public Class frmRobOtp
 
             Ispravno = False
             Me.Close()
+            Exit Sub
 
         End If
 
@@ -821,6 +825,7 @@ Partial Public Class frmRobOtp
 
         If Not Ispravno Then
             Me.Close()
+            Exit Sub
         End If
         c_Stari = c
 
@@ -834,6 +839,7 @@ Partial Public Class frmRobOtp
             FizickiUpis(myTable1)
             If Not Ispravno Then
                 Me.Close()
+                Exit Sub
             End If
 
             Gre = Gre + 1
@@ -855,6 +861,7 @@ Partial Public Class frmRobOtp
 
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
 
         ' When the last line is gone, the form returns to entering a new document and the commands
@@ -1095,6 +1102,7 @@ Partial Public Class frmRobOtp
             IzmenaLagera("-")
             If Not Ispravno Then
                 Me.Close()
+                Exit Sub
             End If
             c_Stari = c
 
@@ -1127,6 +1135,7 @@ Partial Public Class frmRobOtp
             IzmenaLagera("+")
             If Not Ispravno Then
                 Me.Close()
+                Exit Sub
             End If
             c_Novi = c
             Gre = 0
@@ -1135,6 +1144,7 @@ Partial Public Class frmRobOtp
                 FizickiUpis(myTable1)
                 If Not Ispravno Then
                     Me.Close()
+                    Exit Sub
                 End If
                 Gre = Gre + 1
                 If Gre = 10 Then
@@ -1159,6 +1169,7 @@ Partial Public Class frmRobOtp
 
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
 
         Next
