@@ -158,6 +158,7 @@ Partial Public Class frmMagOtp
             IzmenaLageraM("-")
             If Not Ispravno Then
                 Me.Close()
+                Exit Sub
             End If
             c_Stari = c
         End If
@@ -251,6 +252,7 @@ Partial Public Class frmMagOtp
             FizickiUpis(myTable1)
             If Not Ispravno Then
                 Me.Close()
+                Exit Sub
             End If
             Gre = Gre + 1
 
@@ -283,6 +285,7 @@ Partial Public Class frmMagOtp
 
             Ispravno = False
             Me.Close()
+            Exit Sub
 
         End If
 
@@ -317,6 +320,7 @@ Partial Public Class frmMagOtp
 
         If Not Ispravno Then
             Me.Close()
+            Exit Sub
         End If
         c_Stari = c
 
@@ -330,6 +334,7 @@ Partial Public Class frmMagOtp
             FizickiUpis(myTable1)
             If Not Ispravno Then
                 Me.Close()
+                Exit Sub
             End If
 
             Gre = Gre + 1
@@ -592,6 +597,7 @@ Partial Public Class frmMagOtp
             IzmenaLageraM("-")
             If Not Ispravno Then
                 Me.Close()
+                Exit Sub
             End If
             c_Stari = c
 
@@ -624,6 +630,7 @@ Partial Public Class frmMagOtp
             IzmenaLageraM("+")
             If Not Ispravno Then
                 Me.Close()
+                Exit Sub
             End If
             c_Novi = c
             Gre = 0
@@ -632,6 +639,7 @@ Partial Public Class frmMagOtp
                 FizickiUpis(myTable1)
                 If Not Ispravno Then
                     Me.Close()
+                    Exit Sub
                 End If
                 Gre = Gre + 1
                 If Gre = 10 Then
@@ -656,6 +664,7 @@ Partial Public Class frmMagOtp
 
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
 
         Next
