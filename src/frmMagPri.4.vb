@@ -185,6 +185,7 @@ Partial Public Class frmMagPri
             Call IzmenaLageraM("-")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             ' The reversed movement is kept so it can be applied again if the write fails.
             c_Stari = c
@@ -277,6 +278,7 @@ Partial Public Class frmMagPri
             Call FizickiUpis(myTable1)
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             Gre = Gre + 1
             If Gre = 10 Then
@@ -307,6 +309,7 @@ Partial Public Class frmMagPri
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         '///////////////////////////////////
         LabelRK.Text = BrojRedova
@@ -331,6 +334,7 @@ Partial Public Class frmMagPri
             Call IzmenaLageraM("-")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             '///////////////////////////////////
             c_Stari = c
@@ -343,6 +347,7 @@ Partial Public Class frmMagPri
                 Call FizickiUpis(myTable1)
                 If Ispravno = False Then
                     Me.Close()
+                    Exit Sub
                 End If
                 Gre = Gre + 1
                 If Gre = 10 Then
@@ -567,6 +572,7 @@ Partial Public Class frmMagPri
             Call IzmenaLageraM("-")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             c_Stari = c
             '///////////////////////////////////
@@ -598,6 +604,7 @@ Partial Public Class frmMagPri
             Call IzmenaLageraM("+")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             c_Novi = c
             '///////////////////////////////////
@@ -606,6 +613,7 @@ Partial Public Class frmMagPri
                 Call FizickiUpis(myTable1)
                 If Ispravno = False Then
                     Me.Close()
+                    Exit Sub
                 End If
                 Gre = Gre + 1
                 If Gre = 10 Then
@@ -630,6 +638,7 @@ Partial Public Class frmMagPri
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
             '///////////////////////////////////
         Next
