@@ -592,7 +592,7 @@ Partial Public Class frmMagOst
             PaziKonto = KontoStari  'U ovom slucaju ( UCITAVANJE ) dozvoljeno je da konto bude string
             NapuniCenu()
             IzmenaLageraM("-")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Stari = c
         End If
         'UPISUJU SE PROMENE________________________________________________
@@ -683,7 +683,7 @@ Partial Public Class frmMagOst
                 End If
             End If
             Call FizickiUpis(myTable1)
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             Gre += 1
             If Gre = 10 Then Exit Do
         Loop Until Greska = 0
@@ -695,7 +695,7 @@ Partial Public Class frmMagOst
             c = c_Novi : IzmenaLageraM("-")
             If Not Ispravno Then Me.Close()
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-            Ispravno = False : Me.Close()
+            Ispravno = False : Me.Close() : Exit Sub
         End If
         Me.LabelRK.Text = brojRedova
         ' After the first save the document exists, so later saves skip the document number
@@ -723,7 +723,7 @@ Partial Public Class frmMagOst
             PaziMag = Val(T1.Text) : KojiMag = 0 : PaziKonto = KontoStari '27.11. kontoStarI
             NapuniCenu()
             IzmenaLageraM("-")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Stari = c
             ' The row is only marked deleted here. FizickiUpis below writes the delete, after the
             ' stock was already reduced.
@@ -732,7 +732,7 @@ Partial Public Class frmMagOst
             Gre = 0
             Do
                 Call FizickiUpis(myTable1)
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 Gre += 1
                 If Gre = 10 Then Exit Do
             Loop Until Greska = 0
@@ -917,7 +917,7 @@ Partial Public Class frmMagOst
             'UKIDANJE STAVKE
             NapuniCenu() 'sve
             IzmenaLageraM("-")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Stari = c
             With Red1
                 ' The date is rebuilt from the form boxes in month/day/year order for DateValue.
@@ -936,13 +936,13 @@ Partial Public Class frmMagOst
             KojiMag = 0 : PaziKonto = KontoStari '27.11. ovde bi isto trebao biti kontoStari 
             NapuniCenu()
             IzmenaLageraM("+")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Novi = c
             'UPAMTI GREŠKU
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 Gre += 1
                 If Gre = 10 Then Exit Do
             Loop Until Greska = 0
@@ -952,7 +952,7 @@ Partial Public Class frmMagOst
                 c = c_Novi : IzmenaLageraM("-") ' Vrati staru cenu
                 If Not Ispravno Then Me.Close()
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-                Ispravno = False : Me.Close()
+                Ispravno = False : Me.Close() : Exit Sub
             End If
         Next
         Me.NalogGrid()
