@@ -112,8 +112,8 @@ Partial Public Class frmRobOstalo
 
         Gre = 0
 
-        ' FizickiUpis is tried up to 10 times while Greska stays True. Me.Close does not leave
-        ' this Sub, so the code below still runs after a close.
+        ' FizickiUpis is tried up to 10 times while Greska stays True. A write that fails
+        ' closes the form and leaves this Sub.
         Do
             If vbooIspravka = False Then
                 If vbooPostoji = False Then
@@ -129,6 +129,7 @@ Partial Public Class frmRobOstalo
             Call FizickiUpis(myTable1)
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             Gre = Gre + 1
             If Gre = 10 Then
@@ -155,6 +156,7 @@ Partial Public Class frmRobOstalo
                     MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -179,6 +181,7 @@ Partial Public Class frmRobOstalo
             Call IzmenaLagera("-")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             c_Stari = c
             Red1.Delete()
@@ -187,6 +190,7 @@ Partial Public Class frmRobOstalo
                 Call FizickiUpis(myTable1)
                 If Ispravno = False Then
                     Me.Close()
+                    Exit Sub
                 End If
                 Gre = Gre + 1
                 If Gre = 10 Then
@@ -204,6 +208,7 @@ Partial Public Class frmRobOstalo
                         MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
             BrojRedova = BrojRedova - 1
             ' Deleting the last item resets the form to entry of a new document.
@@ -414,6 +419,7 @@ Partial Public Class frmRobOstalo
             Call IzmenaLagera("-")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             c_Stari = c
 
@@ -439,6 +445,7 @@ Partial Public Class frmRobOstalo
             Call IzmenaLagera("+")
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             c_Novi = c
             Gre = 0
@@ -446,6 +453,7 @@ Partial Public Class frmRobOstalo
                 Call FizickiUpis(myTable1)
                 If Ispravno = False Then
                     Me.Close()
+                    Exit Sub
                 End If
                 Gre = Gre + 1
                 If Gre = 10 Then
@@ -467,6 +475,7 @@ Partial Public Class frmRobOstalo
                         MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
 
         Next br
