@@ -204,7 +204,7 @@ Partial Public Class frmRobOstaloM
                 End If
             End If
             Call FizickiUpis(myTable1)
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             Gre += 1
             If Gre = 10 Then Exit Do
         Loop Until Greska = 0
@@ -216,7 +216,7 @@ Partial Public Class frmRobOstaloM
             c = c_Novi : IzmenaLagera("-")
             If Not Ispravno Then Me.Close()
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-            Ispravno = False : Me.Close()
+            Ispravno = False : Me.Close() : Exit Sub
         End If
         Me.LabelRK.Text = brojRedova
         ' After the first save the document exists, so later saves skip the document number
@@ -244,7 +244,7 @@ Partial Public Class frmRobOstaloM
             PaziMag = Val(T1.Text) : KojiMag = 0 : PaziKonto = KontoStari '27.11. kontoStarI
             NapuniCenu()
             IzmenaLagera("-")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Stari = c
             ' The row is only marked deleted here. FizickiUpis below writes the delete, after the
             ' stock was already reduced.
@@ -253,7 +253,7 @@ Partial Public Class frmRobOstaloM
             Gre = 0
             Do
                 Call FizickiUpis(myTable1)
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 Gre += 1
                 If Gre = 10 Then Exit Do
             Loop Until Greska = 0
@@ -261,7 +261,7 @@ Partial Public Class frmRobOstaloM
                 c = c_Stari : IzmenaLagera("+")
                 If Not Ispravno Then Me.Close()
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-                Ispravno = False : Me.Close()
+                Ispravno = False : Me.Close() : Exit Sub
             End If
 
             'KRAJ
@@ -438,7 +438,7 @@ Partial Public Class frmRobOstaloM
             PaziMag = Red1.Item("Magacin") : KojiMag = 0 : PaziKonto = KontoStari
             NapuniCenu() 'sve
             IzmenaLagera("-")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Stari = c
             With Red1
                 ' The date is rebuilt from the form boxes in month/day/year order for DateValue.
@@ -457,13 +457,13 @@ Partial Public Class frmRobOstaloM
             KojiMag = 0 : PaziKonto = KontoStari '27.11. ovde bi isto trebao biti kontoStari 
             NapuniCenu()
             IzmenaLagera("+")
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
             c_Novi = c
             'UPAMTI GREŠKU
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 Gre += 1
                 If Gre = 10 Then Exit Do
             Loop Until Greska = 0
@@ -473,7 +473,7 @@ Partial Public Class frmRobOstaloM
                 c = c_Novi : IzmenaLagera("-") ' Vrati staru cenu
                 If Not Ispravno Then Me.Close()
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
-                Ispravno = False : Me.Close()
+                Ispravno = False : Me.Close() : Exit Sub
             End If
         Next
         Me.NalogGrid()
