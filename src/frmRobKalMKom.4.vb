@@ -485,6 +485,7 @@ Partial Public Class frmRobKalMKom
             FizickiUpis(myTable1)
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             Gre += 1
             ' At most 10 write attempts are made.
@@ -523,6 +524,7 @@ Partial Public Class frmRobKalMKom
                             MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
 
         LabelRK.Text = BrojRedova
