@@ -435,6 +435,7 @@ Darko2:
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
