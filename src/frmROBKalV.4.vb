@@ -431,7 +431,7 @@ Partial Public Class frmROBKalV
       End If
 
       FizickiUpis(myTable1)
-      If Ispravno = False Then Me.Close()
+      If Ispravno = False Then Me.Close() : Exit Sub
       Gre = Gre + 1
       If Gre = 10 Then
         Exit Do
@@ -452,6 +452,7 @@ Partial Public Class frmROBKalV
       MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
       Ispravno = False
       Me.Close()
+      Exit Sub
 
     End If
     LabelRK.Text = BrojRedova
