@@ -480,7 +480,7 @@ Partial Public Class frmRobPrijemnice
             End If
 
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska = True
@@ -500,6 +500,7 @@ Partial Public Class frmRobPrijemnice
             MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
 
         End If
         LabelRK.Text = BrojRedova
