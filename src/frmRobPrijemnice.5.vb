@@ -23,7 +23,7 @@ Partial Public Class frmRobPrijemnice
                     ' Stock is taken out before the row is deleted. c_Stari keeps this state so
                     ' the "+" below can put it back if the write fails.
                     IzmenaLagera("-")
-                    If Ispravno = False Then Me.Close()
+                    If Ispravno = False Then Me.Close() : Exit Sub
                     c_Stari = c
                     Red1.Delete()
                     Gre = 0
@@ -43,6 +43,7 @@ Partial Public Class frmRobPrijemnice
                         MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                         Ispravno = False
                         Me.Close()
+                        Exit Sub
                     End If
                     BrojRedova = BrojRedova - 1
                     ' With the last line gone the document no longer exists. The form returns to
@@ -241,7 +242,7 @@ Partial Public Class frmRobPrijemnice
                 ' quantity, price and date from Red1. Done after the header is written, it would
                 ' reverse the new values instead of the old ones.
                 IzmenaLagera("-")
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
 
                 c_Stari = c
                 Red = Red1
@@ -305,13 +306,13 @@ Partial Public Class frmRobPrijemnice
                 NapuniCenu()
                 IzmenaLagera("+")
 
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
 
                 c_Novi = c
                 Gre = 0
                 Do
                     FizickiUpis(myTable1)
-                    If Ispravno = False Then Me.Close()
+                    If Ispravno = False Then Me.Close() : Exit Sub
                     Gre = Gre + 1
                     If Gre = 10 Then Exit Do
                 Loop While Greska = True
@@ -329,6 +330,7 @@ Partial Public Class frmRobPrijemnice
                     MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                     Ispravno = False
                     Me.Close()
+                    Exit Sub
                 End If
                 Brojac = Brojac + 1
             End While
