@@ -277,7 +277,7 @@ Partial Public Class frmRobTros
                 If PredlozenBroj = Val(T2.Text) Then Najveca(vTabela, Magacin) : Red1.Item("BrojDokumenta") = Val(T2.Text)
             End If
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
@@ -285,6 +285,7 @@ Partial Public Class frmRobTros
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -305,7 +306,7 @@ Partial Public Class frmRobTros
         Gre = 0
         Do
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
@@ -313,6 +314,7 @@ Partial Public Class frmRobTros
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         BrojRedova = BrojRedova - 1
         If BrojRedova = 0 Then
@@ -441,7 +443,7 @@ Partial Public Class frmRobTros
         Gre = 0
         Do
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
@@ -449,6 +451,7 @@ Partial Public Class frmRobTros
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         NalogGrid()
         vintIndexTB.Enabled = False
