@@ -88,7 +88,7 @@ Partial Public Class frmGkNalog
         Gre = 0
         Do
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
@@ -96,6 +96,7 @@ Partial Public Class frmGkNalog
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -115,7 +116,7 @@ Partial Public Class frmGkNalog
         Gre = 0
         Do
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
@@ -223,7 +224,7 @@ Partial Public Class frmGkNalog
         Gre = 0
         Do
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
