@@ -774,7 +774,7 @@ Partial Public Class frmFANalog
         Gre = 0
         Do
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
@@ -782,6 +782,7 @@ Partial Public Class frmFANalog
             MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -801,7 +802,7 @@ Partial Public Class frmFANalog
         Gre = 0
         Do
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
@@ -909,7 +910,7 @@ Partial Public Class frmFANalog
         Gre = 0
         Do
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska
