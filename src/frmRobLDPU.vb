@@ -696,8 +696,7 @@ Public Class frmRobLDPU
             End If
 
             FizickiUpis(myTable1)
-            ' Close does not leave this method, so the statements after it still run.
-            If Not Ispravno Then Me.Close()
+            If Not Ispravno Then Me.Close() : Exit Sub
 
             Gre = Gre + 1
 
@@ -714,6 +713,7 @@ Public Class frmRobLDPU
             Ispravno = False
 
             Me.Close()
+            Exit Sub
 
         End If
         sf = Red1.Item("RB")
@@ -736,7 +736,7 @@ Public Class frmRobLDPU
             Gre = 0
             Do While True
                 FizickiUpis(myTable1)
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
                 If Greska Then
@@ -748,6 +748,7 @@ Public Class frmRobLDPU
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
 
             End If
 
@@ -902,7 +903,7 @@ Public Class frmRobLDPU
             Gre = 0
             Do While True
                 FizickiUpis(myTable1)
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
                 If Greska Then
@@ -916,6 +917,7 @@ Public Class frmRobLDPU
                 Ispravno = False
 
                 Me.Close()
+                Exit Sub
             End If
 
         Next i
