@@ -672,8 +672,7 @@ Partial Public Class frmRobPopis
 
         Gre = 0
 
-        ' FizickiUpis is tried up to 10 times while Greska stays True. Me.Close does not leave
-        ' this Sub, so the code below still runs after a close.
+        ' FizickiUpis is tried up to 10 times while Greska stays True.
         Do
             If vbooIspravka = False Then
                 If vbooPostoji = False Then
@@ -689,6 +688,7 @@ Partial Public Class frmRobPopis
             Call FizickiUpis(myTable1)
             If Ispravno = False Then
                 Me.Close()
+                Exit Sub
             End If
             Gre = Gre + 1
             If Gre = 10 Then
@@ -700,6 +700,7 @@ Partial Public Class frmRobPopis
                     MessageBoxDefaultButton.Button3)
             Ispravno = False
             Me.Close()
+            Exit Sub
         End If
         LabelRK.Text = BrojRedova
         vbooPostoji = True
@@ -721,6 +722,7 @@ Partial Public Class frmRobPopis
                 Call FizickiUpis(myTable1)
                 If Ispravno = False Then
                     Me.Close()
+                    Exit Sub
                 End If
                 Gre = Gre + 1
                 If Gre = 10 Then
@@ -732,6 +734,7 @@ Partial Public Class frmRobPopis
                         MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
             BrojRedova = BrojRedova - 1
             ' Deleting the last item resets the form to entry of a new document.
@@ -919,6 +922,7 @@ Partial Public Class frmRobPopis
                 Call FizickiUpis(myTable1)
                 If Ispravno = False Then
                     Me.Close()
+                    Exit Sub
                 End If
                 Gre = Gre + 1
                 If Gre = 10 Then
@@ -930,6 +934,7 @@ Partial Public Class frmRobPopis
                         MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
 
         Next br
