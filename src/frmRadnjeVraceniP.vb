@@ -169,6 +169,7 @@ Public Class frmRadnjeVraceniP
                            "  and {RobKalM.Kolicina} < " & 0 & _
                            " and {RobKalM.DatDokumenta} >=#" & DatKal1 & "# And {RobKalM.DatDokumenta} <=#" & DatKal2 & "#"
                 myReportD.RecordSelectionFormula = strUslov
+                If TypeOf CrystalReportViewer1.ReportSource Is rptRadnjeVraceniP Then CrystalReportViewer1.ReportSource.Dispose()
                 CrystalReportViewer1.ReportSource = myReportD
                 CrystalReportViewer1.DisplayGroupTree = False
             End If
