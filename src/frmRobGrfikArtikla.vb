@@ -80,6 +80,7 @@ Public Class frmRobGrfikArtikla
             ' The report parameter "Proba" carries the chart title from Naslov.
             rptRobGrafikArtikli.SetParameterValue("Proba", pValues)
             rptRobGrafikArtikli.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
+            If Me.CrystalReportViewer1.ReportSource IsNot Nothing Then Me.CrystalReportViewer1.ReportSource.Dispose()
             Me.CrystalReportViewer1.ReportSource = rptRobGrafikArtikli
             CrystalReportViewer1.DisplayGroupTree = False
             CrystalReportViewer1.Refresh()
@@ -93,6 +94,7 @@ Public Class frmRobGrfikArtikla
             dV.Value = Naslov : pValues.Add(dV)
             rptRobGrafikaJednaStub.SetParameterValue("Proba", pValues)
             rptRobGrafikaJednaStub.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
+            If Me.CrystalReportViewer1.ReportSource IsNot Nothing Then Me.CrystalReportViewer1.ReportSource.Dispose()
             Me.CrystalReportViewer1.ReportSource = rptRobGrafikaJednaStub
             CrystalReportViewer1.DisplayGroupTree = False
             CrystalReportViewer1.Refresh()
@@ -106,6 +108,7 @@ Public Class frmRobGrfikArtikla
             dV.Value = Naslov : pValues.Add(dV)
             rptRobGrafikIzDve.SetParameterValue("Proba", pValues)
             rptRobGrafikIzDve.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
+            If Me.CrystalReportViewer1.ReportSource IsNot Nothing Then Me.CrystalReportViewer1.ReportSource.Dispose()
             Me.CrystalReportViewer1.ReportSource = rptRobGrafikIzDve
             CrystalReportViewer1.DisplayGroupTree = False
             CrystalReportViewer1.Refresh()
