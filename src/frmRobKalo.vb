@@ -202,6 +202,7 @@ Public Class frmRobKalo
         ' The report reads RobKaloPom through its own connection, so it shows what the last Radi
         ' run stored.
         reportDocument1.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
+        If TypeOf CrystalReportViewer1.ReportSource Is rptRobKalo Then CrystalReportViewer1.ReportSource.Dispose()
         CrystalReportViewer1.ReportSource = reportDocument1
         CrystalReportViewer1.DisplayGroupTree = False
         CrystalReportViewer1.Show()
