@@ -34,6 +34,7 @@ Public Class frmRobKepuK
         ReportD.RecordSelectionFormula = strUslov
 
         'Ispisuje izveštaj
+        If TypeOf CrystalReportViewer1.ReportSource Is rptRobKepuK Then CrystalReportViewer1.ReportSource.Dispose()
         CrystalReportViewer1.ReportSource = ReportD
 
         'Prikazuje izveštaj na formi
