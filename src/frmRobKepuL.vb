@@ -28,6 +28,7 @@ Public Class frmRobKepuL
         ReportL.RecordSelectionFormula = strUslov
 
         'Ispisuje izveštaj
+        If TypeOf CrystalReportViewer1.ReportSource Is rptRobKepuL Then CrystalReportViewer1.ReportSource.Dispose()
         CrystalReportViewer1.ReportSource = ReportL
 
         'Prikazuje izveštaj na formi
