@@ -15,6 +15,7 @@ Public Class frmRobKnjigaL
             ' rounds decimals, so "12.6" gives 13.
             strUslov = "{RobKnjigaPR.Firma}=" & vlngSIFRA_FIRME & " and {RobKnjigaPR.RB}>=" & CLng(Val(T0.Text)) & " "
             RptDoc.RecordSelectionFormula = strUslov
+            If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
             CrystalReportViewer1.ReportSource = RptDoc
         End If
         ' These checks are separate Ifs, not ElseIf, and at most one matches; with no match the
@@ -24,6 +25,7 @@ Public Class frmRobKnjigaL
             RptDoc.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
             strUslov = "{RobZRU.Firma}=" & vlngSIFRA_FIRME & "and {RobZRU.RB}>=" & CLng(Val(T0.Text)) & " "
             RptDoc.RecordSelectionFormula = strUslov
+            If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
             CrystalReportViewer1.ReportSource = RptDoc
         End If
         If vTabelaP = "RobPDVi" Then
@@ -31,6 +33,7 @@ Public Class frmRobKnjigaL
             RptDoc.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
             strUslov = "{RobPDVi.Firma}=" & vlngSIFRA_FIRME & "and {RobPDVi.RB}>=" & CLng(Val(T0.Text)) & " "
             RptDoc.RecordSelectionFormula = strUslov
+            If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
             CrystalReportViewer1.ReportSource = RptDoc
         End If
         If vTabelaP = "RobPDVu" Then
@@ -38,6 +41,7 @@ Public Class frmRobKnjigaL
             RptDoc.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
             strUslov = "{RobPDVu.Firma}=" & vlngSIFRA_FIRME & "and {RobPDVu.RB}>=" & CLng(Val(T0.Text)) & " "
             RptDoc.RecordSelectionFormula = strUslov
+            If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
             CrystalReportViewer1.ReportSource = RptDoc
         End If
         CrystalReportViewer1.DisplayGroupTree = False
