@@ -16,6 +16,7 @@ Public Class frmRobNormativSif
         ' {RobNormativ.Firma}=5.
         strUslov = "{RobNormativ.Firma}=" & vlngSIFRA_FIRME
         rptRobNormativ1.RecordSelectionFormula = strUslov
+        If TypeOf CrystalReportViewer1.ReportSource Is rptRobNormativ Then CrystalReportViewer1.ReportSource.Dispose()
         CrystalReportViewer1.ReportSource = rptRobNormativ1
         CrystalReportViewer1.DisplayGroupTree = False
     End Sub
