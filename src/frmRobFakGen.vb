@@ -583,5 +583,6 @@ T2.KeyPress, T3.KeyPress, T4.KeyPress, T5.KeyPress, T6.KeyPress, T7.KeyPress, T8
         frmStampa.CrystalReportViewer1.DisplayGroupTree = False
         frmStampa.CrystalReportViewer1.ReportSource = A_JMBG
         frmStampa.ShowDialog()
+        A_JMBG.Dispose()
     End Sub
 End Class
