@@ -230,6 +230,7 @@ Public Class frmRobPrePutnici
             frmStampa.CrystalReportViewer1.ReportSource = rptRobRealProdaje
 
             frmStampa.ShowDialog()
+            rptRobRealProdaje.Dispose()
         End If
         If TipK = 2 Then
 
@@ -242,6 +243,7 @@ Public Class frmRobPrePutnici
             frmStampa.CrystalReportViewer1.ReportSource = rptRobRealProdajeZbirno
 
             frmStampa.ShowDialog()
+            rptRobRealProdajeZbirno.Dispose()
 
         End If
         cmdPrikazi.Enabled = True
