@@ -88,7 +88,7 @@ Partial Public Class frmRobFakOBRACUN
             PaziKonto = Red1("Konto")
             NapuniCenu()
             IzmenaLagera("-")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Stari = c
 
             Red1("DatDokumenta") = DateValue(DatKal1)
@@ -109,12 +109,12 @@ Partial Public Class frmRobFakOBRACUN
 
             NapuniCenu()
             IzmenaLagera("+")
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             c_Novi = c
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop While Greska
@@ -128,6 +128,7 @@ Partial Public Class frmRobFakOBRACUN
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
         Next p
         NalogGrid()
