@@ -182,7 +182,7 @@ Partial Public Class frmRobFakUsluga
                 PaziKonto = KontoStari
                 NapuniCenu()
                 IzmenaLagera("+")
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 c_Novi = c
             End If
 
@@ -191,7 +191,7 @@ Partial Public Class frmRobFakUsluga
             Gre = 0
             Do
                 Call FizickiUpis(myTable1)
-                If Not Ispravno Then Close()
+                If Not Ispravno Then Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop While Greska
