@@ -886,7 +886,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
                 If Gre = 10 Then Exit Do
             Loop While Greska
             If Gre = 10 Then
-                If Not Len(Red1.Item("SifArtikla")) = 0 Then
+                If Not Len(Red1.Item("SifArtikla", System.Data.DataRowVersion.Original)) = 0 Then
                     c = c_Stari
                     IzmenaLagera("+")
                     If Ispravno = False Then Me.Close()
