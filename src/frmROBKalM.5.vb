@@ -29,7 +29,7 @@ Partial Public Class frmROBKalM
                 ' attempts, and Gre reaching 10 is treated as a failed write.
                 Do
                     FizickiUpis(myTable1)
-                    If Not Ispravno Then Me.Close()
+                    If Not Ispravno Then Me.Close() : Exit Sub
                     Gre = Gre + 1
                     If Gre = 10 Then Exit Do
                 Loop Until Not Greska
@@ -326,7 +326,7 @@ Partial Public Class frmROBKalM
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Not Ispravno Then Me.Close()
+                If Not Ispravno Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop Until Not Greska
@@ -345,6 +345,7 @@ Partial Public Class frmROBKalM
                 MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
 
         Next k
