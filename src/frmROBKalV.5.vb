@@ -34,7 +34,7 @@ Partial Public Class frmROBKalV
             ' The write is retried until Greska is False, giving up after 10 attempts.
             Do
                 Call FizickiUpis(myTable1)
-                If Ispravno = False Then Close()
+                If Ispravno = False Then Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop Until Greska = False
@@ -360,7 +360,7 @@ Partial Public Class frmROBKalV
                 Gre = 0
                 Do
                     Call FizickiUpis(myTable1)
-                    If Ispravno = False Then Close()
+                    If Ispravno = False Then Close() : Exit Sub
                     Gre = Gre + 1
                     If Gre = 10 Then Exit Do
                 Loop Until Greska = False
@@ -376,6 +376,7 @@ Partial Public Class frmROBKalV
                     MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                     Ispravno = False
                     Me.Close()
+                    Exit Sub
                 End If
 
             Next i
