@@ -34,6 +34,7 @@ Partial Public Class frmRobKalMKom
                 FizickiUpis(myTable1)
                 If Ispravno = False Then
                     Me.Close()
+                    Exit Sub
                 End If
                 Gre = Gre + 1
                 If Gre = 10 Then
@@ -307,6 +308,7 @@ Partial Public Class frmRobKalMKom
                 FizickiUpis(myTable1)
                 If Ispravno = False Then
                     Me.Close()
+                    Exit Sub
                 End If
                 Gre = Gre + 1
                 If Gre = 10 Then
@@ -329,6 +331,7 @@ Partial Public Class frmRobKalMKom
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
 
         Next i
