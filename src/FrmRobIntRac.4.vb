@@ -142,7 +142,7 @@ Partial Public Class frmRobIntRac
                 End If
             End If
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
         Loop While Greska = True
@@ -203,7 +203,7 @@ Partial Public Class frmRobIntRac
             Gre = 0
             Do
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop While Greska = True
