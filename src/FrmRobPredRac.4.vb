@@ -346,7 +346,7 @@ Partial Public Class frmRobPredRac
             End If
 
             FizickiUpis(myTable1)
-            If Ispravno = False Then Me.Close()
+            If Ispravno = False Then Me.Close() : Exit Sub
 
             Gre = Gre + 1
             If Gre = 10 Then Exit Do
@@ -396,7 +396,7 @@ Partial Public Class frmRobPredRac
             Do
 
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
             Loop While Greska = True
