@@ -108,7 +108,7 @@ Partial Public Class frmRobPredRac
             ' becomes false after any attempt, Close is requested.
             Do
                 FizickiUpis(myTable1)
-                If Ispravno = False Then Me.Close()
+                If Ispravno = False Then Me.Close() : Exit Sub
                 Gre = Gre + 1
                 If Gre = 10 Then Exit Do
 
@@ -127,6 +127,7 @@ Partial Public Class frmRobPredRac
                 MessageBox.Show("Ne moze upis promena", "GRESKA", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button3)
                 Ispravno = False
                 Me.Close()
+                Exit Sub
             End If
         Next p
         NalogGrid()
