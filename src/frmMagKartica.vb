@@ -7,16 +7,10 @@ Public Class frmMagKartica
     Dim DatKal1 As String
     Dim DatKal2 As String
     Dim gSQL As String
-    Dim PoljaPopunjena As Boolean
     Private Sub frmMagKartica_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' Leave keeps vintIndexTB updated, so on reactivation focus returns to the last field
         ' left.
         vintIndexTB = T0
-    End Sub
-    Private Sub frmMagKartica_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
-        NazivForme = Me
-        If Not PoljaPopunjena Then
-        PoljaPopunjena = True
         T0.Text = vlngSIFRA_RAC
         T1.Text = Konto
         T2.Text = 1
@@ -32,7 +26,9 @@ Public Class frmMagKartica
         ' would blank T9 again.
         T8.Text = ""
         T9.Text = "ZZZZZ"
-        End If
+    End Sub
+    Private Sub frmMagKartica_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+        NazivForme = Me
         vintIndexTB.Focus()
         T1_Enter(StojiNaTB, eventArgs)
     End Sub

@@ -3,26 +3,25 @@ Public Class frmRadnjeVraceniP
     Dim DatKal2 As String
     Dim gSQL As String
 
-    Private DatumiPostavljeni As Boolean
     ''' <summary>
-    ''' Runs on every activation, not only on first show; the date fields are set to the whole
-    ''' current year only on the first, so regaining focus keeps the typed dates.
+    ''' The date fields are set to the whole current year once, at Load, so regaining focus keeps
+    ''' the typed dates.
     ''' </summary>
+    Private Sub frmRadnjeVraceniP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        T1.Text = 1
+        T2.Text = 1
+        T3.Text = vlngGODINA
+        T4.Text = 31
+        T5.Text = 12
+        T6.Text = vlngGODINA
+        ' Strings are month/day/year, the same order as the T2/T1/T3 and T5/T4/T6 fields used to
+        ' build them later.
+        DatKal1 = "01/01/" & vlngGODINA
+        DatKal2 = "12/31/" & vlngGODINA
+    End Sub
+
     Private Sub frmRadnjeVraceniP_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         NazivForme = Me         ' prosledi SVOJSVO ime, zbog Minimize
-        If Not DatumiPostavljeni Then
-            DatumiPostavljeni = True
-            T1.Text = 1
-            T2.Text = 1
-            T3.Text = vlngGODINA
-            T4.Text = 31
-            T5.Text = 12
-            T6.Text = vlngGODINA
-            ' Strings are month/day/year, the same order as the T2/T1/T3 and T5/T4/T6 fields used to
-            ' build them later.
-            DatKal1 = "01/01/" & vlngGODINA
-            DatKal2 = "12/31/" & vlngGODINA
-        End If
         vintIndexTB.Focus()
     End Sub
 

@@ -3,17 +3,13 @@ Public Class frmRobObrada
 
     Private Sub frmRobObrada_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         vintIndexTB = T1 : NazivForme = Me
+        T1.Text = 31
+        T2.Text = 12
+        T3.Text = vlngGODINA
+        DatKal1 = T2.Text & "/" & T1.Text & "/" & T3.Text
     End Sub
 
-    Private DatumiPostavljeni As Boolean
     Private Sub frmRobObrada_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        If Not DatumiPostavljeni Then
-            DatumiPostavljeni = True
-            T1.Text = 31
-            T2.Text = 12
-            T3.Text = vlngGODINA
-            DatKal1 = T2.Text & "/" & T1.Text & "/" & T3.Text
-        End If
         T1.Focus()
         Call T1_Enter(T1, e)
     End Sub

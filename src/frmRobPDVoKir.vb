@@ -11,23 +11,19 @@ Public Class frmRobPDVoKir
 
     Private Sub frmRobPDVo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         vintIndexTB = T1
+        ' Defaults to the whole year of vlngGODINA, from 1/1 to 31/12. They are set here and not
+        ' in Activated, which runs each time the form regains focus, so typed dates are kept.
+        T1.Text = 1
+        T2.Text = 1
+        T3.Text = vlngGODINA
+        T4.Text = 31
+        T5.Text = 12
+        T6.Text = vlngGODINA
     End Sub
 
-    Private DatumiPostavljeni As Boolean
     Private Sub frmRobPDVo_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         NazivForme = Me
-        If Not DatumiPostavljeni Then
-            DatumiPostavljeni = True
-            ' Defaults to the whole year of vlngGODINA, from 1/1 to 31/12. Activated runs each time
-            ' the form regains focus, so these values are set on the first one only.
-            T1.Text = 1
-            T2.Text = 1
-            T3.Text = vlngGODINA
-            T4.Text = 31
-            T5.Text = 12
-            T6.Text = vlngGODINA
-        End If
         vintIndexTB.Focus()
 
     End Sub

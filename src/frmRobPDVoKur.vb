@@ -19,24 +19,20 @@ Public Class frmRobPDVoKur
         ' Activated focuses whatever vintIndexTB points to, so starting at T1 places the cursor on
         ' the from day.
         vintIndexTB = T1
+        T1.Text = 1
+        T2.Text = 1
+        T3.Text = vlngGODINA
+        T4.Text = 31
+        T5.Text = 12
+        T6.Text = vlngGODINA
     End Sub
 
-    Private DatumiPostavljeni As Boolean
     ''' <summary>
     ''' This runs on every activation, not only the first. The range is set to 1/1 through 31/12
-    ''' of vlngGODINA only on the first, so coming back to the dialog keeps what was typed.
+    ''' of vlngGODINA once, at Load, so coming back to the dialog keeps what was typed.
     ''' </summary>
     Private Sub frmRobPDVoKur_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         NazivForme = Me
-        If Not DatumiPostavljeni Then
-            DatumiPostavljeni = True
-            T1.Text = 1
-            T2.Text = 1
-            T3.Text = vlngGODINA
-            T4.Text = 31
-            T5.Text = 12
-            T6.Text = vlngGODINA
-        End If
         vintIndexTB.Focus()
     End Sub
 

@@ -4,32 +4,28 @@ Imports CrystalDecisions.Shared
 
 Public Class frmRobPrenosRobe 
     Private DatKal1 As String, DatKal2 As String, gSQL As String, Dopuna As String, Dopuna1 As String
-    Private DatumiPostavljeni As Boolean
 
     Private Sub frmRobPrenosRobe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         vintIndexTB = T1
+        T1.Text = Konto
+        T1.Text = 1
+        T2.Text = 1
+        T3.Text = vlngGODINA
+        T4.Text = 31
+        T5.Text = 12
+        T6.Text = vlngGODINA
+        ' Dates are kept as month/day/year text, the order the # literals in the SQL and selection
+        ' formulas expect, e.g. "12/31/" plus the year.
+        DatKal1 = "01/01/" & CStr(vlngGODINA)
+        DatKal2 = "12/31/" & CStr(vlngGODINA)
     End Sub
 
     ''' <summary>
-    ''' Runs on every return to this window, including after the F2 lookup dialog closes; the
-    ''' date fields are set to the whole of year vlngGODINA only on the first activation.
+    ''' Runs on every return to this window, including after the F2 lookup dialog closes. The
+    ''' date fields are set to the whole of year vlngGODINA once, at Load, so typed dates are kept.
     ''' </summary>
     Private Sub frmRobPrenosRobe_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         NazivForme = Me
-        If Not DatumiPostavljeni Then
-            DatumiPostavljeni = True
-            T1.Text = Konto
-            T1.Text = 1
-            T2.Text = 1
-            T3.Text = vlngGODINA
-            T4.Text = 31
-            T5.Text = 12
-            T6.Text = vlngGODINA
-            ' Dates are kept as month/day/year text, the order the # literals in the SQL and selection
-            ' formulas expect, e.g. "12/31/" plus the year.
-            DatKal1 = "01/01/" & CStr(vlngGODINA)
-            DatKal2 = "12/31/" & CStr(vlngGODINA)
-        End If
         If TipK = 1 Then Label7.Text = "Prodavnica"
         If TipK = 2 Then Label7.Text = "OBJEKAT"
         If TipK = 3 Then Label7.Text = "Mesto troska"

@@ -16,23 +16,19 @@ Public Class frmRobZRO
 
     Private Sub frmRobZRO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         vintIndexTB = T1
+        ' Activated runs on every return to the form, so these defaults (the whole year) are set
+        ' here, once, and typed dates are kept.
+        T1.Text = 1
+        T2.Text = 1
+        T3.Text = vlngGODINA
+
+        T4.Text = 31
+        T5.Text = 12
+        T6.Text = vlngGODINA
     End Sub
-    Private DatumiPostavljeni As Boolean
     Private Sub frmRobZRO_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         NazivForme = Me
 
-        If Not DatumiPostavljeni Then
-            DatumiPostavljeni = True
-            ' Activated runs on every return to the form, so these defaults (the whole year) are set
-            ' on the first one only and typed dates are kept.
-            T1.Text = 1
-            T2.Text = 1
-            T3.Text = vlngGODINA
-
-            T4.Text = 31
-            T5.Text = 12
-            T6.Text = vlngGODINA
-        End If
 
         vintIndexTB.Focus()
     End Sub
