@@ -7,20 +7,12 @@ Public Class frmFAIzvod
     Dim Red1 As DataRow
     Dim BrojRedova As Integer
     Dim gSQL As String
-    Dim bPodrazumevano As Boolean
-
-    Private Sub frmFAIzvod_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
-    End Sub
 
     ''' <summary>
-    ''' Runs on every activation, including the return from the F2 lookup; the defaults are set only
-    ''' on the first one so whatever was typed is kept.
+    ''' The defaults are set once, at Load, so whatever was typed is kept on the return from the F2
+    ''' lookup.
     ''' </summary>
-    Private Sub frmIzvodFA_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-
-        If bPodrazumevano Then Exit Sub
-        bPodrazumevano = True
+    Private Sub frmFAIzvod_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         T1.Text = 2040
         T2.Text = 31

@@ -9,11 +9,13 @@ Public Class frmGkBilansStanjaPunjenje
     Dim AOPU As Integer
     Dim Stanje As Decimal
     Dim StatusKonta As Integer
-    Dim DatumPostavljen As Boolean
 
     Private Sub frmGkBilansStanjaPunjenje_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         vintIndexTB = T1
         NazivForme = Me
+        T1.Text = 31
+        T2.Text = 12
+        T3.Text = vlngGODINA
     End Sub
 
     Private Sub frmGkBilansStanjaPunjenje_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
@@ -35,12 +37,6 @@ Public Class frmGkBilansStanjaPunjenje
             End Try
         End If
 
-        If Not DatumPostavljen Then
-            T1.Text = 31
-            T2.Text = 12
-            T3.Text = vlngGODINA
-            DatumPostavljen = True
-        End If
         ' The date is built as month/day/year because the queries place it inside # delimiters.
         DatKal1 = T2.Text & "/" & T1.Text & "/" & T3.Text
 

@@ -23,7 +23,6 @@ Public Class frmGkKarticaSif
 	Private customersByCityReport As ReportDocument
 	Private rptKonto_st As ReportDocument
 	Private prikazaniReport As ReportDocument
-	Private PeriodPostavljen As Boolean
     Private Const PARAMETER_FIELD_NAME As String = "DO"
 	
     Dim myTable1 As New DataTable
@@ -40,6 +39,18 @@ Public Class frmGkKarticaSif
         Dim values2 As New ArrayList
         values2.Add("01/01/08")
         values2.Add("30/01/08")
+        ' The period starts as the whole of year vlngGODINA. It is set here and not in Activated,
+        ' so the dates typed are kept when the form is activated again.
+        T3.Text = 1
+        T4.Text = 1
+        T5.Text = vlngGODINA
+        T6.Text = 31
+        T7.Text = 12
+        T8.Text = vlngGODINA
+
+        ' Date literals inside #...# are built month/day/year, the same order used at 430 and 474.
+        DatKal1 = "01/01/" & vlngGODINA
+        DatKal2 = "12/31/" & vlngGODINA
     End Sub
 
     Private Sub frmGkKarticaSif_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
@@ -55,22 +66,6 @@ Public Class frmGkKarticaSif
 
         vstrKonto1 = T2.Text
         vstrKonto2 = T1.Text
-
-        ' The first activation sets the period to the whole of year vlngGODINA; later ones keep
-        ' the dates typed since.
-        If Not PeriodPostavljen Then
-            PeriodPostavljen = True
-            T3.Text = 1
-            T4.Text = 1
-            T5.Text = vlngGODINA
-            T6.Text = 31
-            T7.Text = 12
-            T8.Text = vlngGODINA
-
-            ' Date literals inside #...# are built month/day/year, the same order used at 430 and 474.
-            DatKal1 = "01/01/" & vlngGODINA
-            DatKal2 = "12/31/" & vlngGODINA
-        End If
 
         vintIndexTB.Focus()
         vintIndexTB.Select(0, Len(vintIndexTB.Text))
