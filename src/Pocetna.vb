@@ -8,7 +8,7 @@ Public Class Pocetna
     Dim red1 As DataRow
     Dim BrojReda As Integer
     Dim BrojRedova As Integer
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Pocetna_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BrojReda = 0
         NazivForme = Me
         strSQL = "SELECT datum, stopa, kb from Stope"

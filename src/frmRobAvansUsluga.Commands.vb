@@ -330,7 +330,7 @@ Partial Public Class frmRobAvansUsluga
         End If
     End Sub
 
-    Private Sub Form1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, T27.KeyDown, T28.KeyDown, T0.KeyDown, T1.KeyDown, T2.KeyDown, T6.KeyDown, T4.KeyDown, T3.KeyDown, T9.KeyDown, T7.KeyDown, T8.KeyDown, T19.KeyDown, T15.KeyDown, T14.KeyDown, T13.KeyDown, T12.KeyDown, T11.KeyDown, T10.KeyDown, T17.KeyDown, T18.KeyDown, T16.KeyDown, T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T25.KeyDown, T26.KeyDown
+    Private Sub frmRobAvansUsluga_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, T27.KeyDown, T28.KeyDown, T0.KeyDown, T1.KeyDown, T2.KeyDown, T6.KeyDown, T4.KeyDown, T3.KeyDown, T9.KeyDown, T7.KeyDown, T8.KeyDown, T19.KeyDown, T15.KeyDown, T14.KeyDown, T13.KeyDown, T12.KeyDown, T11.KeyDown, T10.KeyDown, T17.KeyDown, T18.KeyDown, T16.KeyDown, T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T25.KeyDown, T26.KeyDown
         ' The status label is refreshed only when the NumLock key itself is pressed.
         If e.KeyCode = Keys.NumLock Then CheckLockKeys()
     End Sub

@@ -431,7 +431,7 @@ Partial Public Class frmRobFakUsluga
         End If
     End Sub
 
-    Private Sub Form1_KeyDown(ByVal sender As Object, _
+    Private Sub frmRobFakUsluga_KeyDown(ByVal sender As Object, _
         ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, T20.KeyDown, T27.KeyDown, T28.KeyDown, _
         T26.KeyDown, T25.KeyDown, T24.KeyDown, T23.KeyDown, T22.KeyDown, T21.KeyDown, T19.KeyDown, T18.KeyDown, _
             T17.KeyDown, T16.KeyDown, T15.KeyDown, T14.KeyDown, T13.KeyDown, T12.KeyDown, T11.KeyDown, T10.KeyDown, T9.KeyDown, T8.KeyDown, T7.KeyDown, T6.KeyDown, _
