@@ -12,7 +12,7 @@ Public Class frmGridPregledGk
     Dim Prvi As Boolean
     Dim RedPreEntera As Integer = -1
     
-    Private Sub frmGridPregledIzvestaji_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGridPregledGk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim myTable5 As New DataTable
 
         Tip1.SetToolTip(DataGridView1, "strSQL")
@@ -21,7 +21,7 @@ Public Class frmGridPregledGk
     End Sub
 
   
-    Private Sub frmGridDok_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmGridPregledGk_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
 
         ' The inner join leaves out postings whose Konto has no MatKonto row. Saldo is debit minus
@@ -183,13 +183,13 @@ Public Class frmGridPregledGk
     End Sub
 
 
-    Private Sub frmGridPregledIzvestaji_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmGridPregledGk_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         CloseMinForma(Me)
         Me.Dispose()
 
     End Sub
 
-    Private Sub frmGridPregledIzvestaji_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmGridPregledGk_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         MinMaxForma(Me)
     End Sub
 

@@ -130,7 +130,7 @@ Public Class frmGkBilansStanjaSuma
         Me.Close()
     End Sub
 
-    Private Sub GkBinansUspehaSuma_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmGkBilansStanjaSuma_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
         Me.Close()
         Me.Dispose()

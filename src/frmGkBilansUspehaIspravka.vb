@@ -5,12 +5,12 @@ Public Class frmGkBilansUspehaIspravka
     Dim BrojRedova As Integer
     Dim gSQL, aSQL As String
     Dim vbooZapisPostoji As Boolean
-    Private Sub frmGkBilansUspeha_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmGkBilansUspehaIspravka_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' NazivForme is reassigned on every activation so it points to this form again after
         ' another form had focus.
         NazivForme = Me
     End Sub
-    Private Sub frmGkBilansUspeha_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmGkBilansUspehaIspravka_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         txtSifra.Text = vlngSIFRA_FIRME
         txtFirma.Text = vstrIME_FIRME
         NazivForme = Me
@@ -277,7 +277,7 @@ Public Class frmGkBilansUspehaIspravka
     Private Sub cmdKraj_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdKraj.Click
         Me.Close()
     End Sub
-    Private Sub frmGkBilansUspeha_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmGkBilansUspehaIspravka_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
         Me.Close()
         Me.Dispose()

@@ -12,13 +12,13 @@ Public Class frmGkBilansUspehaPunjenje
 
     Dim Stanje As Decimal
 
-    Private Sub GkBinansUspeha_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGkBilansUspehaPunjenje_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         vintIndexTB = T1
         NazivForme = Me
 
     End Sub
 
-    Private Sub GkBinansUspeha_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub frmGkBilansUspehaPunjenje_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         Static Postavljeno As Boolean
         If Postavljeno Then Exit Sub
         Postavljeno = True
@@ -86,7 +86,7 @@ Public Class frmGkBilansUspehaPunjenje
         Me.Close()
     End Sub
 
-    Private Sub GkBinansUspeha_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmGkBilansUspehaPunjenje_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
         CloseMinForma(Me)
 

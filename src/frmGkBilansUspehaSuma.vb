@@ -109,7 +109,7 @@ Public Class frmGkBilansUspehaSuma
     Private Sub cmdKraj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdKraj.Click
         Me.Close()
     End Sub
-    Private Sub GkBinansUspehaSuma_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmGkBilansUspehaSuma_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
         Me.Close()
         Me.Dispose()

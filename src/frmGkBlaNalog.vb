@@ -27,7 +27,7 @@ Public Class frmGkBlaNalog
         Me.Close()
     End Sub
 
-    Private Sub frmGkBlagajna_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmGkBlaNalog_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         reportG.Dispose()
         CloseMinForma(Me)
         Me.Dispose()

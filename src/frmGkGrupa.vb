@@ -17,7 +17,7 @@ Public Class frmGkGrupa
         'Ova naredba sluzi da bi se mogle kontrolisati sve ostale forme kada je otvorena ova forma
     End Sub
 
-    Private Sub frmMatRac_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGkGrupa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NazivForme = Me
         vTabelaP = "GkGrupa"
         '-----------
@@ -240,7 +240,7 @@ Public Class frmGkGrupa
         Me.Close()
     End Sub
 
-    Private Sub frmMatRac_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmGkGrupa_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         CloseMinForma(Me)
         Me.Dispose()
     End Sub

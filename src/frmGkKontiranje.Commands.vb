@@ -143,7 +143,7 @@ Partial Public Class frmGkKontiranje
     ''' <summary>
     ''' Disposing here releases the form's controls and grid table once it closes.
     ''' </summary>
-    Private Sub frmGridDok_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmGkKontiranje_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
         Dispose()
     End Sub

@@ -2,7 +2,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class frmGkSablon
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmRobZRU_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGkSablon_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ''------------------------------------------------------------------------------
         ''OVAJ EVENT SE ODVIJA NA POCETKU RADA SA FORMOM NA START STRANICI..
         ''------------------------------------------------------------------------------
@@ -10,7 +10,7 @@ Partial Public Class frmGkSablon
         BOJA = Me.BackColor
     End Sub
 
-    Private Sub frmRobZRU_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmGkSablon_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ''-----------------------------------------------------------------------------------------
         ''OVAJ EVENT SE AKTIVIRA SVAKI PUT KADA SE FORMA VRATI U AKTIVNO STANJE..
         ''----------------------------------------------------------------------------------------

@@ -1,7 +1,7 @@
 Partial Public Class frmGkStampaDnevnika
 
 
-    Private Sub frmRobStampaDok_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGkStampaDnevnika_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         vTabelaP = "GkKartica"
 
@@ -37,7 +37,7 @@ Partial Public Class frmGkStampaDnevnika
 
     End Sub
 
-    Private Sub frmStampaDnevnika_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmGkStampaDnevnika_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         'unistimo samo objekat klase reportG
         If reportG IsNot Nothing Then reportG.Dispose()

@@ -5,7 +5,7 @@ Public Class frmGkVeze
     Dim gSQL As String
     Dim vbooZapisPostoji As Boolean
 
-    Private Sub frmMatRac_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmGkVeze_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         NazivForme = Me
     End Sub
 

@@ -163,7 +163,7 @@ Public Class frmGridF1
 
     End Sub
 
-    Private Sub frmGridF2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmGridF1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Brise objekat iz Minimaziranog dela ispod forme
         KojiBotton = " "

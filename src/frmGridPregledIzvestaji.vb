@@ -20,7 +20,7 @@ Public Class frmGridPregledIzvestaji
 
     End Sub
 
-    Private Sub frmGridDok_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmGridPregledIzvestaji_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         ' Each account with FaStanje rows for the current company appears once.
         strSQL = "SELECT FaStanje.Konto, MatKonto.Naziv FROM FaStanje INNER JOIN MatKonto ON FaStanje.Konto = MatKonto.Sifra WHERE(((FaStanje.Firma) = " & vlngSIFRA_FIRME & ")) GROUP BY FaStanje.Konto, MatKonto.Naziv"

@@ -247,13 +247,13 @@ Public Class frmGridPregledRobnoMat
     End Sub
 
 
-    Private Sub frmGridPregledIzvestaji_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmGridPregledRobnoMat_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         CloseMinForma(Me)
         Dispose()
 
     End Sub
 
-    Private Sub frmGridPregledIzvestaji_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmGridPregledRobnoMat_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         MinMaxForma(Me)
 
     End Sub

@@ -58,7 +58,7 @@ Public Class frmMatArtiklaSif
         Me.Close()
     End Sub
 
-    Private Sub frmMatKomitentSif_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmMatArtiklaSif_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         reportG.Dispose()
         CloseMinForma(Me)
         Me.Dispose()

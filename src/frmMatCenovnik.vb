@@ -28,7 +28,7 @@ Public Class frmMatCenovnik
     ''' <summary>
     ''' These shared values are set on every activation so the shared helpers act on this form.
     ''' </summary>
-    Private Sub frmMatCenovnikv_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmMatCenovnik_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         NazivForme = Me
         IdiNaTxt = T1
         PosTxt = T4
@@ -277,7 +277,7 @@ Public Class frmMatCenovnik
         Me.Close()
     End Sub
 
-    Private Sub frmRobNormativ_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmMatCenovnik_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
         Me.Dispose()
     End Sub

@@ -15,7 +15,7 @@ Public Class frmMatFirmaLogo
 #End Region
 
 
-    Private Sub MatFirmaLogo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMatFirmaLogo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         PrikaziZapis()
 
@@ -155,7 +155,7 @@ Public Class frmMatFirmaLogo
 
     End Sub
 
-    Private Sub MatFirmaLogo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmMatFirmaLogo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         If OkidacZaLogo = 1 Then
             curImageG.Dispose()
         End If

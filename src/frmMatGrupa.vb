@@ -5,12 +5,12 @@ Public Class frmMatGrupa
     Private gSQL As String
     Private vbooZapisPostoji As Boolean
 
-    Private Sub frmMatRac_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmMatGrupa_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' This is set again on every activation so it always names the form in front.
         NazivForme = Me
     End Sub
 
-    Private Sub frmMatRac_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMatGrupa_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NazivForme = Me
         vTabelaP = "MatGrupa"
         '-------------------------------------
@@ -243,7 +243,7 @@ Izlaz:
     End Sub
 
 
-    Private Sub frmMatRac_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmMatGrupa_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
         Me.Dispose()
     End Sub

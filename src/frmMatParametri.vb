@@ -5,7 +5,7 @@ Public Class frmMatParametri
     Dim BrojRedova As Integer
     Dim gSQL As String
     Dim vbooZapisPostoji As Boolean  ' 1- postoji 0- novi zapis
-    Private Sub frmMatArtikla_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmMatParametri_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         NazivForme = Me
     End Sub
     Private Sub frmMatParametri_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -271,7 +271,7 @@ Public Class frmMatTb
         Me.Close()
     End Sub
 
-    Private Sub frmMatKomitent_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmMatTb_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         CloseMinForma(Me)
         Me.Dispose()
     End Sub

@@ -349,7 +349,7 @@ Public Class frmRobDeklaracija
         T1.Focus()
     End Sub
 
-    Private Sub frmMatKomitent_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmRobDeklaracija_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
         Me.Dispose()
     End Sub

@@ -40,7 +40,7 @@ Partial Public Class frmRobFakInos
 
     End Sub
 
-    Private Sub ProbaTab_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmRobFakInos_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         vTabelaP = "RobFakIzvoz1Z"
         If vbooPostoji = True Then
             ' Izlaz is True only while CitajPromeneStavke runs on close, and is reset straight

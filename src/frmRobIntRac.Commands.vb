@@ -341,7 +341,7 @@ Partial Public Class frmRobIntRac
     Private Sub cmdKraj_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdKraj.Click
         Me.Close()
     End Sub
-    Private Sub frmRobMedj_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmRobIntRac_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         Call CloseMinForma(Me)
         ' The form disposes itself on closing, so it cannot be shown again after it closes.

@@ -184,7 +184,7 @@ Public Class frmRobKalvGen
         Me.Close()
     End Sub
 
-    Private Sub frmROBKalV_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmRobKalvGen_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
         Me.Dispose()
     End Sub

@@ -17,7 +17,7 @@ Public Class frmRobKrediti
         T1_Enter(T2, e)
     End Sub
 
-    Private Sub RobKrediti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRobKrediti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NazivForme = Me
 
         vTabelaP = "RobKredit"
@@ -134,7 +134,7 @@ Public Class frmRobKrediti
         Me.Close()
     End Sub
 
-    Private Sub frmMatVp_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmRobKrediti_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
         Me.Dispose()
     End Sub

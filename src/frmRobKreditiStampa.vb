@@ -34,7 +34,7 @@ Public Class frmRobKreditiStampa
     End Sub
 
 
-    Private Sub frmFAKartica_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmRobKreditiStampa_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         reportG.Dispose()
         CloseMinForma(Me)
         Me.Dispose()

@@ -1,7 +1,7 @@
 Public Class frmRobNormativSif
 
 
-    Private Sub frmfrmRobNormativSiff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRobNormativSif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         vTabelaP = "RobNormativ"
     End Sub
 

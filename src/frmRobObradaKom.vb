@@ -14,7 +14,7 @@ Public Class frmRobObradaKom
     Dim DatumSP As Date
     Dim vstrSQLSel As String
 
-    Private Sub frmRobObrada_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRobObradaKom_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         vintIndexTB = T1 : NazivForme = Me
         T1.Text = 31
         T2.Text = 12
@@ -23,7 +23,7 @@ Public Class frmRobObradaKom
         DatKal1 = T2.Text & "/" & T1.Text & "/" & T3.Text
     End Sub
 
-    Private Sub frmRobObrada_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmRobObradaKom_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         T1.Focus()
         Call T1_Enter(T1, e)
     End Sub
@@ -67,7 +67,7 @@ Public Class frmRobObradaKom
         Me.Close()
     End Sub
 
-    Private Sub frmRobObrada_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmRobObradaKom_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Call CloseMinForma(Me)
         Me.Dispose()
     End Sub

@@ -9,7 +9,7 @@ Public Class frmRobPDVoKir
     Private gSQL As String
     Public vstrSQLSel As String
 
-    Private Sub frmRobPDVo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmRobPDVoKir_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         vintIndexTB = T1
         ' Defaults to the whole year of vlngGODINA, from 1/1 to 31/12. They are set here and not
         ' in Activated, which runs each time the form regains focus, so typed dates are kept.
@@ -21,7 +21,7 @@ Public Class frmRobPDVoKir
         T6.Text = vlngGODINA
     End Sub
 
-    Private Sub frmRobPDVo_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmRobPDVoKir_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         NazivForme = Me
         vintIndexTB.Focus()
@@ -108,7 +108,7 @@ Public Class frmRobPDVoKir
         Me.Close()
     End Sub
 
-    Private Sub frmRobPDVo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmRobPDVoKir_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         CloseMinForma(Me)
         Me.Dispose()
     End Sub

@@ -34,7 +34,7 @@ Public Class frmRobPopisGenVisakManjak
 
     End Sub
 
-    Private Sub frmRobPopisO_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmRobPopisGenVisakManjak_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         Call CloseMinForma(Me)
         Me.Close()

@@ -120,7 +120,7 @@ Public Class frmRobPrenosRobe
     ''' <summary>
     ''' Releases whichever report was last shown before the form is disposed.
     ''' </summary>
-    Private Sub frmPregledArtikala_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmRobPrenosRobe_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         reportG.Dispose()
         CloseMinForma(Me)
         Me.Close()

@@ -432,7 +432,7 @@ Public Class LedgerTests
         Stavka("GKKartica", 1, 7, 2, "4350", 0, 150, 5)
         Dim f = TestDb.Prikazi(New frmGridPregledGk)
         Assert.Equal(2, f.DataGridView1.Rows.Count)
-        TestDb.Pozovi(f, "frmGridDok_Activated")
+        TestDb.Pozovi(f, "frmGridPregledGk_Activated")
         TestDb.Pozovi(f, "DataGridView1_CellClick", f, New DataGridViewCellEventArgs(0, 1))
         TestDb.Modalno(Of frmGkKarticaSif)(Sub() f.cmdKartica.PerformClick(), Sub(k)
                                                                                   TestDb.Taster(k, "T1_KeyDown", k.T8, k.T8.Text)
