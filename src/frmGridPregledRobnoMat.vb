@@ -242,7 +242,7 @@ Public Class frmGridPregledRobnoMat
 
     End Sub
 
-    Private Sub cmdDnevnik_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLager.Click
+    Private Sub cmdLager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLager.Click
         frmRobLagerL.ShowDialog()
     End Sub
 

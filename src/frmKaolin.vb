@@ -54,7 +54,7 @@ Public Class frmKaolin
         frmGridDok.ShowDialog()
     End Sub
 
-    Private Sub mnuAvansniRacun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAvansniRac.Click
+    Private Sub mnuAvansniRac_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAvansniRac.Click
         NazivFormeGrid = frmRobAvans
         NasForm = "A v a n s n i  r a c u n"
         vTabelaP = "RobAvans"
@@ -63,7 +63,7 @@ Public Class frmKaolin
         frmGridDok.ShowDialog()
     End Sub
 
-    Private Sub munPredRac_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPredRac.Click
+    Private Sub mnuPredRac_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPredRac.Click
         NazivFormeGrid = frmRobPredRac
         NasForm = "P r e d  r a c u n"
         vTabelaP = "RobPredRac"
@@ -75,16 +75,16 @@ Public Class frmKaolin
     ''' <summary>
     ''' vTabelaP is shared state; each handler that uses it sets it before opening its form.
     ''' </summary>
-    Private Sub mnuLIR_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLIR.Click
+    Private Sub mnuLIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLIR.Click
         vTabelaP = "RobPDVi"
         frmRobKnjigaL.ShowDialog()
     End Sub
 
-    Private Sub mnuUIR_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUIR.Click
+    Private Sub mnuUIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUIR.Click
         frmRobPDVi.ShowDialog()
     End Sub
 
-    Private Sub mnuOIR_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOIR.Click
+    Private Sub mnuOIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOIR.Click
         frmRobPDVoKir.ShowDialog()
     End Sub
 

@@ -561,7 +561,7 @@ Partial Public Class frmRob
 
     End Sub
 
-    Private Sub mnuOstalMaterijal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOstaloMaterijal.Click
+    Private Sub mnuOstaloMaterijal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOstaloMaterijal.Click
 
         If TipObjekta <> 4 Then
             MsgBox("Promenite objekat ovo je MATERIJAL", , "PAZNJA")

@@ -187,7 +187,7 @@ Partial Public Class frmRobAvans
         Call cmdStampa_Click(sender, e)
     End Sub
 
-    Private Sub BrisiStavkuToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrisiStavkuToolStripMenuItem.Click
+    Private Sub BrisiStavkuToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrisiStavkuToolStripMenuItem.Click
         ' Items can be deleted only from a document that exists.
         If vbooPostoji Then
             Call BrisiZapis()

@@ -340,7 +340,7 @@ Partial Public Class frmRobFakKredit
 
     End Sub
 
-    Private Sub BrisiStavkuToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrisiStavkuToolStripMenuItem.Click
+    Private Sub BrisiStavkuToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrisiStavkuToolStripMenuItem.Click
         ' Lines can be deleted only from a document that already exists.
         If vbooPostoji = True Then
             BrisiZapis()

@@ -1377,7 +1377,7 @@ T20.KeyDown, T21.KeyDown, T22.KeyDown, T23.KeyDown, T24.KeyDown, T26.KeyDown, T1
         cmdStampa_Click(sender, e)
     End Sub
 
-    Private Sub BrisiStavkuToolStripMenuItem_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrisiStavkuToolStripMenuItem.Click
+    Private Sub BrisiStavkuToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrisiStavkuToolStripMenuItem.Click
         ' Deletion is offered only for a loaded document. Without one, a message is shown and no
         ' record is touched.
         If vbooPostoji = True Then

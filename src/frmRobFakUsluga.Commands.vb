@@ -405,7 +405,7 @@ Partial Public Class frmRobFakUsluga
         cmdStampa_Click(sender, e)
     End Sub
 
-    Private Sub BrisiStavkuToolStripMenuItem_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrisiStavkuToolStripMenuItem.Click
+    Private Sub BrisiStavkuToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrisiStavkuToolStripMenuItem.Click
         ' Deletion is offered only for a loaded document. Without one, a message is shown and no
         ' record is touched.
         If vbooPostoji = True Then

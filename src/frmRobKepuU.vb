@@ -171,7 +171,7 @@ Partial Public Class frmRobKepuU
 						T1.Enabled = True
 						T1.Focus()
 					Else
-						cmdNovi_Click(sender, e)
+						cmdNov_Click(sender, e)
 					End If
 					
 				End If
@@ -512,7 +512,7 @@ Partial Public Class frmRobKepuU
 		txtRB.Focus()
 	End Sub
 	
-	Private Sub cmdNovi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNov.Click
+	Private Sub cmdNov_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNov.Click
 		Call Unos()
 	End Sub
 	

@@ -348,7 +348,7 @@ Public Class frmRobKpoU
         txtRB.Focus()
     End Sub
 
-    Private Sub cmdNovi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNov.Click
+    Private Sub cmdNov_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNov.Click
         Unos()
     End Sub
 

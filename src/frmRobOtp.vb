@@ -1391,7 +1391,7 @@ Partial Public Class frmRobOtp
         cmdStampa_Click(sender, e)
     End Sub
 
-    Private Sub BrisiStavkuToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrisiStavkuToolStripMenuItem.Click
+    Private Sub BrisiStavkuToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrisiStavkuToolStripMenuItem.Click
         ' Deleting a line is refused with a message until the document exists.
         If vbooPostoji = True Then
             BrisiZapis()

@@ -536,7 +536,7 @@ Public Class frmRobPazarProd
     ' The form is disposed on close, so it cannot be shown again through the same instance.
     Me.Dispose()
   End Sub
-  Private Sub cmdNov_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNov.Click
+  Private Sub cmdNov_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNov.Click
     Proknjizen = False
     vIspravkaGrid = False
     vbooPostoji = False

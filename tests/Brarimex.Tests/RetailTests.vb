@@ -99,7 +99,7 @@ Public Class RetailTests
                                                       TestDb.Pozovi(f, "cmdIspravka_Click")
                                                       TestDb.Taster(f, "TXTRB_KeyDown", f.txtRB, "1")
                                                       Unesi(f, "T1=" & vlngSIFRA_RAC, "T2=" & Today.Day, "T3=" & Today.Month, "T4=" & Today.Year, "T5=PRVA", "T6=10", "T7=0")
-                                                      TestDb.Pozovi(f, "cmdNovi_Click")
+                                                      TestDb.Pozovi(f, "cmdNov_Click")
                                                       Unesi(f, "T1=" & vlngSIFRA_RAC, "T2=" & Today.Day, "T3=" & Today.Month, "T4=" & Today.Year, "T5=DRUGA", "T6=20", "T7=0")
                                                   End Sub)
         Dim t = TestDb.Redovi("SELECT RB, Opis FROM RobKpoP WHERE Firma = ? ORDER BY RB", vlngSIFRA_FIRME)
