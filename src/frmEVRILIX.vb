@@ -212,7 +212,7 @@ Public Class frmEVRILIX
         ' The saved date format is written back through SetLocaleInfo only when it differs from
         ' sNewFormat.
         If StariFormatDatuma <> sNewFormat Then
-            SetLocaleInfo(LCID, 31, StariFormatDatuma)
+            SetLocaleInfo(LCID, LOCALE_SSHORTDATE, StariFormatDatuma)
         End If
         ' When the close came from Label1 or PB1 (XXX = 8), the shared rows and forms are left
         ' alone; any other close clears them and disposes the form.
