@@ -15,7 +15,7 @@ Namespace Global.System.Data.OleDb
 
         Private Shared Function NapraviUs() As CultureInfo
             ' Jet reads #m/d/yy# with years 00-29 as 20xx and 30-99 as 19xx.
-            Dim c As CultureInfo = CType(New CultureInfo("en-US", False).Clone(), CultureInfo)
+            Dim c As New CultureInfo("en-US", False)
             c.DateTimeFormat.Calendar.TwoDigitYearMax = 2029
             Return c
         End Function
