@@ -282,7 +282,7 @@ Namespace Global.System.Data.OleDb
         Friend Sub New(ByVal ex As SqliteException)
             MyBase.New(ex.Message, ex)
             Dim broj As Integer = ex.SqliteErrorCode
-            If broj = 5 OrElse broj = 6 Then broj = -105121349
+            If broj = SQLitePCL.raw.SQLITE_BUSY OrElse broj = SQLitePCL.raw.SQLITE_LOCKED Then broj = -105121349
             _errors = New OleDbErrorCollection(New OleDbError() {New OleDbError(ex.Message, broj)})
         End Sub
 
