@@ -180,8 +180,7 @@ Namespace Global.System.Data.OleDb
             Using cmd As SqliteCommand = Otvorena().CreateCommand()
                 cmd.CommandText = "SELECT type FROM sqlite_master WHERE name = @n COLLATE NOCASE AND type IN ('table', 'view')"
                 cmd.Parameters.AddWithValue("@n", ime)
-                Dim vrsta As Object = cmd.ExecuteScalar()
-                If vrsta IsNot Nothing AndAlso ime.ToLowerInvariant() <> "jetqueries" Then Return "SELECT * FROM [" & ime & "]"
+                If cmd.ExecuteScalar() IsNot Nothing AndAlso ime.ToLowerInvariant() <> "jetqueries" Then Return "SELECT * FROM [" & ime & "]"
                 cmd.CommandText = "SELECT type FROM sqlite_master WHERE name = 'JetQueries'"
                 If cmd.ExecuteScalar() IsNot Nothing Then
                     cmd.CommandText = "SELECT SQL FROM JetQueries WHERE Name = @n COLLATE NOCASE"
