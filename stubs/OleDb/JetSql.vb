@@ -203,9 +203,9 @@ Namespace Global.System.Data.OleDb
             Return lista
         End Function
 
-        Private Shared Function Spoji(ByVal t As List(Of Token), ByVal od As Integer, ByVal doo As Integer) As String
+        Private Shared Function Spoji(ByVal t As List(Of Token), ByVal od As Integer, ByVal kraj As Integer) As String
             Dim sb As New Text.StringBuilder()
-            For k As Integer = od To doo - 1
+            For k As Integer = od To kraj - 1
                 sb.Append(t(k).T)
             Next
             Return sb.ToString().Trim()
