@@ -24,7 +24,7 @@ Public Class LedgerTests
         Return v.ReportSource
     End Function
 
-    ' ---- G7 posting, G8 un-posting ----
+    ' ---- posting, un-posting ----
 
     <Fact>
     Public Sub KnjizenjeOdbijaNeuravnotezenNalog()
@@ -49,7 +49,7 @@ Public Class LedgerTests
         f.Close()
         Assert.Equal(0.0, Broj("SELECT COUNT(*) FROM GkNalog"))
         Assert.Equal(150.0, Broj("SELECT SUM(Pot) FROM GKKartica WHERE Firma = 1 AND Vd = 1 AND Nalog = 7"))
-        ' G8: the posted voucher goes back to GkNalog, numbered again from 1.
+        ' Un-posting: the posted voucher goes back to GkNalog, numbered again from 1.
         Dim b = TestDb.Prikazi(New frmGkNalogBrisanje)
         b.T1.Text = "1" : b.T2.Text = "7"
         b.cmdPrikazi.PerformClick()
@@ -75,7 +75,7 @@ Public Class LedgerTests
         Assert.Equal(1.0, Broj("SELECT COUNT(*) FROM GKKartica"))
     End Sub
 
-    ' ---- G12-G16 cards, balances, journal ----
+    ' ---- cards, balances, journal ----
 
     Private Shared Function Kartica(ByVal tip As Integer) As frmGkKarticaSif
         TipK = tip
@@ -132,7 +132,7 @@ Public Class LedgerTests
         f.Close()
     End Sub
 
-    ' ---- G2 voucher print ----
+    ' ---- voucher print ----
 
     <Fact>
     Public Sub StampaNalogaIZbirnogNaloga()
@@ -151,7 +151,7 @@ Public Class LedgerTests
         Assert.IsType(Of rptGkNalog33)(reportG)
         f.Close()
     End Sub
-    ' ---- G3-G6 cash desk ----
+    ' ---- cash desk ----
 
     ''' <summary>Cash desk 1 (account 2430 against 2040, Vd 5); enters a voucher of kind 1 or 2 dated 2 January.</summary>
     Private Shared Function Blagajna(ByVal vrsta As Integer, ByVal iznos As Double, Optional ByVal f As frmGkNalogBlagajna = Nothing) As frmGkNalogBlagajna
@@ -220,7 +220,7 @@ Public Class LedgerTests
         Assert.Equal(0.0, Broj("SELECT COUNT(*) FROM GkBlagajna"))
     End Sub
 
-    ' ---- G10 posting templates, G11 price difference ----
+    ' ---- posting templates, price difference ----
 
     <Fact>
     Public Sub SablonSeUpisujeCitaIBrise()
@@ -280,7 +280,7 @@ Public Class LedgerTests
         Assert.Equal(2469135.78, CDbl(TestDb.Redovi("SELECT Dug FROM GkNalog WHERE Vd = 1 AND Nalog = 40 AND Konto = '1329'").Rows(0)(0)))
     End Sub
 
-    ' ---- G18-G20 custom report: groups, links, processing ----
+    ' ---- custom report: groups, links, processing ----
 
     <Fact>
     Public Sub GrupaIzvestajaSeUpisujeIspravljaIBrise()
@@ -326,7 +326,7 @@ Public Class LedgerTests
         f.Close()
     End Sub
 
-    ' ---- G21-G26 balance sheet and income statement ----
+    ' ---- balance sheet and income statement ----
 
     ''' <summary>A GkAop line: statement (1 balance sheet, 2 income statement), Suma (1 from accounts, more: from AOP lines), AOP, its K1..K2.</summary>
     Private Shared Sub Aop(ByVal bilans As Integer, ByVal suma As Integer, ByVal aopBroj As Integer, ByVal k1 As String, Optional ByVal k2 As String = "")
@@ -423,7 +423,7 @@ Public Class LedgerTests
         Assert.DoesNotContain("aop-1001", IO.File.ReadAllText(IO.Path.Combine(zr, "00001_Bilans_uspeha.XML")))
     End Sub
 
-    ' ---- K4 GL overview ----
+    ' ---- GL overview ----
 
     <Fact>
     Public Sub PregledGlavneKnjigeOtvaraKarticuIzabranogKonta()
@@ -442,7 +442,7 @@ Public Class LedgerTests
         Assert.Contains("{GKKartica.Konto}>='4350' and {GKKartica.Konto}<='4350'", reportG.RecordSelectionFormula)
     End Sub
 
-    ' ---- F2-F11, K5 finance analytics ----
+    ' ---- finance analytics and their overview ----
 
     ''' <summary>Partner 5: invoice F-1 of 1000 due 20 January as an analytic voucher, 400 of it paid through the GL.</summary>
     Private Shared Sub Analitika()
@@ -570,7 +570,7 @@ Public Class LedgerTests
         Assert.Equal(600.0, Broj("SELECT SUM(Dug) FROM GkAnalitika WHERE Firma = 1 AND Vd = 150 AND Nalog = 1"))
     End Sub
 
-    ' ---- G1 voucher correction, F1 analytic voucher print, G28 compensation print ----
+    ' ---- voucher correction, analytic voucher print, compensation print ----
 
     <Fact>
     Public Sub IspravkaStavkeNalogaMenjaSamoNju()

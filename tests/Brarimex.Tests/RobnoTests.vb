@@ -419,7 +419,7 @@ Public Class RobnoTests
         Assert.Equal("{RobIRac.Firma}=1 and {RobIRac.DatDokumenta} >=#1/1/26# and {RobIRac.DatDokumenta} <=#12/31/26# and {RobIRac.Prodavnica} = 200", rpt.RecordSelectionFormula)
     End Sub
 
-    ''' <summary>P10 by object, P11 by cost centre: the working table RobMtPom gathers requisitions and input costs under that code.</summary>
+    ''' <summary>By object and by cost centre: the working table RobMtPom gathers requisitions and input costs under that code.</summary>
     <Theory>
     <InlineData("mnuUtrosciPoMTToolStripMenuItem_Click", "OBJ1", "OBJ2")>
     <InlineData("UtrosciPoMestuTroskaToolStripMenuItem_Click", "MT1", "MT2")>
@@ -435,7 +435,7 @@ Public Class RobnoTests
         Assert.Equal(New Date(2026, 1, 1), CDate(t.Rows(1)("Od")))
     End Sub
 
-    ''' <summary>P5 sales from the invoices, P6 purchases from the costings, summed by partner and article for the year.</summary>
+    ''' <summary>Sales from the invoices, purchases from the costings, summed by partner and article for the year.</summary>
     <Theory>
     <InlineData("RealizacijaPoKupciIArtikluToolStripMenuItem_Click", "RobFak", "VpVrednost")>
     <InlineData("NabavkaPoDobavljacuIArtikluToolStripMenuItem_Click", "RobKalV", "NabVrednost")>
@@ -510,7 +510,7 @@ Public Class RobnoTests
         Assert.Equal(New Date(2026, 12, 31), CDate(t.Rows(0)(11)))
     End Sub
 
-    ''' <summary>P14 detail and P15 summary: RobRealizacija gathers the invoices and the consignment invoices of the period.</summary>
+    ''' <summary>Sales by sales rep, in detail and summed: RobRealizacija gathers the invoices and the consignment invoices of the period.</summary>
     <Theory>
     <InlineData("RealizacijaPoPutnikuToolStripMenuItem_Click", "rptRobRealProdaje")>
     <InlineData("mnuRealizacijaPoPutnikuZbirno_Click", "rptRobRealProdajeZbirno")>
@@ -616,7 +616,7 @@ Public Class RobnoTests
         Assert.Equal("A1", artikal)
     End Sub
 
-    ''' <summary>ANALIZA: P19 purchases and sales by month, P20-P23 cash in/out, receivables and payables from the GL card.</summary>
+    ''' <summary>ANALIZA: purchases and sales by month, cash in/out, receivables and payables from the GL card.</summary>
     <Theory>
     <InlineData("NabavkaProdajaToolStripMenuItem_Click", "rptRobGrafikArtikli", 300.0, 150.0)>
     <InlineData("mnuPrilivIOdliv_Click", "rptRobGrafikArtikli", 1000.0, 400.0)>
