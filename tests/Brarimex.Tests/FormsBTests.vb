@@ -19,7 +19,7 @@ Public Class FormsBTests
         f.Close()
         strSifra_cit = "777" : VdCit()
         Assert.Equal("ISPRAVLJEN VD", strNaziv_cit)
-        Assert.Equal("2", CStr(strIndikator_cit))
+        Assert.Equal("2", strIndikator_cit)
     End Sub
 
     <Fact>
@@ -82,7 +82,7 @@ Public Class FormsBTests
         Assert.Equal(1, vintTb)
         Assert.Equal(3, SifraGrupe)
         Assert.Equal(1320, ArtKonto)
-        Assert.Equal(85.5, CDbl(PlanskaCena))
+        Assert.Equal(85.5, PlanskaCena)
         Assert.Equal("8600001", vstrBarkod)
     End Sub
 

@@ -11,7 +11,7 @@ Public Class MasterTests
     Private Shared Sub UnesiRedom(ByVal f As Form, ByVal handler As String, ByVal vrednosti As String)
         Dim i As Integer = 1
         For Each v In vrednosti.Split("|"c)
-            TestDb.Taster(f, handler, CType(f.Controls.Find("T" & i, True)(0), TextBox), v)
+            TestDb.Taster(f, handler, f.Controls.Find("T" & i, True)(0), v)
             i += 1
         Next
     End Sub
@@ -28,7 +28,7 @@ Public Class MasterTests
         TestDb.Prijavi()
         Dim f = TestDb.Prikazi(CType(Activator.CreateInstance(GetType(frmMat).Assembly.GetType("Brarimex." & forma, True)), Form))
         UnesiRedom(f, "T1_KeyDown", vrednosti)
-        Dim t2 = CType(f.Controls.Find("T2", True)(0), TextBox)
+        Dim t2 = f.Controls.Find("T2", True)(0)
         UnesiRedom(f, "T1_KeyDown", "91")
         Assert.Equal(vrednosti.Split("|"c)(1), t2.Text)
         UnesiRedom(f, "T1_KeyDown", vrednosti.Replace("PROBA", "ISPRAVKA"))

@@ -35,7 +35,7 @@ Public Class RobnoTests
     Private Shared Sub Stampaj(ByVal g As Form, ByVal dugme As String, ByVal izvestaj As Action(Of CrystalDecisions.CrystalReports.Engine.ReportDocument))
         TestDb.Kad("frmRobStampaDok", Sub(s)
                                           TestDb.Pozovi(s, "cmdPrikazi_Click")
-                                          izvestaj(CType(TestDb.Polje(s, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report)
+                                          izvestaj(TestDb.Polje(s, "CrystalReportViewer1").Report)
                                           s.Close()
                                       End Sub)
         TestDb.Pozovi(g, dugme)
@@ -60,7 +60,7 @@ Public Class RobnoTests
                                      f.Close()
                                  End Sub)
         TestDb.Kad("frmGridDok", Sub(g)
-                                     lista = CType(TestDb.Polje(g, "DataGridView1"), DataGridView).DataSource
+                                     lista = TestDb.Polje(g, "DataGridView1").DataSource
                                      Stampaj(g, "cmdStampa_Click", Sub(r) rpt = r)
                                      g.Close()
                                  End Sub)
@@ -98,7 +98,7 @@ Public Class RobnoTests
                               f.Close()
                           End Sub)
         TestDb.Kad("frmGridDok", Sub(g)
-                                     l = CType(TestDb.Polje(g, "DataGridView1"), DataGridView).DataSource
+                                     l = TestDb.Polje(g, "DataGridView1").DataSource
                                      Stampaj(g, dugme, Sub(x) r = x)
                                      g.Close()
                                  End Sub)
@@ -382,7 +382,7 @@ Public Class RobnoTests
         TestDb.Kad(forma, Sub(f)
                               If priprema IsNot Nothing Then priprema(f)
                               TestDb.Pozovi(f, "cmdPrikazi_Click")
-                              rpt = CType(TestDb.Polje(f, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
+                              rpt = TestDb.Polje(f, "CrystalReportViewer1").Report
                               f.Close()
                           End Sub)
         Dim m As New frmRob
@@ -448,7 +448,7 @@ Public Class RobnoTests
         Dim t As DataTable = Nothing
         TestDb.Kad("frmRobRealNab", Sub(f)
                                         TestDb.Pozovi(f, "cmdPrikazi_Click")
-                                        t = CType(TestDb.Polje(f, "DataGridView1"), DataGridView).DataSource
+                                        t = TestDb.Polje(f, "DataGridView1").DataSource
                                         f.Close()
                                     End Sub)
         Dim m As New frmRob
@@ -470,7 +470,7 @@ Public Class RobnoTests
         Dim t As DataTable = Nothing
         TestDb.Kad("frmPregledArtikala", Sub(f)
                                              TestDb.Pozovi(f, "cmdPrikazi_Click")
-                                             t = CType(TestDb.Polje(f, "DataGridView1"), DataGridView).DataSource
+                                             t = TestDb.Polje(f, "DataGridView1").DataSource
                                              f.Close()
                                          End Sub)
         Dim m As New frmRob
@@ -486,7 +486,7 @@ Public Class RobnoTests
         Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         TestDb.Kad(forma, Sub(f)
                               TestDb.Kad("frmStampa", Sub(s)
-                                                          rpt = CType(TestDb.Polje(s, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
+                                                          rpt = TestDb.Polje(s, "CrystalReportViewer1").Report
                                                           s.Close()
                                                       End Sub)
                               TestDb.Pozovi(f, "cmdPrikazi_Click")
@@ -633,7 +633,7 @@ Public Class RobnoTests
         Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         TestDb.Kad("frmRobGrfikArtikla", Sub(f)
                                              TestDb.Pozovi(f, "cmdPrikazi_Click")
-                                             rpt = CType(TestDb.Polje(f, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
+                                             rpt = TestDb.Polje(f, "CrystalReportViewer1").Report
                                              f.Close()
                                          End Sub)
         Dim analiza As New frmAnaliza
@@ -657,13 +657,13 @@ Public Class RobnoTests
         f.lbKontoA.Text = "4350"
         f.T23.Text = "1320"
         TestDb.Kad("frmGridF1", Sub(g)
-                                    CType(TestDb.Polje(g, "txtNaziv"), TextBox).Text = "DOB"
+                                    TestDb.Polje(g, "txtNaziv").Text = "DOB"
                                     Dim grid As DataGridView = TestDb.Polje(g, "DataGridView2")
                                     saldo = CType(grid.DataSource, DataTable).Rows(0)("Saldo")
                                     TestDb.Pozovi(g, "DataGridView2_CellClick", grid, New DataGridViewCellEventArgs(0, 0))
                                 End Sub)
         TestDb.Kad("frmGridF1", Sub(g)
-                                    CType(TestDb.Polje(g, "txtNaziv"), TextBox).Text = "ARTIKAL A2"
+                                    TestDb.Polje(g, "txtNaziv").Text = "ARTIKAL A2"
                                     Dim grid As DataGridView = TestDb.Polje(g, "DataGridView2")
                                     stanje = CType(grid.DataSource, DataTable).Rows(0)("Stanje")
                                     TestDb.Pozovi(g, "DataGridView2_CellClick", grid, New DataGridViewCellEventArgs(0, 0))
@@ -705,7 +705,7 @@ Public Class RobnoTests
         TestDb.Upis("INSERT INTO " & tabela & " (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, " & kolona & ") VALUES (1, ?, 4, 1, ?, 1)", vlngSIFRA_RAC, New Date(2026, 2, 1))
         Dim lista As DataTable = Nothing, rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         TestDb.Kad("frmGridDok", Sub(g)
-                                     lista = CType(TestDb.Polje(g, "DataGridView1"), DataGridView).DataSource
+                                     lista = TestDb.Polje(g, "DataGridView1").DataSource
                                      Stampaj(g, "cmdStampa_Click", Sub(r) rpt = r)
                                      g.Close()
                                  End Sub)

@@ -42,10 +42,10 @@ Public Class SalesTests
                        f.Close()
                    End Sub)
         TestDb.Kad("frmGridDok", Sub(g)
-                              l = CType(TestDb.Polje(g, "DataGridView1"), DataGridView).DataSource
+                              l = TestDb.Polje(g, "DataGridView1").DataSource
                               TestDb.Kad("frmRobStampaDok", Sub(s)
                                                          TestDb.Pozovi(s, "cmdPrikazi_Click")
-                                                         r = CType(TestDb.Polje(s, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
+                                                         r = TestDb.Polje(s, "CrystalReportViewer1").Report
                                                          s.Close()
                                                      End Sub)
                               TestDb.Pozovi(g, "cmdStampa_Click")
@@ -168,7 +168,7 @@ Public Class SalesTests
                                  TestDb.Pozovi(f, "cmdPrenosURacun_Click")
                                  TestDb.Kad("frmRobStampaDok", Sub(s)
                                                             TestDb.Pozovi(s, "cmdPrikazi_Click")
-                                                            rpt = CType(TestDb.Polje(s, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
+                                                            rpt = TestDb.Polje(s, "CrystalReportViewer1").Report
                                                             s.Close()
                                                         End Sub)
                                  TestDb.Pozovi(f, "cmdStampa_Click")
@@ -202,10 +202,10 @@ Public Class SalesTests
                                  f.Close()
                              End Sub)
         TestDb.Kad("frmGridDok", Sub(g)
-                              lista = CType(TestDb.Polje(g, "DataGridView1"), DataGridView).DataSource
+                              lista = TestDb.Polje(g, "DataGridView1").DataSource
                               TestDb.Kad("frmRobStampaDok", Sub(s)
                                                          TestDb.Pozovi(s, "cmdPrikazi_Click")
-                                                         rpt = CType(TestDb.Polje(s, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).Report
+                                                         rpt = TestDb.Polje(s, "CrystalReportViewer1").Report
                                                          s.Close()
                                                      End Sub)
                               TestDb.Pozovi(g, "cmdStampa_Click")
@@ -233,7 +233,7 @@ Public Class SalesTests
         Stavka(f, "A2", 3, 100)
         Dim slike As DataTable = Nothing
         TestDb.Kad("frmRobAtest", Sub(a)
-                               Dim rpt = CType(CType(TestDb.Polje(a, "CrystalReportViewer1"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, rptRobAtest)
+                               Dim rpt = CType(TestDb.Polje(a, "CrystalReportViewer1").ReportSource, rptRobAtest)
                                slike = rpt.DataSourceTable
                                a.Close()
                            End Sub)
