@@ -37,8 +37,7 @@ Public Class DocumentsTests
     <Fact>
     Public Sub FakturaSaDveStavkeSkidaRobuSaLagera()
         Sifarnici()
-        Dim f = UnesiFakturu()
-        f.Close()
+        UnesiFakturu().Close()
         Dim t = TestDb.Redovi("SELECT * FROM RobFak WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = ? ORDER BY RB", vlngSIFRA_FIRME, vlngSIFRA_RAC, 1)
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(200.0, CDbl(t.Rows(0)("VpVrednost")))

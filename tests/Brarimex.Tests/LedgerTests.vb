@@ -104,8 +104,7 @@ Public Class LedgerTests
         Stavka("GKKartica", 1, 9, 1, "2700", 30, 0)
         Stavka("GKKartica", 1, 9, 2, "4350", 0, 30)
         For Each tip In {2, 3, 4}
-            Dim f = Kartica(tip)
-            f.Close()
+            Kartica(tip).Close()
         Next
         Dim t = TestDb.Redovi("SELECT Konto3, SUM(Dug) AS D, SUM(Pot) AS P FROM GkStanje GROUP BY Konto3 ORDER BY Konto3")
         Assert.Equal({"270", "435", "513"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Konto3"))).ToArray())
@@ -117,8 +116,7 @@ Public Class LedgerTests
     <Fact>
     Public Sub StanjeBezProknjizenihStavkiJavljaDaNemaPodataka()
         TestDb.Prijavi()
-        Dim f = Kartica(2)
-        f.Close()
+        Kartica(2).Close()
         Assert.Contains("Obavestenje", TestDb.Poruke)
     End Sub
 

@@ -355,8 +355,7 @@ Public Class RobnoTests
         Next
         TestDb.Kad("frmRobKalvGen", Sub(f)
                                         TestDb.Unesi(f, "T1=300")
-                                        Dim grid As DataGridView = TestDb.Polje(f, "DataGridView1")
-                                        TestDb.Pozovi(f, "DataGridView1_CellClick", grid, New DataGridViewCellEventArgs(0, 0))
+                                        TestDb.Pozovi(f, "DataGridView1_CellClick", TestDb.Polje(f, "DataGridView1"), New DataGridViewCellEventArgs(0, 0))
                                         TestDb.Unesi(f, "T2=" & TestDb.Polje(f, "T2").Text, "T3=10")
                                         TestDb.Kad("frmRobCarina", Sub(c) TestDb.Unesi(c, "T1=JCI-9", "T2=0", "T3=0", "T4=0", "T5=0", "T6=80", "T7=0", "T8=0"))
                                         TestDb.Pozovi(f, "cmdCarina_Click")

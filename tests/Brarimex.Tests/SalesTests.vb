@@ -233,8 +233,7 @@ Public Class SalesTests
         Stavka(f, "A2", 3, 100)
         Dim slike As DataTable = Nothing
         TestDb.Kad("frmRobAtest", Sub(a)
-                               Dim rpt = CType(TestDb.Polje(a, "CrystalReportViewer1").ReportSource, rptRobAtest)
-                               slike = rpt.DataSourceTable
+                               slike = CType(TestDb.Polje(a, "CrystalReportViewer1").ReportSource, rptRobAtest).DataSourceTable
                                a.Close()
                            End Sub)
         TestDb.Pokreni(Sub() TestDb.Pozovi(f, "cmdStampaAtesta_Click"))

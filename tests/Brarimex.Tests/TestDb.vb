@@ -218,8 +218,7 @@ Public Module TestDb
     ''' <summary>Opens the login form in a folder whose EVRILIX2005.TXT points at a fresh year's database.</summary>
     Public Function OtvoriPrijavu() As frmEVRILIXPrijava
         ZatvarajPoruke()
-        Dim baza = NovaBaza()
-        Dim folder = Path.GetDirectoryName(baza)
+        Dim folder = Path.GetDirectoryName(NovaBaza())
         File.WriteAllText(Path.Combine(folder, "EVRILIX2005.TXT"), folder & vbCrLf)
         Directory.SetCurrentDirectory(folder)
         If cnADONet1.State <> ConnectionState.Closed Then cnADONet1.Close()

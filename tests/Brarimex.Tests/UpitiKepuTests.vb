@@ -111,8 +111,7 @@ Public Class UpitiKepuTests
         Dim f As frmRobKrediti = TestDb.Prikazi(New frmRobKrediti)
         Assert.Equal({"1", "3"}, {f.T2.Text, f.T3.Text})
         For Each p In {"T3=3", "T4=1", "T5=" & Today.Day, "T6=" & Today.Month, "T7=" & Today.Year}
-            Dim polje As TextBox = f.Controls.Find(p.Split("="c)(0), True)(0)
-            TestDb.Taster(f, "T1_KeyDown", polje, p.Split("="c)(1))
+            TestDb.Taster(f, "T1_KeyDown", f.Controls.Find(p.Split("="c)(0), True)(0), p.Split("="c)(1))
         Next
         Pozovi(f, "cmdObradi_Click")
         f.Close()
