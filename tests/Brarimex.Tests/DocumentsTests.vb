@@ -16,7 +16,7 @@ Public Class DocumentsTests
         TestDb.Artikli()
         For Each a In {"A1", "A2"}
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, MarzaVeliko, Ztv, Ulaz, Izlaz, Dug, Pot, NabCena, Bpos, Imar, Omar, MarzaIznos, Sifarnik, Korisnik) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-                 vlngSIFRA_FIRME, vlngSIFRA_RAC, "1320", a, New Date(2026, 1, 1), 100, 0, 0, 10, 0, 800, 0, 80, 0, 0, 0, 0, vlngSifarnik, "test")
+                 vlngSIFRA_FIRME, vlngSIFRA_RAC, "1320", a, New Date(TestDb.Godina, 1, 1), 100, 0, 0, 10, 0, 800, 0, 80, 0, 0, 0, 0, vlngSifarnik, "test")
         Next
     End Sub
 
@@ -152,7 +152,7 @@ Public Class DocumentsTests
     Public Sub ObradaRobePraviKarticuIStanjeKaoLager()
         Sifarnici()
         TestDb.Upis("INSERT INTO RobOst (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Vd, Nalog, Vp, SifKomitenta, Sifarnik, SifArtikla, Ulaz, Izlaz, Cena, Dug, Pot, DatumS) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-             vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, 1, New Date(2026, 1, 1), "1320", 1, 1, 1, 0, vlngSifarnik, "A1", 10, 0, 80, 800, 0, Now)
+             vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, 1, New Date(TestDb.Godina, 1, 1), "1320", 1, 1, 1, 0, vlngSifarnik, "A1", 10, 0, 80, 800, 0, Now)
         UnesiFakturu().Close()
         Dim f As frmRobObrada = TestDb.Prikazi(New frmRobObrada)
         TestDb.Unesi(f, TestDb.Danas("T1", "T2", "T3"))
@@ -170,9 +170,9 @@ Public Class DocumentsTests
     Public Sub ObradaMagacinaPraviKarticuIStanjeIzPrijemaIOtpreme()
         Sifarnici()
         TestDb.Upis("INSERT INTO MagPri (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Vd, Nalog, Vp, SifKomitenta, Sifarnik, SifArtikla, Kolicina, VpCena, VPVrednost, DatumS) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-             vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, 1, New Date(2026, 1, 1), "1010", 1, 1, 1, 1, vlngSifarnik, "A1", 10, 5, 50, Now)
+             vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, 1, New Date(TestDb.Godina, 1, 1), "1010", 1, 1, 1, 1, vlngSifarnik, "A1", 10, 5, 50, Now)
         TestDb.Upis("INSERT INTO MagOtp (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Vd, Nalog, Vp, SifKomitenta, Sifarnik, SifArtikla, Kolicina, Cena, VPVrednost, DatumS) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-             vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, 1, New Date(2026, 1, 2), "1010", 1, 1, 2, 1, vlngSifarnik, "A1", 4, 5, 20, Now)
+             vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, 1, New Date(TestDb.Godina, 1, 2), "1010", 1, 1, 2, 1, vlngSifarnik, "A1", 4, 5, 20, Now)
         Dim f As frmMagObrada = TestDb.Prikazi(New frmMagObrada)
         TestDb.Unesi(f, TestDb.Danas("T1", "T2", "T3"))
         TestDb.Pozovi(f, "cmdObradi_Click")

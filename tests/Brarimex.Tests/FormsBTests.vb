@@ -109,8 +109,8 @@ Public Class FormsBTests
     Public Sub RealizacijaSeSabiraPoKupcuIArtiklu()
         TestDb.Prijavi()
         Dim red As Integer = 0
-        For Each d In {New Object() {5, 2, 200, New Date(2026, 2, 1)}, New Object() {5, 3, 300, New Date(2026, 2, 9)}, _
-                       New Object() {6, 1, 100, New Date(2026, 2, 9)}, New Object() {5, 7, 700, New Date(2025, 12, 31)}}
+        For Each d In {New Object() {5, 2, 200, New Date(TestDb.Godina, 2, 1)}, New Object() {5, 3, 300, New Date(TestDb.Godina, 2, 9)}, _
+                       New Object() {6, 1, 100, New Date(TestDb.Godina, 2, 9)}, New Object() {5, 7, 700, New Date(2025, 12, 31)}}
             red += 1
             TestDb.Upis("INSERT INTO RobFak (Firma, Magacin, BrojDokumenta, RB, SifKomitenta, Sifarnik, SifArtikla, Kolicina, VpVrednost, DatDokumenta) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
                  vlngSIFRA_FIRME, vlngSIFRA_RAC, red, 1, d(0), vlngSifarnik, "A1", d(1), d(2), d(3))

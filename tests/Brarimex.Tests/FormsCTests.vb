@@ -21,7 +21,7 @@ Public Class FormsCTests
 
     Private Shared Sub StaviNaLager(ByVal artikal As String, ByVal kolicina As Double, ByVal cenaArt As Double)
         TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, MarzaVeliko, Ztv, Ulaz, Izlaz, Dug, Pot, NabCena, Bpos, Imar, Omar, MarzaIznos, Sifarnik, Korisnik) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-             vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, artikal, New Date(2026, 1, 1), cenaArt, 0, 0, kolicina, 0, kolicina * cenaArt, 0, cenaArt, 0, 0, 0, 0, vlngSifarnik, "test")
+             vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, artikal, New Date(TestDb.Godina, 1, 1), cenaArt, 0, 0, kolicina, 0, kolicina * cenaArt, 0, cenaArt, 0, 0, 0, 0, vlngSifarnik, "test")
     End Sub
 
     ''' <summary>Enters an other warehouse document: 10 of A1 at 5 and 4 of A2 at 2.5; returns its number.</summary>

@@ -46,7 +46,7 @@ Public Class OleDbTests
     Public Sub IzmenaLageraDodajeIOduzimaStanjeArtikla()
         TestDb.Prijavi()
         c = New Cene With {.Firma = 1, .Magacin = 100, .Konto = 1320, .SifArtikla = "A'1", .Ulaz = 10, .Dug = 1200,
-                           .DatVeliko = New Date(2026, 3, 1), .CenaVeliko = 150, .MarzaVeliko = 20, .Postoji = True, .Korisnik = "test"}
+                           .DatVeliko = New Date(TestDb.Godina, 3, 1), .CenaVeliko = 150, .MarzaVeliko = 20, .Postoji = True, .Korisnik = "test"}
         IzmenaLagera("+")
         c.Ulaz = 0 : c.Dug = 0 : c.Izlaz = 4 : c.Pot = 480 : c.Postoji = False
         IzmenaLagera("+")
@@ -54,7 +54,7 @@ Public Class OleDbTests
         Assert.False(c.Novi)
         Assert.Equal(6.0, vStanje)
         Assert.Equal(120.0, rstC("NabCena"))
-        Assert.Equal(New Date(2026, 3, 1), rstC("DatVeliko"))
+        Assert.Equal(New Date(TestDb.Godina, 3, 1), rstC("DatVeliko"))
         IzmenaLagera("-")
         CitajCenu()
         Assert.Equal(10.0, vStanje)

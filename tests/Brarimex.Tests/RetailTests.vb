@@ -408,7 +408,7 @@ Public Class RetailTests
         TestDb.Komitent("PARTNER DOO")
         For Each a In {"A1", "A2"}
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, Sifarnik) VALUES (?, ?, ?, ?, ?, 150, 10, 0, 1500, 0, ?)", _
-                        vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, a, New Date(2026, 1, 1), vlngSifarnik)
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, a, New Date(TestDb.Godina, 1, 1), vlngSifarnik)
         Next
         NoviDokument(Of frmRobPazar)("mnuPazarKomision", Sub(f)
                                                              Unesi(f, "T1=" & vlngSIFRA_RAC)
@@ -444,7 +444,7 @@ Public Class RetailTests
     Private Shared Sub NaLager()
         For Each a In {"A1", "A2"}
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, NabCena, Sifarnik) VALUES (?, ?, ?, ?, ?, 5, 10, 0, 50, 0, 5, ?)", _
-                        vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, a, New Date(2026, 1, 1), vlngSifarnik)
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, a, New Date(TestDb.Godina, 1, 1), vlngSifarnik)
         Next
     End Sub
 
@@ -571,7 +571,7 @@ Public Class RetailTests
         TestDb.Komitent("PARTNER DOO")
         For Each a In {"A1", "A2"}
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, NabCena, Sifarnik) VALUES (?, ?, '1320', ?, ?, 100, 10, 0, 1000, 0, 80, ?)", _
-                        vlngSIFRA_FIRME, vlngSIFRA_RAC, a, New Date(2026, 1, 1), vlngSifarnik)
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, a, New Date(TestDb.Godina, 1, 1), vlngSifarnik)
         Next
         NoviDokument(Of frmRobFakKredit)("mnuFakturaKredita", Sub(f)
                                                                   Unesi(f, "T1=" & vlngSIFRA_RAC)
@@ -703,7 +703,7 @@ Public Class RetailTests
         TestDb.Komitent("PARTNER DOO")
         For Each a In {"A1", "A2"}
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, NabCena, Sifarnik) VALUES (?, ?, '1320', ?, ?, 100, 10, 0, 1000, 0, 80, ?)", _
-                        vlngSIFRA_FIRME, vlngSIFRA_RAC, a, New Date(2026, 1, 1), vlngSifarnik)
+                        vlngSIFRA_FIRME, vlngSIFRA_RAC, a, New Date(TestDb.Godina, 1, 1), vlngSifarnik)
         Next
         KrozMeni(Of frmRobFakGen)("UnosenjeOsnovaToolStripMenuItem", Sub(f)
                                                                          Unesi(f, "T9=1320")

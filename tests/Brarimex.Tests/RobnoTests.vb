@@ -81,7 +81,7 @@ Public Class RobnoTests
     Private Shared Sub NaStanju(ByVal ParamArray artikli() As String)
         For Each a In artikli
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, MarzaVeliko, Ztv, Ulaz, Izlaz, Dug, Pot, NabCena, Bpos, Imar, Omar, MarzaIznos, Sifarnik, Korisnik) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-                 vlngSIFRA_FIRME, vlngSIFRA_RAC, "1320", a, New Date(2026, 1, 1), 100, 0, 0, 10, 0, 1000, 0, 80, 0, 0, 0, 0, vlngSifarnik, "test")
+                 vlngSIFRA_FIRME, vlngSIFRA_RAC, "1320", a, New Date(TestDb.Godina, 1, 1), 100, 0, 0, 10, 0, 1000, 0, 80, 0, 0, 0, 0, vlngSifarnik, "test")
         Next
     End Sub
 
@@ -424,14 +424,14 @@ Public Class RobnoTests
     <InlineData("UtrosciPoMestuTroskaToolStripMenuItem_Click", "MT1", "MT2")>
     Public Sub UtrosciPoObjektuIMestuTroska(ByVal meni As String, ByVal izTrebovanja As String, ByVal izTroskova As String)
         Sifarnici()
-        TestDb.Upis("INSERT INTO RobTrebovanja (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Sifarnik, SifArtikla, Kolicina, NabVrednost, MT, Objekat) VALUES (1, 100, 1, 1, ?, '1320', 1, 'A1', 2, 160, 'MT1', 'OBJ1')", New Date(2026, 3, 1))
-        TestDb.Upis("INSERT INTO RobTros (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Sifarnik, SifArtikla, Kolicina, NabVrednost, BrPos, IskMarza) VALUES (1, 100, 1, 1, ?, '5130', 1, 'A2', 1, 50, 'MT2', 'OBJ2')", New Date(2026, 3, 2))
+        TestDb.Upis("INSERT INTO RobTrebovanja (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Sifarnik, SifArtikla, Kolicina, NabVrednost, MT, Objekat) VALUES (1, 100, 1, 1, ?, '1320', 1, 'A1', 2, 160, 'MT1', 'OBJ1')", New Date(TestDb.Godina, 3, 1))
+        TestDb.Upis("INSERT INTO RobTros (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Sifarnik, SifArtikla, Kolicina, NabVrednost, BrPos, IskMarza) VALUES (1, 100, 1, 1, ?, '5130', 1, 'A2', 1, 50, 'MT2', 'OBJ2')", New Date(TestDb.Godina, 3, 2))
         Dim rpt = Izvestaj(meni, "frmRobPrenosRobe")
         Assert.IsType(Of rptRobMt)(rpt)
         Dim t = TestDb.Redovi("SELECT MT, NabVrednost, Od FROM RobMtPom WHERE Firma = 1 ORDER BY MT")
         Assert.Equal({izTrebovanja, izTroskova}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("MT"))).ToArray())
         Assert.Equal(160.0, CDbl(t.Rows(0)("NabVrednost")))
-        Assert.Equal(New Date(2026, 1, 1), CDate(t.Rows(1)("Od")))
+        Assert.Equal(New Date(TestDb.Godina, 1, 1), CDate(t.Rows(1)("Od")))
     End Sub
 
     ''' <summary>Sales from the invoices, purchases from the costings, summed by partner and article for the year.</summary>
@@ -442,7 +442,7 @@ Public Class RobnoTests
         Sifarnici()
         For rb = 1 To 3
             TestDb.Upis("INSERT INTO " & tabela & " (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, SifKomitenta, Sifarnik, SifArtikla, Kolicina, " & vrednost & ") VALUES (1, 100, 1, ?, ?, 1, 1, ?, ?, ?)", _
-                        rb, New Date(2026, 2, rb), If(rb = 3, "A2", "A1"), rb, rb * 100)
+                        rb, New Date(TestDb.Godina, 2, rb), If(rb = 3, "A2", "A1"), rb, rb * 100)
         Next
         Dim t As DataTable = Nothing
         TestDb.Kad("frmRobRealNab", Sub(f)
@@ -464,7 +464,7 @@ Public Class RobnoTests
         TestDb.Upis("INSERT INTO MatGrupa (Firma, Sifra, Naziv) VALUES (1, 7, 'PICA')")
         TestDb.Upis("UPDATE MatArtikla SET Grupa = 7")
         For Each a In {"A1", "A2"}
-            TestDb.Upis("INSERT INTO RobKartica (Firma, Magacin, BrojDokumenta, DatDokumenta, Konto, SifArtikla, Ulaz, Izlaz, Duguje, Potrazuje, Sifarnik) VALUES (1, 100, 1, ?, '1320', ?, 5, 1, 500, 100, 1)", New Date(2026, 4, 1), a)
+            TestDb.Upis("INSERT INTO RobKartica (Firma, Magacin, BrojDokumenta, DatDokumenta, Konto, SifArtikla, Ulaz, Izlaz, Duguje, Potrazuje, Sifarnik) VALUES (1, 100, 1, ?, '1320', ?, 5, 1, 500, 100, 1)", New Date(TestDb.Godina, 4, 1), a)
         Next
         Dim t As DataTable = Nothing
         TestDb.Kad("frmPregledArtikala", Sub(f)
@@ -499,14 +499,14 @@ Public Class RobnoTests
     <Fact>
     Public Sub OdjavaRobeZaPeriod()
         Sifarnici()
-        TestDb.Upis("INSERT INTO RobIRac (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Prodavnica, Sifarnik, SifArtikla, Kolicina, VpCena, VpVrednost) VALUES (1, 100, 1, 1, ?, '1320', 200, 1, 'A1', 2, 100, 200)", New Date(2026, 2, 1))
-        TestDb.Upis("INSERT INTO RobFak (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, SifKomitenta, Cena, Sifarnik, SifArtikla, Kolicina, VpVrednost) VALUES (1, 100, 1, 1, ?, '1320', 1, 100, 1, 'A1', 3, 300)", New Date(2026, 2, 2))
+        TestDb.Upis("INSERT INTO RobIRac (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Prodavnica, Sifarnik, SifArtikla, Kolicina, VpCena, VpVrednost) VALUES (1, 100, 1, 1, ?, '1320', 200, 1, 'A1', 2, 100, 200)", New Date(TestDb.Godina, 2, 1))
+        TestDb.Upis("INSERT INTO RobFak (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, SifKomitenta, Cena, Sifarnik, SifArtikla, Kolicina, VpVrednost) VALUES (1, 100, 1, 1, ?, '1320', 1, 100, 1, 'A1', 3, 300)", New Date(TestDb.Godina, 2, 2))
         Dim rpt = IzvestajUStampi("mnuOdjavaToolStripMenuItem_Click", "frmStampaOdDo")
         Assert.IsType(Of rptRobOdjava)(rpt)
         Dim t = rpt.DataSourceTable
         Assert.Equal(2, t.Rows.Count)
         Assert.Equal(500.0, t.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r(7))))
-        Assert.Equal(New Date(2026, 12, 31), CDate(t.Rows(0)(11)))
+        Assert.Equal(New Date(TestDb.Godina, 12, 31), CDate(t.Rows(0)(11)))
     End Sub
 
     ''' <summary>Sales by sales rep, in detail and summed: RobRealizacija gathers the invoices and the consignment invoices of the period.</summary>
@@ -557,8 +557,8 @@ Public Class RobnoTests
     Public Sub RekonstrukcijaLageraRobeIzStanja()
         Sifarnici()
         NaStanju("A1")
-        TestDb.Upis("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena, DatVeliko) VALUES (1, 100, '1320', ?, 1, ?, 1, ?, 100, 120, ?)", "A1", 7, 700, New Date(2026, 2, 1))
-        TestDb.Upis("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena, DatVeliko) VALUES (1, 100, '1320', ?, 1, ?, 1, ?, 100, 120, ?)", "A2", 4, 480, New Date(2026, 2, 1))
+        TestDb.Upis("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena, DatVeliko) VALUES (1, 100, '1320', ?, 1, ?, 1, ?, 100, 120, ?)", "A1", 7, 700, New Date(TestDb.Godina, 2, 1))
+        TestDb.Upis("INSERT INTO RobStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena, DatVeliko) VALUES (1, 100, '1320', ?, 1, ?, 1, ?, 100, 120, ?)", "A2", 4, 480, New Date(TestDb.Godina, 2, 1))
         TestDb.Upis("INSERT INTO RobPredRac (Firma, Magacin, BrojDokumenta, RB, Konto, SifArtikla, Kolicina) VALUES (1, 100, 1, 1, '1320', 'A1', 2)")
         TestDb.Kad("frmRobLagerRekonstrukcija", Sub(f)
                                                     TestDb.Pozovi(f, "cmdObradi_Click")
@@ -576,9 +576,9 @@ Public Class RobnoTests
     <Fact>
     Public Sub RekonstrukcijaMagacinskogLagera()
         Sifarnici(4)
-        TestDb.Upis("INSERT INTO MagCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, Sifarnik, Korisnik) VALUES (1, 500, '1010', 'A1', ?, 50, 99, 0, 99, 0, 1, 'test')", New Date(2026, 1, 1))
+        TestDb.Upis("INSERT INTO MagCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, Ulaz, Izlaz, Dug, Pot, Sifarnik, Korisnik) VALUES (1, 500, '1010', 'A1', ?, 50, 99, 0, 99, 0, 1, 'test')", New Date(TestDb.Godina, 1, 1))
         For Each a In {"A1", "A2"}
-            TestDb.Upis("INSERT INTO MagStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena, NabCena, DatVeliko) VALUES (1, 500, '1010', ?, 1, 6, 2, 300, 100, 60, 50, ?)", a, New Date(2026, 3, 1))
+            TestDb.Upis("INSERT INTO MagStanje (Firma, Magacin, Konto, SifArtikla, Sifarnik, Ulaz, Izlaz, Dug, Pot, Cena, NabCena, DatVeliko) VALUES (1, 500, '1010', ?, 1, 6, 2, 300, 100, 60, 50, ?)", a, New Date(TestDb.Godina, 3, 1))
         Next
         Dim m As New frmRob
         TestDb.UzDa(Sub() TestDb.Pozovi(m, "mnuRekonstrukcijaLagera_Click"))
@@ -594,7 +594,7 @@ Public Class RobnoTests
     Public Sub PregledRobnoMaterijalnogIKarticaArtikla()
         Sifarnici()
         For Each r In {New Object() {"A1", 5, 0, 500, 0}, New Object() {"A1", 0, 2, 0, 260}, New Object() {"A2", 1, 0, 90, 0}}
-            TestDb.Upis("INSERT INTO RobKartica (Firma, Magacin, BrojDokumenta, DatDokumenta, Konto, SifArtikla, Ulaz, Izlaz, Duguje, Potrazuje, Sifarnik) VALUES (1, 100, 1, ?, '1320', ?, ?, ?, ?, ?, 1)", New Date(2026, 4, 1), r(0), r(1), r(2), r(3), r(4))
+            TestDb.Upis("INSERT INTO RobKartica (Firma, Magacin, BrojDokumenta, DatDokumenta, Konto, SifArtikla, Ulaz, Izlaz, Duguje, Potrazuje, Sifarnik) VALUES (1, 100, 1, ?, '1320', ?, ?, ?, ?, ?, 1)", New Date(TestDb.Godina, 4, 1), r(0), r(1), r(2), r(3), r(4))
         Next
         Dim t As DataTable = Nothing, artikal As String = Nothing
         TestDb.Kad("frmGridPregledRobnoMat", Sub(f)
@@ -624,10 +624,10 @@ Public Class RobnoTests
     <InlineData("mnuPotrazivanjaIObaveze_Click", "rptRobGrafikIzDve", 700.0, 0.0)>
     Public Sub GrafikonAnalize(ByVal meni As String, ByVal klasa As String, ByVal vrednost As Double, ByVal vrednost1 As Double)
         Sifarnici()
-        TestDb.Upis("INSERT INTO RobKalV (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, VpVrednost) VALUES (1, 100, 1, 1, ?, 300)", New Date(2026, 3, 5))
-        TestDb.Upis("INSERT INTO RobFak (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, VpVrednost) VALUES (1, 100, 1, 1, ?, 150)", New Date(2026, 3, 9))
+        TestDb.Upis("INSERT INTO RobKalV (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, VpVrednost) VALUES (1, 100, 1, 1, ?, 300)", New Date(TestDb.Godina, 3, 5))
+        TestDb.Upis("INSERT INTO RobFak (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, VpVrednost) VALUES (1, 100, 1, 1, ?, 150)", New Date(TestDb.Godina, 3, 9))
         For Each r In {New Object() {1, "2410", 1000, 400}, New Object() {2, "2040", 700, 0}, New Object() {3, "2410", 99, 99}}
-            TestDb.Upis("INSERT INTO GKKartica (Firma, Vd, Nalog, RB, Konto, DatumNal, Dug, Pot) VALUES (1, 1, 1, ?, ?, ?, ?, ?)", r(0), r(1), If(CInt(r(0)) = 3, New Date(2026, 1, 1), New Date(2026, 3, 10)), r(2), r(3))
+            TestDb.Upis("INSERT INTO GKKartica (Firma, Vd, Nalog, RB, Konto, DatumNal, Dug, Pot) VALUES (1, 1, 1, ?, ?, ?, ?, ?)", r(0), r(1), If(CInt(r(0)) = 3, New Date(TestDb.Godina, 1, 1), New Date(TestDb.Godina, 3, 10)), r(2), r(3))
         Next
         Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         TestDb.Kad("frmRobGrfikArtikla", Sub(f)
@@ -650,7 +650,7 @@ Public Class RobnoTests
     Public Sub TrazenjePoNazivuSaSaldomIStanjem()
         Sifarnici()
         NaStanju("A1", "A2")
-        TestDb.Upis("INSERT INTO GKKartica (Firma, Vd, Nalog, RB, Konto, DatumNal, Dug, Pot, SifAnal) VALUES (1, 1, 1, 1, '4350', ?, 0, 250, 1)", New Date(2026, 2, 1))
+        TestDb.Upis("INSERT INTO GKKartica (Firma, Vd, Nalog, RB, Konto, DatumNal, Dug, Pot, SifAnal) VALUES (1, 1, 1, 1, '4350', ?, 0, 250, 1)", New Date(TestDb.Godina, 2, 1))
         Dim f = TestDb.Prikazi(New frmROBKalV)
         Dim saldo As Object = Nothing, stanje As Object = Nothing
         f.lbKontoA.Text = "4350"
@@ -701,7 +701,7 @@ Public Class RobnoTests
     <InlineData("mnuKnjiznoOdobenje_Click", "RobFakKO", 0, "SifKomitenta", "rptRobFakKO")>
     Public Sub ListaDokumenataPoVrsti(ByVal meni As String, ByVal tabela As String, ByVal tip As Integer, ByVal kolona As String, ByVal klasa As String)
         Sifarnici(tip)
-        TestDb.Upis("INSERT INTO " & tabela & " (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, " & kolona & ") VALUES (1, ?, 4, 1, ?, 1)", vlngSIFRA_RAC, New Date(2026, 2, 1))
+        TestDb.Upis("INSERT INTO " & tabela & " (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, " & kolona & ") VALUES (1, ?, 4, 1, ?, 1)", vlngSIFRA_RAC, New Date(TestDb.Godina, 2, 1))
         Dim lista As DataTable = Nothing, rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         TestDb.Kad("frmGridDok", Sub(g)
                                      lista = TestDb.Polje(g, "DataGridView1").DataSource
@@ -723,7 +723,7 @@ Public Class RobnoTests
     <InlineData("mnuKompenzacija_Click", "INSERT INTO Kompenzacija (Firma, BrojKomitenta, SifraKomitenta, RB, DatDokumenta, Dug) VALUES (1, 7, 1, 1, ?, 150)", False)>
     Public Sub ListaNalogaIzFinansijskog(ByVal meni As String, ByVal upis As String, ByVal crven As Boolean)
         Sifarnici()
-        TestDb.Upis(upis, New Date(2026, 2, 1))
+        TestDb.Upis(upis, New Date(TestDb.Godina, 2, 1))
         Dim grid As DataGridView = Nothing, boja As Color
         TestDb.Kad("frmGridDok", Sub(g)
                                      grid = TestDb.Polje(g, "DataGridView1")

@@ -16,7 +16,7 @@ Public Class SalesTests
         TestDb.Artikli()
         For Each a In {"A1", "A2"}
             TestDb.Upis("INSERT INTO RobCene (Firma, Magacin, Konto, SifArtikla, DatVeliko, CenaVeliko, MarzaVeliko, Ztv, Ulaz, Izlaz, Dug, Pot, NabCena, Bpos, Imar, Omar, MarzaIznos, Sifarnik, Korisnik) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", _
-                 vlngSIFRA_FIRME, vlngSIFRA_RAC, "1320", a, New Date(2026, 1, 1), 100, 0, 0, 10, 0, 1000, 0, 80, 0, 0, 0, 0, vlngSifarnik, "test")
+                 vlngSIFRA_FIRME, vlngSIFRA_RAC, "1320", a, New Date(TestDb.Godina, 1, 1), 100, 0, 0, 10, 0, 1000, 0, 80, 0, 0, 0, 0, vlngSifarnik, "test")
         Next
     End Sub
 

@@ -65,9 +65,9 @@ Public Class UpitiKepuTests
         TestDb.Prijavi()
         TestDb.Upis("INSERT INTO MatArtikla (Firma, Sifra, Naziv, StopaKala) VALUES (?, 'A1', 'SECER', 2)", vlngSifarnik)
         Dim kal = "INSERT INTO RobKalV (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Sifarnik, SifArtikla, Kolicina, NabVrednost) VALUES (?, ?, ?, 1, ?, ?, 'A1', ?, ?)"
-        TestDb.Upis(kal, vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, New Date(2026, 2, 1), vlngSifarnik, 10, 500)
-        TestDb.Upis(kal, vlngSIFRA_FIRME, vlngSIFRA_RAC, 2, New Date(2026, 3, 1), vlngSifarnik, 5, 250)
-        TestDb.Upis(kal, vlngSIFRA_FIRME, vlngSIFRA_RAC, 3, New Date(2026, 1, 1), vlngSifarnik, 7, 350)
+        TestDb.Upis(kal, vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, New Date(TestDb.Godina, 2, 1), vlngSifarnik, 10, 500)
+        TestDb.Upis(kal, vlngSIFRA_FIRME, vlngSIFRA_RAC, 2, New Date(TestDb.Godina, 3, 1), vlngSifarnik, 5, 250)
+        TestDb.Upis(kal, vlngSIFRA_FIRME, vlngSIFRA_RAC, 3, New Date(TestDb.Godina, 1, 1), vlngSifarnik, 7, 350)
 
         Dim f As frmRobKalo = TestDb.Prikazi(New frmRobKalo)
         f.RadioButton1.Checked = True
@@ -79,7 +79,7 @@ Public Class UpitiKepuTests
         Dim t = TestDb.Redovi("SELECT SifArtikla, Kolicina, Vrednost, StopaKala, VrednostKala, DatDokumentaOd FROM RobKaloPom WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(1, t.Rows.Count)
         Assert.Equal({15.0, 750.0, 2.0, 15.0}, {t.Rows(0)("Kolicina"), t.Rows(0)("Vrednost"), t.Rows(0)("StopaKala"), t.Rows(0)("VrednostKala")}.Select(Function(v) CDbl(v)).ToArray())
-        Assert.Equal(New Date(2026, 1, 15), CDate(t.Rows(0)("DatDokumentaOd")))
+        Assert.Equal(New Date(TestDb.Godina, 1, 15), CDate(t.Rows(0)("DatDokumentaOd")))
         Assert.Equal(Format(15.0, "##,##0.00"), ukupno)
     End Sub
 
