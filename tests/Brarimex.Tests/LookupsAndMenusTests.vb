@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' The F2 look-up, the account card, the MATICNI PODACI / FINANSIJSKO / RADNJE menus, the SQL
 ''' commander, users and firms, and forms that close themselves as they load.
 ''' </summary>
-Public Class FormsATests
+Public Class LookupsAndMenusTests
 
     Private Shared Function Izaberi(ByVal f As frmGridF2, ByVal red As Integer) As String
         GetType(frmGridF1).GetMethod("DataGridView2_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic) _

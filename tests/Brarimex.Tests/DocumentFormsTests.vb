@@ -4,7 +4,7 @@
 ''' VAT books. Each enters two lines by keyboard, as a user does, then checks the table and the
 ''' stock that the document moves.
 ''' </summary>
-Public Class FormsCTests
+Public Class DocumentFormsTests
 
     ''' <summary>The codes the lines name: change kind 1, document kind 1, partner 1, accounts, articles A1 and A2.</summary>
     Private Shared Sub Sifarnici(Optional ByVal tip As Integer = 0)

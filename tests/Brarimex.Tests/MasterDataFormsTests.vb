@@ -2,7 +2,7 @@
 ''' The master-data forms for articles, accounts, document and change kinds and objects, the
 ''' merchandise card opened by its caller, and sales by partner and article with the year and partner filters.
 ''' </summary>
-Public Class FormsBTests
+Public Class MasterDataFormsTests
 
     Private Shared Function Mreza(ByVal forma As Form) As DataTable
         Return CType(CType(forma.Controls("DataGridView1"), DataGridView).DataSource, DataTable)
