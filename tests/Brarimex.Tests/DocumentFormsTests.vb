@@ -85,7 +85,7 @@ Public Class DocumentFormsTests
     End Sub
 
     <Fact>
-    Public Sub PopisBelezIKolicineBezPromeneLagera()
+    Public Sub PopisBeleziKolicineBezPromeneLagera()
         Sifarnici()
         StaviNaLager("A1", 10, 50)
         Dim f As frmRobPopis = TestDb.Prikazi(New frmRobPopis)

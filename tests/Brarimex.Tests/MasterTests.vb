@@ -261,7 +261,7 @@ Public Class MasterTests
         Assert.Contains("<Naziv>NOVI SAD</Naziv>", File.ReadAllText(xml))
     End Sub
     <Fact>
-    Public Sub GlavniMeniOtvaraSvakiModulINaslovImaFirmuObjekatIGodinu()
+    Public Sub GlavniMeniOtvaraSvakiModulINaslovImaGodinu()
         TestDb.Prijavi()
         Direk = Path.GetDirectoryName(putD)
         Dim g = TestDb.Prikazi(New frmEVRILIX)
