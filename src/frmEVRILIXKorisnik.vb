@@ -106,10 +106,10 @@ Public Class frmEVRILIXKorisnik
     End Sub
     '----------------------------------------------------------------------------
     Private Sub T1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T4.KeyPress, T3.KeyPress, T2.KeyPress, T1.KeyPress
-        If CStr(e.KeyChar) = vbBack Then Exit Sub
+        If e.KeyChar = vbBack Then Exit Sub
         If ImePolja = "T3" Then
             strCeliBrojevi = "0123456789"
-            If InStr(strCeliBrojevi, CStr(e.KeyChar)) = 0 Then e.KeyChar = Chr(0)
+            If InStr(strCeliBrojevi, e.KeyChar) = 0 Then e.KeyChar = Chr(0)
         End If
     End Sub
     '-----------------------------------------------------------------------------

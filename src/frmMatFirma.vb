@@ -131,12 +131,12 @@ Public Class frmMatFirma
     End Sub
     '----------------------------------------------------------------------------
     Private Sub T1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T6.KeyPress, T5.KeyPress, T4.KeyPress, T3.KeyPress, T2.KeyPress, T1.KeyPress
-        If CStr(e.KeyChar) = vbBack Then Exit Sub
-        If CStr(e.KeyChar) = "[" Then e.KeyChar = Chr(0)
+        If e.KeyChar = vbBack Then Exit Sub
+        If e.KeyChar = "[" Then e.KeyChar = Chr(0)
         Select Case ImePolja
             Case "T1", "T4", "T6"
                 strCeliBrojevi = "0123456789"
-                If InStr(strCeliBrojevi, CStr(e.KeyChar)) = 0 Then e.KeyChar = Chr(0)
+                If InStr(strCeliBrojevi, e.KeyChar) = 0 Then e.KeyChar = Chr(0)
         End Select
     End Sub
     '-----------------------------------------------------------------------------

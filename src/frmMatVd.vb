@@ -126,12 +126,12 @@ Public Class frmMatVd
     End Sub
     '----------------------------------------------------------------------------
     Private Sub T1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T3.KeyPress, T2.KeyPress, T1.KeyPress
-        If CStr(e.KeyChar) = vbBack Then Exit Sub
-        If CStr(e.KeyChar) = "[" Then e.KeyChar = Chr(0)
+        If e.KeyChar = vbBack Then Exit Sub
+        If e.KeyChar = "[" Then e.KeyChar = Chr(0)
         Select Case ImePolja
             Case "T1", "T3"
                 strCeliBrojevi = "0123456789"
-                If InStr(strCeliBrojevi, CStr(e.KeyChar)) = 0 Then e.KeyChar = Chr(0)
+                If InStr(strCeliBrojevi, e.KeyChar) = 0 Then e.KeyChar = Chr(0)
         End Select
     End Sub
     '-----------------------------------------------------------------------------

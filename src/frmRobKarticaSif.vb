@@ -35,14 +35,14 @@ Public Class frmRobKarticaSif
         If KeyCode = System.Windows.Forms.Keys.Enter Then
             Select Case ImePolja
                 Case "T0" 'SIFRA
-                    If CStr(StojiNaTB.Text) = "" Then
+                    If StojiNaTB.Text = "" Then
                         StojiNaTB.Focus()
                     Else
                         SkokS(StojiNaTB)
                     End If
                     T1_Enter(StojiNaTB, eventArgs)
                 Case "T1" 'Konto
-                    If CStr(StojiNaTB.Text) = "" Then
+                    If StojiNaTB.Text = "" Then
                         StojiNaTB.Focus()
                     Else
                         SkokS(StojiNaTB)
@@ -87,7 +87,7 @@ Public Class frmRobKarticaSif
                     T7.Enabled = False
                     T1_Enter(StojiNaTB, eventArgs)
                 Case "T8"
-                    If CStr(StojiNaTB.Text) = "" Then
+                    If StojiNaTB.Text = "" Then
                         StojiNaTB.Focus()
                     Else
                         ' The code is upper-cased before the lookup, and the text shown in T8 is
@@ -102,7 +102,7 @@ Public Class frmRobKarticaSif
                     End If
                     T1_Enter(StojiNaTB, eventArgs)
                 Case "T9"
-                    If CStr(StojiNaTB.Text) = "" Then
+                    If StojiNaTB.Text = "" Then
                         StojiNaTB.Focus()
                     Else
                         cmdPrikazi.Focus()

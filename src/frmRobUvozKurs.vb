@@ -73,13 +73,13 @@ Public Class frmRobUvozKurs
     End Sub
 
     Private Sub T1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T1.KeyPress, T2.KeyPress, T3.KeyPress, T4.KeyPress, T5.KeyPress
-        If CStr(e.KeyChar) = vbBack Then Exit Sub
+        If e.KeyChar = vbBack Then Exit Sub
         If ImePolja = "T5" Then
             strCeliBrojevi = "0123456789."
         Else
             strCeliBrojevi = "0123456789"
         End If
-        If InStr(strCeliBrojevi, CStr(e.KeyChar)) = 0 Then e.KeyChar = Chr(0)
+        If InStr(strCeliBrojevi, e.KeyChar) = 0 Then e.KeyChar = Chr(0)
     End Sub
 
     Private Sub T1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles T1.Enter, T2.Enter, T3.Enter, T4.Enter, T5.Enter
