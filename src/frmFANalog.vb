@@ -129,7 +129,7 @@ Partial Public Class frmFANalog
         End If
         ' T1 gets focus on normal opening. After a reload from the list, focus goes to T6.
         vintIndexTB = T1
-		T0.Text = CStr(vlngSIFRA_FIRME)
+		T0.Text = vlngSIFRA_FIRME
 		txtFirma.Text = vstrIME_FIRME
 		' The starting back colour is kept so it can be restored later.
 		BOJA = Me.BackColor
@@ -152,15 +152,15 @@ Partial Public Class frmFANalog
         ' This is true only when the form is reopened from a list. Header fields are then filled
         ' from the selected order and its entries are loaded.
         If vIspravkaGrid = True Then
-            T0.Text = CStr(vlngSIFRA_FIRME)
+            T0.Text = vlngSIFRA_FIRME
             txtFirma.Text = vstrIME_FIRME
-            T1.Text = CStr(vBrojDokumenta)
+            T1.Text = vBrojDokumenta
             ' strSifra_cit is set before VdCit and strNaziv_cit is read after it, so keep this
             ' order.
             strSifra_cit = vBrojDokumenta
             VdCit()
             txtVd.Text = strNaziv_cit
-            T2.Text = CStr(vBrojNaloga)
+            T2.Text = vBrojNaloga
             Call CitajPromene()
             lblHELP.Text = TipkeUnos
             ' The flag is cleared so that later activations, such as returning from another
@@ -222,7 +222,7 @@ Partial Public Class frmFANalog
                         If Not IsDate(DatKal1) Then Exit Sub
                         ' A future date, like an invalid one, exits here, so focus stays in the
                         ' year field.
-                        If CDate(DateValue(DatKal1)) > CDate(Today) Then Exit Sub
+                        If DateValue(DatKal1) > Today Then Exit Sub
                         ' A year other than vlngGODINA only gives a warning, and focus still moves
                         ' on.
                         If Not Val(T5.Text) = vlngGODINA Then
@@ -294,7 +294,7 @@ Partial Public Class frmFANalog
                         DatKal2 = T13.Text & "/" & T12.Text & "/" & T14.Text
 
                         If Not IsDate(DatKal2) Then Exit Sub
-                        If CDate(DateValue(DatKal2)) > CDate(Today) Then Exit Sub
+                        If DateValue(DatKal2) > Today Then Exit Sub
                         Skok(StojiNaTB)
                     Case "T16"
                         ' An empty or zero day or month is accepted, so the value date can be left
