@@ -9,7 +9,7 @@ Partial Public Class frmRobFakKO
 
             Dim Red As DataRow
             Red = Red1
-            Proknjizen = CBool(Red("Proknjizen"))
+            Proknjizen = Red("Proknjizen")
             'PAZI OVO JE ZA URAC JER NEMA ZAGLAVLJE 
             If Not vbooIspravka Then
                 danmesgod(Red("DatDokumenta"), dd, mm, gg)
@@ -392,7 +392,7 @@ Partial Public Class frmRobFakKO
         PrikaziZapis(0)
     End Sub
     Private Sub CitCenu()
-        c.Firma = vlngSIFRA_FIRME : c.Magacin = CType(PaziMag, Integer) : c.Konto = CType(T20.Text, Integer)
+        c.Firma = vlngSIFRA_FIRME : c.Magacin = PaziMag : c.Konto = T20.Text
         c.SifArtikla = T21.Text
 
         ' When AvansnaS is 1 the line does not affect stock (Lager False).
@@ -410,7 +410,7 @@ Partial Public Class frmRobFakKO
         Red = Red1
         Lager = True
         If Val(Red("AvansnaS")) = 1 Then Lager = False
-        c.Firma = CType(Red("Firma"), Integer) : c.Magacin = CType(PaziMag, Integer) : c.Konto = CInt(PaziKonto)
+        c.Firma = Red("Firma") : c.Magacin = PaziMag : c.Konto = PaziKonto
         c.SifArtikla = Red("SifArtikla")
         c.DatVeliko = Red("DatDokumenta")
         c.CenaVeliko = 0

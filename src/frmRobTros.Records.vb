@@ -74,7 +74,7 @@ Partial Public Class frmRobTros
     Private Sub PrikaziZapis(ByVal q As Integer)
         If vbooPostoji = False Then Exit Sub
         Dim dr As DataRow = Red1
-        Proknjizen = CBool(dr.Item("Proknjizen"))
+        Proknjizen = dr.Item("Proknjizen")
         If vbooIspravka = False Then
             danmesgod(dr.Item("DatDokumenta"), dd, mm, gg)
             DatKal1 = dr.Item("DatDokumenta")
