@@ -62,7 +62,7 @@ Partial Public Class frmGkKontiranje
         Komanda.Parameters.AddWithValue("?", vlngSIFRA_FIRME)
         Komanda.Parameters.AddWithValue("?", CInt(Val(T6.Text)))
         Komanda.Parameters.AddWithValue("?", CInt(Val(T7.Text)))
-        Komanda.Parameters.AddWithValue("?", CInt(Val(vlngSIFRA_RAC)))
+        Komanda.Parameters.AddWithValue("?", vlngSIFRA_RAC)
         KolikoStavki = Komanda.ExecuteNonQuery
         ProgressBar1.Value = 50
         If KolikoStavki = 0 Then
