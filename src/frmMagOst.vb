@@ -72,7 +72,7 @@ Partial Public Class frmMagOst
     Dim UlazStari As Double
     Dim IzlazStari As Double
     Dim UlazStariUm As Double
-    Dim IzlazSariUm As Double
+    Dim IzlazStariUm As Double
 
     ''' <summary>
     ''' InitializeComponent has to run before anything touches the controls. Until it does, every
@@ -276,8 +276,8 @@ Partial Public Class frmMagOst
                     Case "T14"
                         ' Old quantities count only when editing. For a new line they stay zero,
                         ' so the full quantity is checked against stock.
-                        UlazStariUm = 0 : IzlazSariUm = 0
-                        If vbooIspravka Then UlazStariUm = UlazStari : IzlazSariUm = IzlazStari
+                        UlazStariUm = 0 : IzlazStariUm = 0
+                        If vbooIspravka Then UlazStariUm = UlazStari : IzlazStariUm = IzlazStari
                         If Val(StojiNaTB.Text) <> 0 Then
                             ' For an entry, stock plus the new entry minus the old entry of an
                             ' edited line must stay at or above zero, otherwise the field is
@@ -296,7 +296,7 @@ Partial Public Class frmMagOst
                             ' For an exit, stock minus the new exit plus the old exit of an edited
                             ' line must stay at or above zero. With stock 4, an old exit of 6
                             ' changed to 9 gives 4 - 9 + 6 = 1, which is allowed.
-                            If vStanje - Val(StojiNaTB.Text) + IzlazSariUm < 0 Then Call T1_Enter(StojiNaTB, e) : Exit Sub
+                            If vStanje - Val(StojiNaTB.Text) + IzlazStariUm < 0 Then Call T1_Enter(StojiNaTB, e) : Exit Sub
                             Izgled(StojiNaTB.Name, 3) : Skok(StojiNaTB)
                         Else
                             Skok(StojiNaTB)

@@ -74,7 +74,7 @@ Partial Public Class frmRobOstaloM
     Dim UlazStari As Double
     Dim IzlazStari As Double
     Dim UlazStariUm As Double
-    Dim IzlazSariUm As Double
+    Dim IzlazStariUm As Double
 
     ''' <summary>
     ''' InitializeComponent has to run before anything touches the controls. Until it does, every
