@@ -583,11 +583,10 @@ Partial Public Class frmRobFakInos
         Dim dblBruto As Double
         Dim dblNeto As Double
         Dim dblKoleta As Double
-        ' RedS is the form's current-item field, so after this loop it refers to the last row.
-        For Each RedS In myTableS.Rows
-            dblNeto = dblNeto + RedS.Item("NetoS")
-            dblBruto = dblBruto + RedS.Item("BrutoS")
-            dblKoleta = dblKoleta + RedS.Item("KoletaS")
+        For Each Red As DataRow In myTableS.Rows
+            dblNeto = dblNeto + Red.Item("NetoS")
+            dblBruto = dblBruto + Red.Item("BrutoS")
+            dblKoleta = dblKoleta + Red.Item("KoletaS")
         Next
         T40.Text = dblNeto
         T41.Text = dblBruto

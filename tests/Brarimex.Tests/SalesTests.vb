@@ -157,6 +157,14 @@ Public Class SalesTests
                                  TestDb.Pozovi(f, "cmdUpisiZ_Click")
                                  StavkaInos(f, "A1", 2, 10)
                                  StavkaInos(f, "A2", 3, 20)
+                                 ' A1 opened for editing, its quantities summed on the clauses' tab, then saved again
+                                 TestDb.Pozovi(f, "cmdIspravka_Click")
+                                 TestDb.Taster(f, "Stavke_KeyDown", f.T25, "", Keys.PageUp)
+                                 f.TabNaslov.SelectedIndex = 2
+                                 TestDb.Pozovi(f, "cmdIzrKolicine_Click")
+                                 f.TabNaslov.SelectedIndex = 1
+                                 TestDb.Pozovi(f, "cmdUpisiS_Click")
+                                 TestDb.Pozovi(f, "cmdUnos_Click")
                                  f.TabNaslov.SelectedIndex = 2
                                  TestDb.Pozovi(f, "TabNaslov_Click")
                                  f.T49.Text = "IBAN RS35"
