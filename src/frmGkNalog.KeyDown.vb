@@ -431,13 +431,19 @@ Partial Public Class frmGkNalog
                     strSifra_cit = T11.Text
                     KomitentCit()
                     txtKomitent.Text = strNaziv_cit
-                    ' DatumDok and DatumVal may be null. Each is read only when present.
+                    ' DatumDok and DatumVal may be null. Each is read only when present; a null
+                    ' one empties its fields, so no date of the line shown before stays.
                     If Not IsDBNull(dr("DatumDok")) Then
                         danmesgod(dr("DatumDok"), dd, mm, gg)
                         DatKal2 = dr("DatumDok")
                         T12.Text = dd
                         T13.Text = mm
                         T14.Text = gg
+                    Else
+                        DatKal2 = ""
+                        T12.Text = ""
+                        T13.Text = ""
+                        T14.Text = ""
                     End If
                     T15.Text = dr("BrDok")
 
@@ -447,6 +453,11 @@ Partial Public Class frmGkNalog
                         T16.Text = dd
                         T17.Text = mm
                         T18.Text = gg
+                    Else
+                        DatKal3 = ""
+                        T16.Text = ""
+                        T17.Text = ""
+                        T18.Text = ""
                     End If
                     T19.Text = dr("ProtuStav")
                     T20.Text = dr("SifVal")

@@ -587,6 +587,28 @@ Public Class LedgerTests
     End Sub
 
     <Fact>
+    Public Sub IspravkaStavkeBezDatumaDokumentaNeUzimaDatumPrethodne()
+        TestDb.Prijavi()
+        TestDb.Komitent("KUPAC")
+        Stavka("GkNalog", 1, 7, 1, "2040", 150, 0, 1)
+        Stavka("GkNalog", 1, 7, 2, "4350", 0, 150, 1)
+        TestDb.Upis("UPDATE GkNalog SET ProtuStav = ''")
+        TestDb.Upis("UPDATE GkNalog SET DatumDok = NULL, DatumVal = NULL WHERE RB = 2")
+        Dim f = TestDb.Prikazi(New frmGkNalog)
+        TestDb.Unesi(f, "T1=1", "T2=7")
+        f.cmdIspravka.PerformClick()
+        TestDb.Taster(f, "T1_KeyDown", f.T6, f.T6.Text, Keys.PageUp)
+        TestDb.Taster(f, "T1_KeyDown", f.T6, f.T6.Text, Keys.PageDown)
+        Assert.Equal("", f.T12.Text & f.T16.Text)
+        f.T8.Text = "ISPRAVKA"
+        TestDb.Taster(f, "T1_KeyDown", f.T19, f.T19.Text)
+        f.Close()
+        Dim r = TestDb.Redovi("SELECT Opis, DatumDok, DatumVal FROM GkNalog WHERE Vd = 1 AND Nalog = 7 AND RB = 2").Rows(0)
+        Assert.Equal("ISPRAVKA", CStr(r(0)).Trim)
+        Assert.True(IsDBNull(r(1)) And IsDBNull(r(2)))
+    End Sub
+
+    <Fact>
     Public Sub NovaStavkaNalogaCuvaPodkontoKakoJeUneto()
         TestDb.Prijavi()
         TestDb.Upis("INSERT INTO MatKonto (Sifra, Naziv, IndAnal, DinDev) VALUES ('5130', 'TROSKOVI', 0, 0)")
