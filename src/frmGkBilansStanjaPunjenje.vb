@@ -182,9 +182,11 @@ Public Class frmGkBilansStanjaPunjenje
                         Stanje = 0
                         StatusKonta = 0
 
-                        ' This compares strings, not numbers. "31" sorts above "300" and takes the
-                        ' credit side, while "29" takes the debit side.
-                        If vstrAOPu < "300" Then
+                        ' This compares strings, so only the class, the first digit, counts:
+                        ' classes 0 to 2 are debit balances, class 3 (capital) and above credit
+                        ' balances. "3", "30" and "31" take the credit side, while "29" takes the
+                        ' debit side.
+                        If vstrAOPu < "3" Then
                             StatusKonta = 0
                         Else
                             StatusKonta = 1
@@ -200,9 +202,9 @@ Public Class frmGkBilansStanjaPunjenje
                             End If
                         End If
 
-                        ' This runs last so that 350 and 351 stay debit balances whatever the
-                        ' earlier checks decided.
-                        If vstrAOPu = "350" Or vstrAOPu = "351" Then StatusKonta = 0
+                        ' This runs last so that group 35 (loss: 350, 351) stays a debit balance
+                        ' whatever the earlier checks decided.
+                        If Mid(vstrAOPu, 1, 2) = "35" Then StatusKonta = 0
 
 
                         If StatusKonta = 0 Then

@@ -369,6 +369,20 @@ Public Class LedgerTests
     End Sub
 
     <Fact>
+    Public Sub BilansStanjaKapitalPotrazniGubitakDugovniPoGrupi()
+        TestDb.Prijavi()
+        Stavka("GKKartica", 1, 7, 1, "3000", 0, 500)
+        Stavka("GKKartica", 1, 7, 2, "3500", 200, 0)
+        Aop(1, 1, 2, "30")
+        Aop(1, 1, 3, "35")
+        Aop(1, 1, 4, "3")
+        Dim f = TestDb.Prikazi(New frmGkBilansStanjaPunjenje)
+        f.cmdObradi.PerformClick()
+        f.Close()
+        Assert.Equal({500.0, 200.0, 300.0}, {Tg("GkBilansStanja", 2), Tg("GkBilansStanja", 3), Tg("GkBilansStanja", 4)})
+    End Sub
+
+    <Fact>
     Public Sub BilansUspehaPuniSabiraIIspravljaRucno()
         TestDb.Prijavi()
         Stavka("GKKartica", 1, 7, 1, "6010", 0, 900)
