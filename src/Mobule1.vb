@@ -1628,14 +1628,20 @@ Module Mobule1
         Return Broj
     End Function
     ''' <summary>
-    ''' Opens COM1 for this call only; Using closes it again.
+    ''' Opens COM1 for this call only; Using closes it again. A line that does not come within ten
+    ''' seconds ends the reading, as the end of the lines does.
     ''' </summary>
     Public Function ReceiveSerialData() As String
         Dim Mesg As String = ""
         Dim Indata As String
         Using Port As System.IO.Ports.SerialPort = My.Computer.Ports.OpenSerialPort("COM1")
+            Port.ReadTimeout = 10000
             Do
-                Indata = Port.ReadLine()
+                Try
+                    Indata = Port.ReadLine()
+                Catch ex As TimeoutException
+                    Indata = Nothing
+                End Try
                 If Indata Is Nothing Then Exit Do
                 Mesg &= Indata & vbCrLf
             Loop
