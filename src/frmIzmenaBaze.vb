@@ -26,9 +26,9 @@ Public Class frmIzmenaBaze
 
     Private Sub Prikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Prikazi.Click
         ' Combo items have the form "Name Redova=N", so the table name is the text before "
-        ' Redova=". For example, "Kupci Redova=12" gives "Kupci". The text must contain that
-        ' marker.
-        If Len(ComboBox1.Text) <> 0 Then vTabelaP = Mid(ComboBox1.Text, 1, InStr(ComboBox1.Text, " Redova=") - 1)
+        ' Redova=". For example, "Kupci Redova=12" gives "Kupci". A name typed without that
+        ' marker is taken whole.
+        If Len(ComboBox1.Text) <> 0 Then vTabelaP = Mid(ComboBox1.Text, 1, InStr(ComboBox1.Text & " Redova=", " Redova=") - 1)
         strSQL = "SELECT  *  FROM " & ImeTabele(vTabelaP)
         Call CitajTabelu(myTable10, strSQL, " ")
         If BrojRedovaW < 1 Then Exit Sub
@@ -100,7 +100,7 @@ Public Class frmIzmenaBaze
 
     Private Sub cmdZameniNull_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdZameniNull.Click
         Me.Cursor = Cursors.WaitCursor
-        If Len(ComboBox1.Text) <> 0 Then vTabelaP = Mid(ComboBox1.Text, 1, InStr(ComboBox1.Text, " Redova=") - 1)
+        If Len(ComboBox1.Text) <> 0 Then vTabelaP = Mid(ComboBox1.Text, 1, InStr(ComboBox1.Text & " Redova=", " Redova=") - 1)
         Call NullEliminisi()
         Me.Cursor = Cursors.Default
         MsgBox("Zavrsna zamena")
@@ -237,7 +237,7 @@ Public Class frmIzmenaBaze
     ''' first and test it afterwards.
     ''' </summary>
     Private Sub PamtiFajl()
-        If Len(ComboBox1.Text) <> 0 Then vTabelaP = Mid(ComboBox1.Text, 1, InStr(ComboBox1.Text, " Redova=") - 1)
+        If Len(ComboBox1.Text) <> 0 Then vTabelaP = Mid(ComboBox1.Text, 1, InStr(ComboBox1.Text & " Redova=", " Redova=") - 1)
         SaveFileDialog1.InitialDirectory = "C:\"
         SaveFileDialog1.Title = "Unesi naziv fajla ili izaberi postojeci"
         SaveFileDialog1.FileName = vTabelaP

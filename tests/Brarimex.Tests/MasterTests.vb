@@ -225,6 +225,11 @@ Public Class MasterTests
         f.Prikazi.PerformClick()
         CType(f.DataGridView1.DataSource, DataTable).Rows(0)("Naziv") = "SUBOTICA"
         f.Button1.PerformClick()
+        ' a table name typed without the row count is read whole
+        f.Prikazi.Enabled = True
+        f.ComboBox1.Text = "MatRac"
+        f.Prikazi.PerformClick()
+        Assert.Equal(5, CType(f.DataGridView1.DataSource, DataTable).Rows.Count)
         f.Close()
         Assert.Equal("SUBOTICA", TestDb.Redovi("SELECT Naziv FROM MatOpstina WHERE Sifra = 11").Rows(0)(0))
     End Sub
