@@ -119,6 +119,7 @@ Public Class Pocetna
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         Inde = 0
         Inde = e.RowIndex
+        If Inde < 0 Then Exit Sub
         SadrzajCelije = Me.DataGridView1.Rows(Inde).Cells(0).Value
 
         T3.Text = SadrzajCelije

@@ -371,6 +371,9 @@ Public Class MasterTests
         Assert.Contains("Report: rptFirma1", p.CrystalReportViewer1.Tekst.Text)
         Assert.Contains("Viewer selection: {Stope.Stopa}>=12", p.CrystalReportViewer1.Tekst.Text)
         Assert.Contains("Report: rptTb", p.CrystalReportViewer2.Tekst.Text)
+        ' a double-click on the column headers (row -1) picks no row
+        TestDb.Pozovi(p, "DataGridView1_CellDoubleClick", p.DataGridView1, New DataGridViewCellEventArgs(0, -1))
+        Assert.Equal("1", p.T3.Text)
         p.Close()
     End Sub
 
