@@ -1653,6 +1653,35 @@ Module Mobule1
             Port.WriteLine(data)
         End Using
     End Sub
+    ''' <summary>
+    ''' A password as EVRILIXUser.Lozinka keeps it: Base64 of a 16-byte salt followed by the 20-byte
+    ''' PBKDF2 (HMAC-SHA1, 10000 rounds) of the password with that salt, 48 characters. Without So a
+    ''' new random salt is drawn.
+    ''' </summary>
+    Public Function HashLozinke(ByVal Lozinka As String, Optional ByVal So() As Byte = Nothing) As String
+        If So Is Nothing Then
+            ReDim So(15)
+            Using Rng As New System.Security.Cryptography.RNGCryptoServiceProvider
+                Rng.GetBytes(So)
+            End Using
+        End If
+        Using Pbkdf2 As New System.Security.Cryptography.Rfc2898DeriveBytes(Lozinka, So, 10000)
+            Return Convert.ToBase64String(So.Concat(Pbkdf2.GetBytes(20)).ToArray())
+        End Using
+    End Function
+    ''' <summary>
+    ''' True when Lozinka is the password kept in Sacuvana: a HashLozinke value is checked with its own
+    ''' salt, any other value (one written before passwords were hashed) is compared as it stands.
+    ''' </summary>
+    Public Function ProveriLozinku(ByVal Lozinka As String, ByVal Sacuvana As String) As Boolean
+        Dim Bajtovi() As Byte = Nothing
+        Try
+            Bajtovi = Convert.FromBase64String(Sacuvana)
+        Catch ex As FormatException
+        End Try
+        If Bajtovi Is Nothing OrElse Bajtovi.Length <> 36 Then Return Lozinka = Sacuvana
+        Return HashLozinke(Lozinka, Bajtovi.Take(16).ToArray()) = Sacuvana
+    End Function
 
     ''' <summary>
     ''' Shows one message box for each entry in the exception's error collection.

@@ -88,7 +88,7 @@ Public Class frmEVRILIXKorisnik
             Red1.Item("Korisnik") = T1.Text
         End If
         With Red1
-            .Item("Lozinka") = T2.Text
+            If T2.Text <> .Item("Lozinka").ToString Then .Item("Lozinka") = HashLozinke(T2.Text)
             .Item("Nivo") = Val(T3.Text)
             .Item("Napomena") = T4.Text
         End With

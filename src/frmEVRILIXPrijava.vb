@@ -265,7 +265,7 @@ Public Class frmEVRILIXPrijava
             Me.T1.Text = "" : Me.T1.Enabled = True : Me.T1.Focus() : Me.T2.Enabled = False
         Else
             Dim RedDodatni As String = RedW("Napomena") : Red1 = RedW
-            If T2.Text <> Red1("Lozinka") Then
+            If Not ProveriLozinku(T2.Text, Red1("Lozinka").ToString) Then
                 MsgBox("Neispravna lozinka", MsgBoxStyle.Information, "EVRILIX")
                 Me.T2.Text = "" : Me.T2.Focus()
             Else

@@ -5,8 +5,9 @@
 -- 'yyyy-MM-dd HH:mm:ss' text), BIT (Yes/No: -1/0), TEXT(n) (n = the column size the code reads),
 -- MEMO, LONGBINARY (picture bytes). As in Jet: numbers default to 0, a Yes/No is never Null
 -- (Null becomes 0), and text compares without regard to case.
--- First rows (at the end): user admin with password admin, firm 1 with its parameters, one
--- object of each kind in MatRac, RobTekst row 1, and the code-list rows the documents need.
+-- First rows (at the end): user admin with password admin (hashed, as HashLozinke keeps it),
+-- firm 1 with its parameters, one object of each kind in MatRac, RobTekst row 1, and the
+-- code-list rows the documents need.
 
 
 CREATE TABLE EVRILIXUser (
@@ -3031,7 +3032,7 @@ CREATE VIEW GkKarticaAnalDospelo AS
 CREATE VIEW RobKnjigaOPR AS SELECT * FROM RobKnjigaPR;
 
 -- First rows: only what the login, the main menu and the entry of a document need.
-INSERT INTO EVRILIXUser (Korisnik, Lozinka, Nivo, Napomena) VALUES ('admin', 'admin', 1, ' ');
+INSERT INTO EVRILIXUser (Korisnik, Lozinka, Nivo, Napomena) VALUES ('admin', 'L1yy60JH0PeOl9Ud6o9G1oG54zmqOXnnZZ5j/bKLlNInS7oM', 1, ' ');
 INSERT INTO MatFirma (Sifra, Naziv, Mesto, Sifarnik, PDV, Rez1, Logo) VALUES (1, 'FIRMA 1', ' ', 1, 'DA', 1, NULL);
 INSERT INTO MatParametri (Firma, P1, P2, P3, P4, P5, P6, P7, P8, P9, P10, P11, P12, P13, P14, P15, P16, P17, P18, P19, P20)
   VALUES (1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0);

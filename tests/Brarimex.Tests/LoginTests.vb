@@ -12,6 +12,7 @@ Public Class LoginTests
         TestDb.Taster(f, "T0_KeyDown", f.T1, "admin")
         TestDb.Taster(f, "T0_KeyDown", f.T2, "admin")
         Assert.True(TypeOf frmForma Is frmEVRILIX, String.Join("|", TestDb.Poruke))
+        Assert.NotEqual("admin", TestDb.Redovi("SELECT Lozinka FROM EVRILIXUser WHERE Korisnik = 'admin'").Rows(0)(0))
         TestDb.Taster(f, "T0_KeyDown", f.T3, "1")
         TestDb.Taster(f, "T0_KeyDown", f.T4, "100")
         Assert.True(f.cmdOK.Enabled)

@@ -115,13 +115,24 @@ Public Class LookupsAndMenusTests
         Dim f As New frmEVRILIXKorisnik
         f.Show()
         TestDb.Unesi(f, "T1=pera", "T2=tajna", "T3=2", "T4=frmRob", "T1=pera")
-        Assert.Equal("tajna", f.T2.Text)
+        Assert.True(ProveriLozinku("tajna", f.T2.Text))
         TestDb.Unesi(f, "T2=nova", "T3=2", "T4=frmRob")
+        ' saved again with the password box as shown, the kept password stays
+        TestDb.Unesi(f, "T1=pera")
+        TestDb.Unesi(f, "T2=" & f.T2.Text, "T3=2", "T4=frmRob")
         f.Close()
         Dim t As New DataTable
         CitajTabelu(t, "SELECT * FROM EVRILIXUser WHERE Korisnik = 'pera'", " ")
-        Assert.Equal("nova", RedW("Lozinka"))
+        Assert.NotEqual("nova", RedW("Lozinka"))
         Assert.Equal("frmRob", RedW("Napomena"))
+        ' the login takes the new user with the new password
+        frmForma = Nothing
+        Using l As New frmEVRILIXPrijava
+            NazivForme = l
+            TestDb.Taster(l, "T0_KeyDown", l.T1, "pera")
+            TestDb.Taster(l, "T0_KeyDown", l.T2, "nova")
+        End Using
+        Assert.True(TypeOf frmForma Is frmRob)
     End Sub
 
     <Fact>
