@@ -85,8 +85,8 @@ Public Class frmRobPazar
                         Else
                             StojiNaTB.Text = ""
                         End If
-                        ' In entry mode the date defaults to today.
-                        If Not vbooIspravka Then
+                        ' In entry mode a new document's date defaults to today.
+                        If Not vbooIspravka And Not vbooPostoji Then
                             T4.Text = Today.Day
                             T5.Text = Today.Month
                             ' Two-digit year: the year minus 2000.

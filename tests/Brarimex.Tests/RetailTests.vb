@@ -402,6 +402,23 @@ Public Class RetailTests
         Assert.Equal(0.0, CDbl(TestDb.Lager("A2", Konto)("Izlaz")))
     End Sub
 
+    ''' <summary>An existing takings opened by its number keeps its date, and so does its header correction.</summary>
+    <Fact>
+    Public Sub PazarKomisionaOtvorenPoBrojuZadrzavaDatum()
+        PazarKomisiona()
+        Dim dan = Today.AddDays(-1)
+        TestDb.Upis("UPDATE RobPazar SET DatDokumenta = ?", dan)
+        NoviDokument(Of frmRobPazar)("mnuPazarKomision", Sub(f)
+                                                             Unesi(f, "T1=" & vlngSIFRA_RAC, "T2=1")
+                                                             Assert.Equal(CStr(dan.Day), f.T4.Text)
+                                                             TestDb.Taster(f, "T1_KeyDown", f.T12, f.T12.Text, Keys.F6)
+                                                             TestDb.Pozovi(f, "cmdIspravkaZaglavlja_Click")
+                                                         End Sub)
+        Dim t = TestDb.Redovi("SELECT DatDokumenta FROM RobPazar WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(dan, CDate(t.Rows(0)(0)))
+        Assert.Equal(dan, CDate(t.Rows(1)(0)))
+    End Sub
+
     ''' <summary>A commission takings of 2 A1 and 1 A2 at 150, each 10 in stock; then posle on the form.</summary>
     Private Shared Sub PazarKomisiona(Optional ByVal posle As Action(Of frmRobPazar) = Nothing)
         Sifarnici(3)
