@@ -11,8 +11,8 @@ Public Class frmRobCarina
     Private Sub frmRobCarina_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NazivForme = Me
         vbooPostoji = False
-        ' Indikator 9 disables delete. Indikator 1 loads the saved row for this document.
-        If Carina.Indikator = 9 Then cmdBrisi.Enabled = False
+        ' Any Indikator but 1 disables delete. Indikator 1 loads the saved row for this document.
+        If Carina.Indikator <> 1 Then cmdBrisi.Enabled = False
         If Carina.Indikator = 1 Then Citaj()
 
     End Sub
@@ -29,13 +29,13 @@ Public Class frmRobCarina
                     ' others it moves to the next field.
                     Case "T8"
                         Carina.JCI = T1.Text.ToString
-                        Carina.OsnovicaPdvVisa = Val(T2.Text)
-                        Carina.PdvVisa = Val(T3.Text)
-                        Carina.OsnovicaPdvNiza = Val(T4.Text)
-                        Carina.PdvNiza = Val(T5.Text)
+                        Carina.OsnovicaPdvVisa = Val(Replace(T2.Text, ",", "."))
+                        Carina.PdvVisa = Val(Replace(T3.Text, ",", "."))
+                        Carina.OsnovicaPdvNiza = Val(Replace(T4.Text, ",", "."))
+                        Carina.PdvNiza = Val(Replace(T5.Text, ",", "."))
                         Carina.Carina = Val(T6.Text)
-                        Carina.Ostalo = Val(T7.Text)
-                        Carina.Rezarva = Val(T8.Text)
+                        Carina.Ostalo = Val(Replace(T7.Text, ",", "."))
+                        Carina.Rezarva = Val(Replace(T8.Text, ",", "."))
                         ' Only Indikator 1 writes to the database. Otherwise the values reach the
                         ' caller only through Carina.
                         If Carina.Indikator = 1 Then Pisi()
@@ -119,15 +119,14 @@ Public Class frmRobCarina
             .Item("BrojDokumenta") = Carina.BrojDokumenta
             .Item("NazivTabele") = Carina.NazivTabele
             .Item("JCI") = T1.Text
-            ' Val stops at the first character it cannot read, so "1,5" is saved as 1 and an empty
-            ' box as 0.
-            .Item("OsnovicaPdvVisa") = Val(T2.Text)
-            .Item("PdvVisa") = Val(T3.Text)
-            .Item("OsnovicaPdvNiza") = Val(T4.Text)
-            .Item("PdvNiza") = Val(T5.Text)
-            .Item("Carina") = Val(T6.Text)
-            .Item("Ostalo") = Val(T7.Text)
-            .Item("Rezarva") = Val(T8.Text)
+            ' A decimal comma is read as a point, so "1,5" is saved as 1.5; an empty box as 0.
+            .Item("OsnovicaPdvVisa") = Val(Replace(T2.Text, ",", "."))
+            .Item("PdvVisa") = Val(Replace(T3.Text, ",", "."))
+            .Item("OsnovicaPdvNiza") = Val(Replace(T4.Text, ",", "."))
+            .Item("PdvNiza") = Val(Replace(T5.Text, ",", "."))
+            .Item("Carina") = Val(Replace(T6.Text, ",", "."))
+            .Item("Ostalo") = Val(Replace(T7.Text, ",", "."))
+            .Item("Rezarva") = Val(Replace(T8.Text, ",", "."))
         End With
         If Not vbooPostoji Then MyTableM.Rows.Add(RedWM)
         myAdapterM.Update(MyTableM)
