@@ -191,13 +191,13 @@ Public Class frmRobKalvGen
 
     Private Sub cmdCarina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCarina.Click
 
-        ' The same PredlozenBroj identifies the calculation rows and the customs record. The
+        ' The number typed in T2 identifies the calculation rows and the customs record. The
         ' values entered in the dialog are shown below for checking.
         Carina = New CarinaStru
         Carina.Firma = vlngSIFRA_FIRME
         Carina.Magacin = vlngSIFRA_RAC
         Carina.NazivTabele = vTabelaP
-        Carina.BrojDokumenta = PredlozenBroj
+        Carina.BrojDokumenta = Val(T2.Text)
         Carina.Indikator = 9
         frmRobCarina.ShowDialog()
         cmdGenerisi.Enabled = True
@@ -240,10 +240,10 @@ Public Class frmRobKalvGen
         End If
 
         ' Guards the target number, and gives myTable1 the RobKalV columns used by NewRow.
-        sSQL = "SELECT * FROM RobKalV WHERE Firma =" & vlngSIFRA_FIRME & " AND Magacin =" & vlngSIFRA_RAC & " AND BrojDokumenta =" & PredlozenBroj & " ORDER BY RB"
+        sSQL = "SELECT * FROM RobKalV WHERE Firma =" & vlngSIFRA_FIRME & " AND Magacin =" & vlngSIFRA_RAC & " AND BrojDokumenta =" & Carina.BrojDokumenta & " ORDER BY RB"
         CitajTabelu1(myTable1, sSQL, " ")
         If BrojRedovaW1 > 0 Then
-            MsgBox("Vec Postoji  broj dokumenta  " & PredlozenBroj, MsgBoxStyle.Information, "Upozorenje")
+            MsgBox("Vec Postoji  broj dokumenta  " & Carina.BrojDokumenta, MsgBoxStyle.Information, "Upozorenje")
             Exit Sub
         End If
 
@@ -258,7 +258,7 @@ Public Class frmRobKalvGen
             With Red1
                 .Item("Firma") = RedW.Item("Firma")
                 .Item("Magacin") = vlngSIFRA_RAC
-                .Item("BrojDokumenta") = PredlozenBroj
+                .Item("BrojDokumenta") = Carina.BrojDokumenta
                 .Item("RB") = i + 1
                 .Item("DatDokumenta") = RedW.Item("DatDokumenta")
                 .Item("BrojDokDrugi") = ""
@@ -349,7 +349,7 @@ Public Class frmRobKalvGen
         '******************************************************************
         '******************POSEBNA FORMA ZA CARINU ************************
 
-        sSQL = "SELECT * FROM RobKalVCarina WHERE Firma =" & vlngSIFRA_FIRME & " AND Magacin =" & vlngSIFRA_RAC & " AND BrojDokumenta =" & PredlozenBroj
+        sSQL = "SELECT * FROM RobKalVCarina WHERE Firma =" & vlngSIFRA_FIRME & " AND Magacin =" & vlngSIFRA_RAC & " AND BrojDokumenta =" & Carina.BrojDokumenta
         CitajTabeluC(myTableC, sSQL, " ")
         ' A customs record found here stops generation after the item rows and stock are already
         ' written. The source note then stays unmarked.

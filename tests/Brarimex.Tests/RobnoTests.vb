@@ -293,7 +293,7 @@ Public Class RobnoTests
                                          TestDb.Unesi(k, "T1=" & Today.Day, "T2=" & Today.Month, "T3=" & Today.Year, "T4=978")
                                          TestDb.Unesi(k, "T5=" & TestDb.Polje(k, "T5").Text)
                                      End Sub)
-        TestDb.Kad("frmRobCarina", Sub(c) TestDb.Unesi(c, "T1=JCI-7", "T2=1000", "T3=200", "T4=0", "T5=0", "T6=50", "T7=0", "T8=0"))
+        TestDb.Kad("frmRobCarina", Sub(c) TestDb.Unesi(c, "T1=JCI-7", "T2=1000,5", "T3=200", "T4=0", "T5=0", "T6=50", "T7=0", "T8=0"))
         TestDb.Pokreni(Sub()
                            TestDb.Unesi(f, "T1=" & vlngSIFRA_RAC)
                            TestDb.Taster(f, "T1_KeyDown", f.T2, f.T2.Text, Keys.F9)
@@ -313,6 +313,7 @@ Public Class RobnoTests
         Dim carina = TestDb.Redovi("SELECT * FROM RobKalVCarina WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = ? AND NazivTabele = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC, 1, "RobKalV")
         Assert.Equal("JCI-7", carina.Rows(0)("JCI"))
         Assert.Equal(50.0, CDbl(carina.Rows(0)("Carina")))
+        Assert.Equal(1000.5, CDbl(carina.Rows(0)("OsnovicaPdvVisa")))
     End Sub
 
     <Fact>
@@ -373,6 +374,26 @@ Public Class RobnoTests
         Assert.Equal(4.0, CDbl(TestDb.Lager("A1")("Ulaz")))
         Assert.Equal("JCI-9", TestDb.Redovi("SELECT JCI FROM RobKalVCarina WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = 1", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows(0)(0))
         Assert.Equal(2, TestDb.Redovi("SELECT * FROM RobOst WHERE Magacin = 300 AND Indik = 1").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub KalkulacijaGenerisanaPodUnetimBrojem()
+        Sifarnici()
+        TestDb.Upis("INSERT INTO RobOst (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, Vd, Nalog, Vp, SifKomitenta, Indik, Ulaz, Cena, Sifarnik, SifArtikla, Dug, Tb, SifraPoreza1, Por1) VALUES (1, 300, 5, 1, ?, '1200', 1, 1, 78, 1, 0, -4, 50, ?, 'A1', -200, 1, 1, 20)", Today, vlngSifarnik)
+        TestDb.Kad("frmRobKalvGen", Sub(f)
+                                        TestDb.Unesi(f, "T1=300")
+                                        TestDb.Pozovi(f, "DataGridView1_CellClick", TestDb.Polje(f, "DataGridView1"), New DataGridViewCellEventArgs(0, 0))
+                                        TestDb.Unesi(f, "T2=7", "T3=10")
+                                        TestDb.Kad("frmRobCarina", Sub(c) TestDb.Unesi(c, "T1=JCI-7", "T2=100,5", "T3=0", "T4=0", "T5=0", "T6=0", "T7=0", "T8=0"))
+                                        TestDb.Pozovi(f, "cmdCarina_Click")
+                                        TestDb.Pozovi(f, "cmdGenerisi_Click")
+                                        f.Close()
+                                    End Sub)
+        Dim meni As New frmRob
+        TestDb.Pokreni(Sub() TestDb.Pozovi(meni, "mnuKalkulacijaNaVelikocarinskaToolStripMenuItem_Click"))
+        Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobKalV WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = 7", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
+        Dim carina = TestDb.Redovi("SELECT * FROM RobKalVCarina WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = 7", vlngSIFRA_FIRME, vlngSIFRA_RAC)
+        Assert.Equal(100.5, CDbl(carina.Rows(0)("OsnovicaPdvVisa")))
     End Sub
 
     ''' <summary>Opens a report form from the ROBNO menu, runs its show button and hands back the report in its viewer.</summary>
