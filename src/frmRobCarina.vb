@@ -33,7 +33,7 @@ Public Class frmRobCarina
                         Carina.PdvVisa = Val(Replace(T3.Text, ",", "."))
                         Carina.OsnovicaPdvNiza = Val(Replace(T4.Text, ",", "."))
                         Carina.PdvNiza = Val(Replace(T5.Text, ",", "."))
-                        Carina.Carina = Val(T6.Text)
+                        Carina.Carina = Val(Replace(T6.Text, ",", "."))
                         Carina.Ostalo = Val(Replace(T7.Text, ",", "."))
                         Carina.Rezarva = Val(Replace(T8.Text, ",", "."))
                         ' Only Indikator 1 writes to the database. Otherwise the values reach the

@@ -384,7 +384,7 @@ Public Class RobnoTests
                                         TestDb.Unesi(f, "T1=300")
                                         TestDb.Pozovi(f, "DataGridView1_CellClick", TestDb.Polje(f, "DataGridView1"), New DataGridViewCellEventArgs(0, 0))
                                         TestDb.Unesi(f, "T2=7", "T3=10")
-                                        TestDb.Kad("frmRobCarina", Sub(c) TestDb.Unesi(c, "T1=JCI-7", "T2=100,5", "T3=0", "T4=0", "T5=0", "T6=0", "T7=0", "T8=0"))
+                                        TestDb.Kad("frmRobCarina", Sub(c) TestDb.Unesi(c, "T1=JCI-7", "T2=100,5", "T3=0", "T4=0", "T5=0", "T6=20,5", "T7=0", "T8=0"))
                                         TestDb.Pozovi(f, "cmdCarina_Click")
                                         TestDb.Pozovi(f, "cmdGenerisi_Click")
                                         f.Close()
@@ -394,6 +394,7 @@ Public Class RobnoTests
         Assert.Equal(1, TestDb.Redovi("SELECT * FROM RobKalV WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = 7", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows.Count)
         Dim carina = TestDb.Redovi("SELECT * FROM RobKalVCarina WHERE Firma = ? AND Magacin = ? AND BrojDokumenta = 7", vlngSIFRA_FIRME, vlngSIFRA_RAC)
         Assert.Equal(100.5, CDbl(carina.Rows(0)("OsnovicaPdvVisa")))
+        Assert.Equal(20.5, CDbl(carina.Rows(0)("Carina")))
     End Sub
 
     ''' <summary>Opens a report form from the ROBNO menu, runs its show button and hands back the report in its viewer.</summary>
