@@ -139,7 +139,7 @@ Public Class frmRobObradaKom
         mySelectComand.Connection = cnADONet1
         Razno = mySelectComand.ExecuteNonQuery
 
-        vstrSQLSel = "UPDATE RobStanjeKom SET RobStanjeKom.Do = #" & DatKal1 & "#"
+        vstrSQLSel = "UPDATE RobStanjeKom SET RobStanjeKom.Do = #" & DatKal1 & "# WHERE RobStanjeKom.Firma = " & vlngSIFRA_FIRME
         mySelectComand.CommandText = vstrSQLSel
         mySelectComand.Connection = cnADONet1
         Razno = mySelectComand.ExecuteNonQuery

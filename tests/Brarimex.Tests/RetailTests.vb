@@ -190,7 +190,10 @@ Public Class RetailTests
                     vlngSIFRA_FIRME, vlngSIFRA_RAC, Today, Konto, vlngSifarnik)
         TestDb.Upis("INSERT INTO RobPazar (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, Konto, SifKomitenta, SifArtikla, Kolicina, Cena, Iznos, Sifarnik) VALUES (?, ?, 1, 1, ?, ?, 7, 'A1', 4, 5, 20, ?)", _
                     vlngSIFRA_FIRME, vlngSIFRA_RAC, Today, Konto, vlngSifarnik)
+        ' Another firm's stock row keeps its own closing date.
+        TestDb.Upis("INSERT INTO RobStanjeKom (Firma, Magacin, Konto, SifKomitenta, SifArtikla, Ulaz, Do) VALUES (?, ?, ?, 7, 'A1', 1, ?)", vlngSIFRA_FIRME + 1, vlngSIFRA_RAC, Konto, New Date(TestDb.Godina, 1, 15))
         KrozMeni(Of frmRobObradaKom)("mnuObradaKom", Sub(f) f.cmdObradi.PerformClick())
+        Assert.Equal(New Date(TestDb.Godina, 1, 15), CDate(TestDb.Redovi("SELECT Do FROM RobStanjeKom WHERE Firma = ?", vlngSIFRA_FIRME + 1).Rows(0)(0)))
         Dim t = TestDb.Redovi("SELECT * FROM RobStanjeKom WHERE Firma = ?", vlngSIFRA_FIRME)
         Assert.Equal(1, t.Rows.Count)
         Assert.Equal("A1", t.Rows(0)("SifArtikla"))
