@@ -132,15 +132,15 @@ Public Class frmRobParametri
         End If
     End Sub
     Private Sub UpisiZapis()
-        ' Posao is set only on a new row. An existing row keeps the key it was read with, even if
-        ' T1 was edited afterwards.
-        If vbooZapisPostoji = False Then
-            Red1 = myTable1.NewRow()
-
-            Red1.Item("Posao") = T1.Text
-        End If
-
         Try
+            ' Posao is set only on a new row. An existing row keeps the key it was read with, even if
+            ' T1 was edited afterwards.
+            If vbooZapisPostoji = False Then
+                Red1 = myTable1.NewRow()
+
+                Red1.Item("Posao") = T1.Text
+            End If
+
             With Red1
                 .Item("Vp") = T2.Text
                 .Item("VD") = T3.Text

@@ -182,6 +182,10 @@ Public Class MasterTests
     <Fact>
     Public Sub ParametriKnjizenjaSeUnoseIStampaju()
         TestDb.Prijavi()
+        ' Enter in the last box before any job was confirmed reports the error.
+        Dim prazna = TestDb.Prikazi(New frmRobParametri)
+        TestDb.Taster(prazna, "T1_KeyDown", prazna.T5, "6020")
+        Assert.Contains("GRESKA", TestDb.Poruke)
         Dim f = TestDb.Prikazi(New frmRobParametri)
         UnesiRedom(f, "T1_KeyDown", "FAK|2|1|2040|6020")
         UnesiRedom(f, "T1_KeyDown", "FAK")
