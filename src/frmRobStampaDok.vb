@@ -19,13 +19,12 @@ Public Class frmRobStampaDok
     Dim Kurs As Double
     Private Sub frmRobStampaDok_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         NazivForme = Me
-        ' Every activation sets the exchange rate back to 0, so a rate entered with F4 holds only
-        ' until the form is activated again. Invoice layouts receive 0 as Proba1 unless a rate was
-        ' entered after that.
-        Kurs = 0
     End Sub
     Private Sub frmRobStampaDok_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         NazivForme = Me
+        ' Each opening starts with the exchange rate 0, so invoice layouts receive 0 as Proba1
+        ' unless a rate is entered with F4; the rate then holds while the form is open.
+        Kurs = 0
 
         ' Label3 shows a hint for the current table. For the three invoice tables it tells the
         ' user that F4 sets the rate.
@@ -75,9 +74,9 @@ Public Class frmRobStampaDok
                 End Select
             Case Keys.F4
                 ' InputBox returns a string, which is converted to Double on assignment. An empty
-                ' or non-numeric answer, including Cancel, cannot be converted and raises an
-                ' exception.
-                Kurs = InputBox("Unesite kurs")
+                ' or non-numeric answer, including Cancel, leaves the rate as it was.
+                Dim Odgovor As String = InputBox("Unesite kurs")
+                If IsNumeric(Odgovor) Then Kurs = Odgovor
             ' Escape on the first box closes the form. In the other boxes it is passed to Nazad
             ' with that box.
             Case Keys.Escape

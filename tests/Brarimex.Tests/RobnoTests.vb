@@ -737,6 +737,41 @@ Public Class RobnoTests
         Assert.Equal(klasa, rpt.GetType().Name)
     End Sub
 
+    ''' <summary>
+    ''' The rate typed with F4 in the print form reaches the invoice layout once the form is active
+    ''' again; a cancelled prompt keeps it.
+    ''' </summary>
+    <Fact>
+    Public Sub KursSeUnosiUStampiFakture()
+        Sifarnici()
+        TestDb.Upis("INSERT INTO RobFak (Firma, Magacin, BrojDokumenta, RB, DatDokumenta, SifKomitenta) VALUES (1, ?, 4, 1, ?, 1)", vlngSIFRA_RAC, New Date(TestDb.Godina, 2, 1))
+        Dim kursevi As New List(Of Double)
+        TestDb.Kad("frmGridDok", Sub(g)
+                                     TestDb.Kad("frmRobStampaDok", Sub(s)
+                                                                       Dim f4 = Sub() TestDb.Taster(s, "T1_KeyDown", TestDb.Polje(s, "T1"), "4", Keys.F4)
+                                                                       Dim prikazi = Sub()
+                                                                                         TestDb.Pozovi(s, "cmdPrikazi_Click")
+                                                                                         kursevi.Add(CType(TestDb.Polje(s, "CrystalReportViewer1").Report.DataDefinition.ParameterFields("Proba1").CurrentValues(0), CrystalDecisions.Shared.ParameterDiscreteValue).Value)
+                                                                                     End Sub
+                                                                       TestDb.Kad("Form", Sub(b)
+                                                                                              b.Controls.OfType(Of TextBox)().First().Text = "117"
+                                                                                              b.Controls.OfType(Of Button)().First(Function(d) d.Text = "OK").PerformClick()
+                                                                                          End Sub)
+                                                                       f4()
+                                                                       TestDb.Aktiviraj(s)
+                                                                       prikazi()
+                                                                       TestDb.Kad("Form", Sub(b) b.Close())
+                                                                       f4()
+                                                                       prikazi()
+                                                                       s.Close()
+                                                                   End Sub)
+                                     TestDb.Pozovi(g, "cmdStampa_Click")
+                                     g.Close()
+                                 End Sub)
+        TestDb.Pokreni(Sub() TestDb.Pozovi(New frmRob, "mnuFaktura_Click"))
+        Assert.Equal({117.0, 117.0}, kursevi)
+    End Sub
+
     ''' <summary>The list's ledger layouts from FINANSIJSKO: TipK 2 (difference, unbalanced voucher red), 3 (by date), 7 (cash desk), 8 (set-offs).</summary>
     <Theory>
     <InlineData("mnuGkNalog_Click", "INSERT INTO GkNalog (Firma, Vd, Nalog, RB, Konto, DatumNal, Dug, Pot) VALUES (1, 1, 7, 1, '2040', ?, 150, 0)", True)>
