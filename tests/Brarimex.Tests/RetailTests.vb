@@ -745,6 +745,22 @@ Public Class RetailTests
         Assert.Equal(3.0, CDbl(TestDb.Lager("A2")("Izlaz")))
     End Sub
 
+    ''' <summary>In the retail object a request of 1 × 120 (tax included, 20%) at 10% discount gives gross 108, net 90, tax 18.</summary>
+    <Fact>
+    Public Sub GeneratorUMaloprodajiOduzimaRabat()
+        Sifarnici(1)
+        TestDb.Komitent("PARTNER DOO")
+        TestDb.Upis("INSERT INTO RobFakGen (Firma, Magacin, Konto, SifKomitenta, SifraOtpreme, SifArtikla, Kolicina, Cena, Rabat, Sifarnik) VALUES (?, ?, ?, 1, 1, 'A1', 1, 120, 10, ?)", _
+                    vlngSIFRA_FIRME, vlngSIFRA_RAC, Konto, vlngSifarnik)
+        KrozMeni(Of frmRobFakGenObr)("GenerisiToolStripMenuItem", Sub(f)
+                                                                      Unesi(f, "T0=" & f.T0.Text)
+                                                                      Unesi(f, "T1=" & f.T1.Text, "T2=" & Today.Month, "T3=" & (Today.Year - 2000), "T4=15")
+                                                                      f.cmdGenerisi.PerformClick()
+                                                                  End Sub)
+        Dim r = TestDb.Redovi("SELECT * FROM RobFak WHERE Firma = ? AND Magacin = ?", vlngSIFRA_FIRME, vlngSIFRA_RAC).Rows(0)
+        Assert.Equal({108.0, 90.0, 18.0}, {CDbl(r("BrutoVrednost")), CDbl(r("NetoVrednost")), CDbl(r("Por1Iznos"))})
+    End Sub
+
     ''' <summary>The only invoice basis, shown again and deleted with F11: it is gone and the form stays open.</summary>
     <Fact>
     Public Sub GeneratorBriseJedinuOsnovu()
